@@ -122,11 +122,11 @@ Partial Public Class frmMain
 				' The duct screen reports one unit's airflow, so it is multiplied by Daisu. For
 				' example, 80.5 with Daisu 3 writes "241.50". SelectRASA 0 fills column 16 and 1
 				' fills column 18, while column 17 is always written. A Daisu of 0 writes "0.00".
-				flexSelect(intRow, 16) = Format(sngQ1 * intDaisu, "0.00")
+				flexSelect(intRow, 16) = VB.Format(sngQ1 * intDaisu, "0.00")
 			Else
-				flexSelect(intRow, 18) = Format(sngQ1 * intDaisu, "0.00")
+				flexSelect(intRow, 18) = VB.Format(sngQ1 * intDaisu, "0.00")
 			End If
-			flexSelect(intRow, 17) = Format(sngQ1 * intDaisu, "0.00")
+			flexSelect(intRow, 17) = VB.Format(sngQ1 * intDaisu, "0.00")
 			' After Dispose, the next My.Forms.frmHinPQDuctMulti access creates a new instance.
 			' The form is disposed only on this path.
 			My.Forms.frmHinPQDuctMulti.Dispose()

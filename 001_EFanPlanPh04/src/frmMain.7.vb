@@ -3,19 +3,7 @@ Option Explicit On
 Imports C1.Win.C1FlexGrid
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
-    Public mstrKikiChg As Short
-    Public mintSwFlg As Short
 
-    Friend WithEvents cmdHinban_0 As System.Windows.Forms.Button
-    Friend WithEvents tlsMenuBtn5 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents cmdExit As System.Windows.Forms.Button
-    Friend WithEvents flexSelect As C1.Win.C1FlexGrid.C1FlexGrid
-    Friend WithEvents flexOther As C1.Win.C1FlexGrid.C1FlexGrid
-    Friend WithEvents lblDummy As System.Windows.Forms.Label
-    Public WithEvents fraMess As System.Windows.Forms.Panel
-    Friend WithEvents cmdSWFlg As System.Windows.Forms.Button
-    Friend WithEvents cboSW As System.Windows.Forms.ComboBox
-    Friend WithEvents cboSWC As System.Windows.Forms.ComboBox
 
     '=========================================================================
     '   処 理 名 : “次へ”/“終了”クリック処理
@@ -117,7 +105,7 @@ Partial Public Class frmMain
     '   機能説明 : 品番変更ボタンを押されたときの処理
     '   備    考 :
     '==========================================================================
-    Private Sub cmdHinban_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles cmdHinban_0.Click
+    Private Sub cmdHinban_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles cmdHinban_0.Click, cmdHinban_1.Click
         Dim intKbn As Short
         Dim strMsg, strMainPN As String
         Dim intKikiFlg_N As Integer

@@ -953,7 +953,7 @@ CheckExecute_Err:
         ' Cuts at the first Chr(0), as left by API calls that write into a preallocated buffer:
         ' "ABC" & Chr(0) & "  " gives "ABC". Without Chr(0) the whole buffer, padding included, is
         ' returned.
-        Y = InStr(Buffer, Chr$(0))
+        Y = InStr(Buffer, Chr(0))
         If Y > 0 Then
             StringFromBuffer = Left$(Buffer, Y - 1)
         Else

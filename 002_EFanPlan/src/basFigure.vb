@@ -605,14 +605,13 @@ Module basFigure
 				If k <> -1 Then
 
 					' MESC 0, or any value other than 1 or 2, keeps the entry. 2 always removes
-					' it. 1 removes it unless eco mode is 1 and the customer is
-					' gcintChinaρ.ElneVik.
+					' it. 1 removes it unless eco mode is 1 and the customer is 0.
 					Select Case strMESCAll(k)
 						Case "0" '0：該当コードなし
 
 						Case "1" 'エコリスト1
 
-							If gIni.intEcoMode = 1 And gIni.intCustomer = gcintChinaρ.ElneVik Then '特定の顧客はエコリスト1
+							If gIni.intEcoMode = 1 And gIni.intCustomer = 0 Then '特定の顧客はエコリスト1
 								'処理なし
 							Else
 								lstSyurui.Items.RemoveAt(j)

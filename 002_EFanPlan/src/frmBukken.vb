@@ -765,7 +765,7 @@ GoNextBukken:
 
         '起動確認
         If gIni.intEcoMode = 1 And gIni.intCustomer = 0 And gIni.intEigyou = 0 Then 'ecoは必ず一覧表を出す
-            gIni.intKenList = vbChecked
+            gIni.intKenList = CheckState.Checked
         End If
 
         chkItiran.CheckState = gIni.intKenList
