@@ -65,9 +65,13 @@ Class Ini
     Public WinState_10 As Short              '見積備考（内部処理）表示 20231222 暫定追加
 
     ' ＩＮＩファイルに情報を書き込む
-    Public Declare Function WritePrivateProfileString Lib "KERNEL32.DLL" Alias "WritePrivateProfileString" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+    Public Shared Function WritePrivateProfileString(ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+        Return WinApi.Kernel32.WritePrivateProfileString(lpAppName, lpKeyName, lpString, lpFileName)
+    End Function
     ' INIファイルから文字列データを取り出す関数（文字列）
-    Public Declare Auto Function GetPrivateProfileString Lib "KERNEL32.DLL" Alias "GetPrivateProfileString" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As System.Text.StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
+    Public Shared Function GetPrivateProfileString(ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As System.Text.StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
+        Return WinApi.Kernel32.GetPrivateProfileString(lpAppName, lpKeyName, lpDefault, lpReturnedString, nSize, lpFileName)
+    End Function
     ' INIファイルから文字列データを取り出す関数（数値）
     Public Declare Auto Function GetPrivateProfileInt Lib "KERNEL32.DLL" Alias "GetPrivateProfileInt" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal nDefault As Integer, ByVal lpFileName As String) As Integer
 
@@ -441,9 +445,8 @@ Class Ini
             End If
         End If
 
-        ' Numbers reach the String parameter by implicit conversion. This Declare has no Auto, so
-        ' text goes through the ANSI entry point and must fit the system code page, while reading
-        ' uses Auto.
+        ' Numbers reach the String parameter by implicit conversion. The file is kept in Shift_JIS
+        ' (the ANSI code page), so text must fit that code page.
         WritePrivateProfileString("Settings", "WindowState", intWindowState, mcstrIniFilePath)
         WritePrivateProfileString("Settings", "Left", lngLeft, mcstrIniFilePath)
         WritePrivateProfileString("Settings", "Top", lngTop, mcstrIniFilePath)

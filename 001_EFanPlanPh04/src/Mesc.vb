@@ -22,22 +22,25 @@ Class Mesc
     Public PesesInfoHeight As Integer
 
     ''' <summary>
-    ''' Declared without Auto, so strings are marshaled as ANSI, unlike the Auto read functions.
+    ''' The file is kept in Shift_JIS (the ANSI code page), for writing and reading alike.
     ''' </summary>
-    Public Declare Function WritePrivateProfileString Lib "KERNEL32.DLL" _
-     Alias "WritePrivateProfileString" _
+    Public Shared Function WritePrivateProfileString _
       (ByVal lpAppName As String, _
         ByVal lpKeyName As String, _
         ByVal lpString As String, _
         ByVal lpFileName As String) As Integer
+        Return WinApi.Kernel32.WritePrivateProfileString(lpAppName, lpKeyName, lpString, lpFileName)
+    End Function
 
-    Public Declare Auto Function GetPrivateProfileString Lib "KERNEL32.DLL" _
+    Public Shared Function GetPrivateProfileString _
         (ByVal lpAppName As String, _
             ByVal lpKeyName As String, _
             ByVal lpDefault As String, _
             ByVal lpReturnedString As StringBuilder, _
             ByVal nSize As Integer, _
             ByVal lpFileName As String) As Integer
+        Return WinApi.Kernel32.GetPrivateProfileString(lpAppName, lpKeyName, lpDefault, lpReturnedString, nSize, lpFileName)
+    End Function
     Public Declare Auto Function GetPrivateProfileInt Lib "KERNEL32.DLL" _
     (ByVal lpAppName As String, _
      ByVal lpKeyName As String, _

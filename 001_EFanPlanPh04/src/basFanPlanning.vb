@@ -28,16 +28,20 @@ Module basFanPlanning
 
     Declare Function GlobalFree Lib "kernel32" (ByVal hMem As Integer) As Integer
 
-    Declare Function GetWindowsDirectory Lib "kernel32" _
-    Alias "GetWindowsDirectoryA" (ByVal lpBuffer As String, ByVal nSize As Integer) _
+    ' ByRef: the buffer comes back filled, as the API's string buffer did.
+    Function GetWindowsDirectory(ByRef lpBuffer As String, ByVal nSize As Integer) _
             As Integer
+        Return WinApi.Kernel32.GetWindowsDirectory(lpBuffer, nSize)
+    End Function
 
-    Declare Function SetWindowPos Lib "user32" _
+    Function SetWindowPos _
         (ByVal hwnd As Integer, _
         ByVal hWndInsertAfter As Integer, _
         ByVal X As Integer, ByVal Y As Integer, _
         ByVal cx As Integer, ByVal cy As Integer, _
         ByVal wFlags As Integer) As Integer
+        Return WinApi.User32.SetWindowPos(hwnd, hWndInsertAfter, X, Y, cx, cy, wFlags)
+    End Function
 
     '//プロセスが終了しているかを示すAPI
     Declare Function GetExitCodeProcess Lib "kernel32" (ByVal hProcess As Integer, ByRef lpExitCode As Integer) As Integer
@@ -71,6 +75,16 @@ Module basFanPlanning
     Public L_W As New Link
     Public gMesc As New Mesc
     Public gintSwFlg As Short
+
+    ''' <summary>
+    ''' Column offset of the room list in flexSelect, added to every column number in the grid
+    ''' events. flexSelect has no fixed columns (Cols.Fixed = 0), so the offset stays 0 and the
+    ''' numbers read as SelectTextMatrixIndex (26 HinbanB1, 28 Oem, 41 RoomIDSub, 43 Bikou).
+    ''' </summary>
+    Public Structure StartCelNum
+        Public intStartCelNum_RoomList As Short     '部屋リストの開始列
+    End Structure
+    Public gintStartCelNum As StartCelNum
 
     ' Phaseコード
     Public Enum PhaseCode
@@ -267,7 +281,9 @@ Module basFanPlanning
     '-----------------------
     '   VAutomation 用 API、定数宣言
     '-----------------------
-    Public Declare Function FindExecutable Lib "shell32.dll" Alias "FindExecutableA" (ByVal lpFile As String, ByVal lpDirectory As String, ByVal lpResult As System.Text.StringBuilder) As Integer
+    Public Function FindExecutable(ByVal lpFile As String, ByVal lpDirectory As String, ByVal lpResult As System.Text.StringBuilder) As Integer
+        Return WinApi.Shell32.FindExecutable(lpFile, lpDirectory, lpResult)
+    End Function
 
     Public Const PROCESS_QUERY_INFORMATION As Integer = 1024
     ''' <summary>

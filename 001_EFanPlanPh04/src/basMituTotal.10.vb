@@ -175,6 +175,16 @@ Partial Module basMituTotal
         KeitouNo = 11
         Kiki_GP = 12
         Hinban_S = 13
+        '以下は GetPACKeitou の列名（同じ列は上と同じ値）
+        Num = No
+        Floor = FloorName
+        KikiName = Hinmei
+        KikiFlg = KikiFlg_N
+        GroopNo = Kiki_GP
+        Hinban2 = Hinban_S
+        Syoukei = 14
+        Remarks = 15
+        Kousu = 16
     End Enum
 
 End Module

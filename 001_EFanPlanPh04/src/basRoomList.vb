@@ -563,4 +563,54 @@ Module basRoomList
 
         fRound_Cap = fRound(MyVal, PosSw, intMath, 0)
     End Function
+    ''' <summary>
+    ''' One rounding rule for fRound_Cap: Method 1 to 4 as fRound_Cap maps them (1 none), PositionS
+    ''' the number of decimals plus 1.
+    ''' </summary>
+    Public Structure MathMethod
+        Dim Method As Short         '丸め方法
+        Dim PositionS As Short      '丸め位置（小数点以下の桁数＋１）
+    End Structure
+    ''' <summary>
+    ''' Indexed by the rule ID that fRound_Cap is given: 0 room volume, 1 airflow.
+    ''' </summary>
+    Public tblMathMethod(1) As MathMethod
+
+    ''' <summary>
+    ''' Clears the rounding rules and reads them from tblMathMethod (ID, Method, PositionS) of
+    ''' MethodDB.mdb: the user's copy in the User folder, or the master in the Msta folder when the
+    ''' user has none. A rule without a row stays cleared (Method 0, whole numbers).
+    ''' </summary>
+    Public Sub SetMathMethod()
+        Dim strFile As String
+        Dim cn As System.Data.OleDb.OleDbConnection
+        Dim cmd As System.Data.OleDb.OleDbCommand
+        Dim rd As System.Data.OleDb.OleDbDataReader
+        Dim intID As Short
+
+        ReDim tblMathMethod(1)
+
+        strFile = gIni.strUserFolder & "\MethodDB.mdb"
+        If My.Computer.FileSystem.FileExists(strFile) = False Then
+            strFile = gIni.strMstaFolder & "\MethodDB.mdb"
+            If My.Computer.FileSystem.FileExists(strFile) = False Then Exit Sub
+        End If
+
+        cn = New System.Data.OleDb.OleDbConnection
+        cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strFile
+        cn.Open()
+        cmd = New System.Data.OleDb.OleDbCommand
+        cmd.Connection = cn
+        cmd.CommandText = "select * from tblMathMethod order by ID"
+        rd = cmd.ExecuteReader()
+        Do While rd.Read()
+            intID = CIntSafty(rd("ID").ToString)
+            If intID >= 0 And intID <= UBound(tblMathMethod) Then
+                tblMathMethod(intID).Method = CIntSafty(rd("Method").ToString)
+                tblMathMethod(intID).PositionS = CIntSafty(rd("PositionS").ToString)
+            End If
+        Loop
+        rd.Close()
+        cn.Close()
+    End Sub
 End Module

@@ -11,7 +11,7 @@ Partial Public Class frmMain
 		
 		Dim ret As Boolean
 		' Relative paths resolve against the program's own folder from here on.
-		ChDrive(My.Application.Info.DirectoryPath)
+		If Mid(My.Application.Info.DirectoryPath, 2, 1) = ":" Then ChDrive(My.Application.Info.DirectoryPath)
 		ChDir(My.Application.Info.DirectoryPath)
 		
 		ret = CheckExecute()

@@ -8,7 +8,7 @@ Partial Public Class frmPlanSet
     '*  内容　：　選択された項目で違うコマンドボタンをクリックする(振分機能のみ)
     '*  備考：　「一個上に戻る」以外全て
     '*******************************************************************************
-    Private Sub tabSyurui_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub tabSyurui_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tabSyurui.SelectedIndexChanged
         Dim intKeitou As Short
         Dim i, j As Short
 

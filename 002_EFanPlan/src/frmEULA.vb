@@ -18,9 +18,11 @@ Public Class frmEULA
     Private Const EM_GETFIRSTVISIBLELINE = &HCE    ' 206
     Public mintMode As Short
 
-    Private Declare Function SendMessage Lib "user32.dll" Alias "SendMessageA" _
+    Private Shared Function SendMessage _
     (ByVal hwnd As Integer, ByVal msg As Integer, ByVal wParam As Integer, _
     ByVal lParam As Integer) As Integer
+        Return WinApi.User32.SendMessage(hwnd, msg, wParam, lParam)
+    End Function
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.OK

@@ -97,14 +97,14 @@ Partial Public Class frmMain
                                                 Dim st2 As String = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
                                                 Dim st3 As String = ""
                                                 If st2 <> "" Then st3 = st2 & "\EfanPlan"
-                                                If My.Computer.FileSystem.FileExists(st3 & "\MESC.ctl") = False Then
+                                                If My.Computer.FileSystem.FileExists(st3 & "\Mesc.ctl") = False Then
                                                     intCnt = 1
                                                     ' Skips opening the auto-part master; the project is
                                                     ' refused straight away.
                                                     GoTo Auto_Return
                                                 End If
                                             Else
-                                                If My.Computer.FileSystem.FileExists("MESC.ctl") = False Then
+                                                If My.Computer.FileSystem.FileExists("Mesc.ctl") = False Then
                                                     intCnt = 1
                                                     GoTo Auto_Return
                                                 End If

@@ -35,13 +35,13 @@ Partial Public Class frmMain
             If FilePath <> "" Then
                 strFolder = FilePath & "\EfanPlan"
             End If
-            If My.Computer.FileSystem.FileExists(strFolder & "\MESC.ctl") Then
-                My.Computer.FileSystem.DeleteFile(strFolder & "\MESC.ctl")
+            If My.Computer.FileSystem.FileExists(strFolder & "\Mesc.ctl") Then
+                My.Computer.FileSystem.DeleteFile(strFolder & "\Mesc.ctl")
             End If
         Else
             '通常時
-            If My.Computer.FileSystem.FileExists("MESC.ctl") Then
-                My.Computer.FileSystem.DeleteFile("MESC.ctl")
+            If My.Computer.FileSystem.FileExists("Mesc.ctl") Then
+                My.Computer.FileSystem.DeleteFile("Mesc.ctl")
             End If
 
         End If

@@ -1,0 +1,638 @@
+Option Strict Off
+Option Explicit On
+
+Imports System.Reflection
+Imports System.Runtime.CompilerServices
+Imports System.Threading
+Imports Mono.Data.Sqlite
+
+' Job P6 of EFanPlanPh04 (ducts: frmHinPQDuct single duct, frmHinPipeDuct pipe duct, frmHinPQDuctMulti
+' several rooms, the PQ graph, discard; Q-hi parts frmQhiDuct; duct kind frmDuctSyu; duct extension
+' frmDuctExtension), run as the user does: the main screen on the sample house, 品番変更 on a room row,
+' then the duct buttons of frmHinban, the modal dialogs answered from a timer. Then the rules of the
+' pressure formula of basPqPrint. Modules and controls are Friend, so they are reached by reflection.
+' Bodies and curves: the setdata and "duct master rows" of data/Mdata/MstHinE.sql.
+<Collection("Ph04 program state")>
+Public Class DuctTests
+
+    Private Const mcFlags As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
+    Private Shared ReadOnly mAsm As Assembly = GetType(EFanPlanPh04.frmHinPQDuctMulti).Assembly
+
+    '-------------------------------------------------------------------------------
+    '  P6: single duct (ZD-10A): calculation with the PQ graph, apply, tblDuctPipe; then discard
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P6_SingleDuct_CalculateApplyAndDiscard()
+        Dim strDb As String = NewProject("P6SINGLE")
+        Dim driver As New DialogDriver()
+        Dim sngQ As Single
+        Dim sngP As Single
+        Dim blnGraph As Boolean
+        Dim strTotal As String = ""
+
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          Dim intRow As Integer = SelectRow(main, "ZD-10A")
+
+                          driver.Add("frmHinban", Sub(f)
+                                                      driver.Add("frmHinPQDuct", Sub(d)
+                                                                                     SelectDuct(d, "cboSyu", "F0")
+                                                                                     Ctl(d, "txtInput_2").Text = "5"
+                                                                                     Ctl(d, "txtInput_3").Text = "2"
+                                                                                     PressNotch(d, 0)
+                                                                                     sngQ = CSng(Ctl(d, "lblQ1").Text)
+                                                                                     sngP = CSng(Ctl(d, "lblP1").Text)
+                                                                                     blnGraph = DirectCast(Ctl(d, "picPQ"), PictureBox).Image IsNot Nothing
+                                                                                     strTotal = CStr(Grid(d, "flexDuctCalc")(15, 2))
+                                                                                     ClickButton(d, "cmdApply")
+                                                                                 End Sub)
+                                                      ClickButton(f, "cmdDuctCalc")
+                                                      Assert.True(Ctl(f, "lblDuct").Visible)
+                                                      ClickButton(f, "cmdApply")
+                                                  End Sub)
+                          InvokeHandler(main, "cmdHinban_Click", Ctl(main, "cmdHinban_0"))
+                          Assert.Equal(New String() {"frmHinban", "frmHinPQDuct"}, driver.Seen.ToArray())
+                          Assert.Equal("1", CStr(Grid(main, "flexSelect")(intRow, 42)))
+
+                          ' The operating point lies on the fan curve (free airflow 230 m3/h) below its
+                          ' maximum, where the duct pressure equals the fan pressure.
+                          Assert.InRange(sngQ, 1.0F, 229.0F)
+                          Assert.InRange(sngP, 1.0F, 189.0F)
+                          Assert.True(blnGraph)
+                          Assert.Equal(Format(sngP, "0.00"), strTotal)
+                          Assert.Equal("ZD-10A|F0|5|2|0|" & Format(sngQ, "0.00"),
+                                       ReadRows(strDb, "select Hinban, DuctCode, Dlen, Dpos, LH, printf('%.2f', Q0) from tblDuctPipe"))
+
+                          ' ダクト計算破棄, then 適用: the duct row is removed.
+                          driver.Seen.Clear()
+                          driver.Add("frmHinban", Sub(f)
+                                                      Assert.True(Ctl(f, "cmdDuctDel").Visible)
+                                                      ClickButton(f, "cmdDuctDel")
+                                                      ClickButton(f, "cmdApply")
+                                                  End Sub)
+                          InvokeHandler(main, "cmdHinban_Click", Ctl(main, "cmdHinban_0"))
+                          Assert.Equal(New String() {"frmHinban"}, driver.Seen.ToArray())
+                      End Sub)
+
+        Assert.Equal("0", ReadRows(strDb, "select count(*) from tblDuctPipe"))
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    '  P6: pipe duct of equipment kind 4 (ZF-10A, eco mode): no PQ part, tblDuctPipe
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P6_PipeDuct_KindFour()
+        Dim strDb As String = NewProject("P6PIPE")
+        Dim driver As New DialogDriver()
+
+        SetMember(GetGlobal("basFanPlanning", "gIni"), "intEcoMode", 1)
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          SetModel(main, SelectRow(main, "ZD-10A"), "ZF-10A", 110105, 4)
+
+                          driver.Add("frmHinban", Sub(f)
+                                                      driver.Add("frmHinPipeDuct", Sub(d)
+                                                                                       Assert.Equal("ZF-10A", Ctl(d, "lblHinban").Text)
+                                                                                       SelectDuct(d, "cboSyu", "S0")
+                                                                                       Ctl(d, "txtDlen").Text = "3.5"
+                                                                                       Ctl(d, "txtDpos").Text = "1"
+                                                                                       ClickButton(d, "cmdApply")
+                                                                                   End Sub)
+                                                      ClickButton(f, "cmdDuctCalc")
+                                                      Assert.True(Ctl(f, "lblDuct").Visible)
+                                                      ClickButton(f, "cmdApply")
+                                                  End Sub)
+                          InvokeHandler(main, "cmdHinban_Click", Ctl(main, "cmdHinban_0"))
+                          Assert.Equal(New String() {"frmHinban", "frmHinPipeDuct"}, driver.Seen.ToArray())
+                      End Sub)
+
+        ' λ and ζ of S0 at 100 mm come from tbl_duct.
+        Assert.Equal("ZF-10A|4|S0|3.5|1|0.02|0.35",
+                     ReadRows(strDb, "select Hinban, KikiFlg, DuctCode, Dlen, Dpos, Mas, P1 from tblDuctPipe"))
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    '  P6: several rooms (ZB-15M, two grilles): calculation, apply, tblDuctPipeMulti
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P6_SeveralRooms_TwoGrilles()
+        Dim strDb As String = NewProject("P6MULTI")
+        Dim driver As New DialogDriver()
+        Dim sngQ As Single
+        Dim blnGraph As Boolean
+        Dim strGrilles As String = ""
+
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          SetModel(main, SelectRow(main, "ZD-10A"), "ZB-15M", 110202, 6)
+
+                          driver.Add("frmHinban", Sub(f)
+                                                      driver.Add("frmHinPQDuctMulti", Sub(d)
+                                                                                          strGrilles = Ctl(d, "cboGril_0").Text & "/" & Ctl(d, "cboGril_1").Text
+                                                                                          Ctl(d, "txtRoom_0").Text = "主寝室"
+                                                                                          Ctl(d, "txtRoom_1").Text = "子供室１"
+                                                                                          SelectDuct(d, "cboSyu_0", "F0")
+                                                                                          SelectDuct(d, "cboSyu_1", "F0")
+                                                                                          SelectDuct(d, "cboSyu_2", "D0")
+                                                                                          Ctl(d, "txtInput_2").Text = "2"
+                                                                                          Ctl(d, "txtInput_6").Text = "3"
+                                                                                          Ctl(d, "txtInput_10").Text = "4"
+                                                                                          Ctl(d, "txtInput_11").Text = "1"
+                                                                                          PressNotch(d, 0)
+                                                                                          sngQ = CSng(Ctl(d, "lblQ1").Text)
+                                                                                          blnGraph = DirectCast(Ctl(d, "picPQ"), PictureBox).Image IsNot Nothing
+                                                                                          ClickButton(d, "cmdApply")
+                                                                                      End Sub)
+                                                      ClickButton(f, "cmdDuctCalc")
+                                                      ClickButton(f, "cmdApply")
+                                                  End Sub)
+                          InvokeHandler(main, "cmdHinban_Click", Ctl(main, "cmdHinban_0"))
+                          Assert.Equal(New String() {"frmHinban", "frmHinPQDuctMulti"}, driver.Seen.ToArray())
+                      End Sub)
+
+        Assert.Equal("FY-GLP04/FY-GLP04", strGrilles)
+        Assert.InRange(sngQ, 1.0F, 299.0F)
+        Assert.True(blnGraph)
+        Assert.Equal("ZB-15M|FY-GLP04|FY-GLP04|F0|F0|D0|2|3|4|1|2|主寝室|子供室１|0",
+                     ReadRows(strDb, "select Hinban, HinbanA1, HinbanA2, DuctCode_0, DuctCode_1, DuctCode_2, Dlen_0, Dlen_1, Dlen_2, Dpos_2, GrilleCnt, RoomName_0, RoomName_1, LH from tblDuctPipeMulti"))
+        ' EffectQ: the airflow at the operating point times the units of the row.
+        Assert.True(CSng(ReadRows(strDb, "select EffectQ from tblDuctPipeMulti")) >= sngQ)
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    '  Q-hi parts (ZQ-10T): frmQhiDuct edits the parts code, which 適用 puts in the row
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub QhiParts_CodeToTheRow()
+        Dim strDb As String = NewProject("QHIPARTS")
+        Dim driver As New DialogDriver()
+        Dim intRow As Integer
+        Dim strName As String = ""
+
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          intRow = SelectRow(main, "ZD-10A")
+                          SetModel(main, intRow, "ZQ-10T", 30001, 23)
+
+                          driver.Add("frmHinban", Sub(f)
+                                                      driver.Add("frmQhiDuct", Sub(d)
+                                                                                   ' The standard code: one FY-PW041.
+                                                                                   Assert.Equal(1D, DirectCast(Ctl(d, "nudBuzai_3"), NumericUpDown).Value)
+                                                                                   strName = Ctl(d, "lblBuzai_1").Text
+                                                                                   DirectCast(Ctl(d, "nudBuzai_1"), NumericUpDown).Value = 1
+                                                                                   DirectCast(Ctl(d, "nudBuzai_3"), NumericUpDown).Value = 12
+                                                                                   ClickButton(d, "OK_Button")
+                                                                               End Sub)
+                                                      ClickButton(f, "cmdQhiBu")
+                                                      Assert.Equal("11012000", CStr(Ctl(f, "cmdQhiBu").Tag))
+                                                      ClickButton(f, "cmdApply")
+                                                  End Sub)
+                          InvokeHandler(main, "cmdHinban_Click", Ctl(main, "cmdHinban_0"))
+                          Assert.Equal(New String() {"frmHinban", "frmQhiDuct"}, driver.Seen.ToArray())
+                          Assert.Equal("11012000", CStr(Grid(main, "flexSelect")(intRow, 42)))
+                      End Sub)
+
+        Assert.StartsWith("FY-ETH04　", strName)
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    '  Duct kind of a natural inlet (ZN-10A): frmDuctSyu writes the kind into tblDuctPipe
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub DuctKind_NaturalInlet()
+        Dim strDb As String = NewProject("DUCTSYU")
+        Dim driver As New DialogDriver()
+
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          SetModel(main, SelectRow(main, "ZD-10A"), "ZN-10A", 120201, 120)
+
+                          driver.Add("frmHinban", Sub(f)
+                                                      driver.Add("frmDuctSyu", Sub(d)
+                                                                                   SelectDuct(d, "cboSyu", "F0")
+                                                                                   ClickButton(d, "OK_Button")
+                                                                               End Sub)
+                                                      Assert.True(Ctl(f, "cmdDuctSyu").Visible)
+                                                      ClickButton(f, "cmdDuctSyu")
+                                                      ClickButton(f, "cmdApply")
+                                                  End Sub)
+                          InvokeHandler(main, "cmdHinban_Click", Ctl(main, "cmdHinban_0"))
+                          Assert.Equal(New String() {"frmHinban", "frmDuctSyu"}, driver.Seen.ToArray())
+                      End Sub)
+
+        Assert.Equal("9|F0", ReadRows(strDb, "select KikiFlg, DuctCode from tblDuctPipe where Hinban like 'ZN-10A%' and Syu <> ''"))
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    '  Duct extension of a two-stage duct unit (ZK-15A, shape S3): frmDuctExtension
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub DuctExtension_TwoStageUnit()
+        Dim strDb As String = NewProject("DUCTEXT")
+        Dim driver As New DialogDriver()
+
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          SetModel(main, SelectRow(main, "ZD-10A"), "ZK-15A", 100201, 13)
+
+                          driver.Add("frmHinban", Sub(f)
+                                                      driver.Add("frmDuctExtension", Sub(d)
+                                                                                         DirectCast(Ctl(d, "optExtension_1"), RadioButton).PerformClick()
+                                                                                         SelectDuct(d, "cboSyu", "D0")
+                                                                                         Ctl(d, "txtDuctLen").Text = "2.5"
+                                                                                         ClickButton(d, "OK_Button")
+                                                                                     End Sub)
+                                                      Assert.True(Ctl(f, "cmdDuctExten").Visible)
+                                                      ClickButton(f, "cmdDuctExten")
+                                                      ClickButton(f, "cmdApply")
+                                                  End Sub)
+                          InvokeHandler(main, "cmdHinban_Click", Ctl(main, "cmdHinban_0"))
+                          Assert.Equal(New String() {"frmHinban", "frmDuctExtension"}, driver.Seen.ToArray())
+                      End Sub)
+
+        Assert.Equal("ZK-15A|9|D0|2.5", ReadRows(strDb, "select Hinban, KikiFlg, DuctCode, Dlen from tblDuctPipe"))
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    '  The pressure formula: Pr = [λ·L/D + ζB·n]·Pv·(Q/Qs)² + ζ·Pv·(Q/Qs)², Pv = ½ρ(Qs/3600/(πD²/4))²
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub PressureFormula_Rules()
+        Dim results As New Dictionary(Of String, Single)
+        Dim driver As New DialogDriver()
+
+        RunUi(driver, Sub()
+                           driver.Start()
+                           OpenMasters()
+                           Dim d As Object = DefaultForm("frmHinPQDuct")
+                           d.InitilizeControls()
+                           SetGlobal("basPqPrint", "mintPQDuctMode", 1S)
+                           SetGlobal("basPqPrint", "msngDuctD", 0.1F)
+                           d.txtInput(0).Text = "0.02"
+                           d.txtInput(1).Text = "0.3"
+                           d.txtInput(2).Text = "5"
+                           d.txtInput(3).Text = "2"
+                           SetMember(d, "mintZetaHand", 0S)
+                           Ctl(d, "lblP").Text = "1.3"
+                           For Each sngQs As Single In New Single() {100, 250}
+                               SetGlobal("basPqPrint", "msngQs", sngQs)
+                               For Each sngQ As Single In New Single() {0, 100, 200}
+                                   results(sngQs & "/" & sngQ) = CalcPr("CalcDuctPipe", sngQ)
+                               Next
+                           Next
+                           ' Direct input without a duct: only the outdoor terminal remains.
+                           d.txtInput(2).Text = "0"
+                           d.txtInput(3).Text = "0"
+                           results("terminal") = CalcPr("CalcDuctPipe", 100)
+                       End Sub)
+        Assert.Empty(driver.Seen)
+
+        ' v = 100/3600/(π·0.05²) = 3.537 m/s, Pv = 0.6·v² = 7.506 Pa; (1.0 + 0.6)·7.506 + 1.3·7.506 = 21.77 Pa.
+        Assert.Equal(21.77, results("250/100"), 1)
+        Assert.Equal(0.0, results("250/0"), 3)
+        ' The square law, and the reference airflow Qs cancels out.
+        Assert.Equal(4 * results("250/100"), results("250/200"), 2)
+        Assert.Equal(results("250/100"), results("100/100"), 2)
+        Assert.Equal(1.3 * 7.506, results("terminal"), 1)
+    End Sub
+
+    <Fact>
+    Public Sub PressureFormula_SeveralRoomsTakeTheWorseBranch()
+        Dim results As New Dictionary(Of String, Single)
+        Dim driver As New DialogDriver()
+
+        RunUi(driver, Sub()
+                           driver.Start()
+                           OpenMasters()
+                           Dim d As Object = DefaultForm("frmHinPQDuctMulti")
+                           Dim i As Integer
+                           d.InitilizeControls()
+                           SetGlobal("basPqPrint", "mintPQDuctMode", 3S)
+                           SetGlobal("basPqPrint", "msngDuctD", 0.15F)
+                           SetGlobal("basPqPrint", "msngQs", 300.0F)
+                           SetGlobal("basPqPrint", "mintRASizeP", 100S)
+                           For i = 0 To 11
+                               d.txtInput(i).Text = "0"
+                           Next
+                           d.mintZetaHandB1 = 0S
+                           Ctl(d, "lblP").Text = "0"
+                           Ctl(d, "txtZetaA1").Text = "1.2"
+                           Ctl(d, "txtZetaA2").Text = "1.2"
+                           SetGlobal("basPqPrint", "mintGrilleCnt", 1S)
+                           results("one") = CalcPr("CalcDuctPipeMulti", 100)
+                           SetGlobal("basPqPrint", "mintGrilleCnt", 2S)
+                           results("two") = CalcPr("CalcDuctPipeMulti", 200)
+                           ' A longer duct to the second room makes that branch the one the fan sees.
+                           d.txtInput(4).Text = "0.04"
+                           d.txtInput(6).Text = "3"
+                           results("longer") = CalcPr("CalcDuctPipeMulti", 200)
+                       End Sub)
+        Assert.Empty(driver.Seen)
+
+        ' Two grilles share 200 m3/h: each branch carries 100 m3/h, as one grille at 100 m3/h.
+        Assert.Equal(results("one"), results("two"), 2)
+        Assert.True(results("longer") > results("two"))
+        ' 1.2·0.6·(100/3600/(π·0.05²))² = 9.007 Pa
+        Assert.Equal(9.01, results("one"), 1)
+    End Sub
+
+    '===============================================================================
+    '  The program
+    '===============================================================================
+
+    ' Pr of basPqPrint.<strSub>(-1, 0, Q, Pr): the calculation only.
+    Private Shared Function CalcPr(ByVal strSub As String, ByVal sngQ As Single) As Single
+        Dim args() As Object = {-1S, 0S, sngQ, 0.0F}
+        mAsm.GetType("EFanPlanPh04.basPqPrint", True).InvokeMember(strSub, BindingFlags.InvokeMethod Or mcFlags, Nothing, Nothing, args)
+        Return CSng(args(3))
+    End Function
+
+    ' A work copy of the project template with the sample house on plan 23 (第三種, its duct fans),
+    ' and the program's folders and [Link] values pointing at it. Returns the path of the work copy.
+    Private Function NewProject(ByVal strKanriNo As String, <CallerFilePath> Optional ByVal strSource As String = "") As String
+        Dim strHome As String = Path.Combine(Path.GetTempPath(), "duct-" & Guid.NewGuid().ToString("N"))
+        Dim strWork As String = Path.Combine(strHome, "EFanPlan", "Work")
+        Dim strDb As String = Path.Combine(strWork, strKanriNo, "EFanPlan.mdb")
+        Dim strSample As String = Path.Combine(Path.GetDirectoryName(strSource), "..", "..", "stubs", "EFanPlanPh00", "sample.sql")
+        Dim ini As Object = GetGlobal("basFanPlanning", "gIni")
+        Dim link As Object = GetGlobal("basFanPlanning", "L_W")
+
+        Directory.CreateDirectory(Path.GetDirectoryName(strDb))
+        File.Copy(Path.Combine(MdataFolder(), "EFanPlanOriginal.mdb"), strDb)
+        Execute(strDb, File.ReadAllText(strSample))
+        Execute(strDb, "UPDATE tblBukken SET KanriNo='" & strKanriNo & "'")
+        Execute(strDb, "UPDATE tblPlan SET PlanNo=23, PlanName='ｾﾝｻｰ24システム', PlanNameEdit='ｾﾝｻｰ24システム'")
+
+        Environment.SetEnvironmentVariable("HOME", strHome)
+        SetMember(ini, "strMstaFolder", MdataFolder())
+        SetMember(ini, "strWorkFolder", strWork)
+        SetMember(ini, "strDataFolder", Path.Combine(strHome, "EFanPlan", "Data"))
+        SetMember(ini, "strUserFolder", Path.Combine(strHome, "EFanPlan", "User"))
+        SetMember(ini, "strPictFolder", Path.Combine(strHome, "PicData"))
+        SetMember(ini, "intEcoMode", 0)
+        SetMember(ini, "intCustomer", 0)
+        SetMember(link, "KanriNo", strKanriNo)
+        SetMember(link, "PhaseNo", 7)
+        SetMember(link, "Hz", 50)
+        SetMember(link, "Hz_chg", 0)
+        SetMember(link, "Vent", 0.5)
+        SetMember(link, "Location", 5)
+        SetMember(link, "ZumenCnt", 2)
+        SetMember(link, "ZumenID", 1)
+        SetMember(link, "Floor_1", "1F")
+        SetMember(link, "Floor_2", "2F")
+        Return strDb
+    End Function
+
+    ' The masters only, as the program opens them (for the formula tests).
+    Private Shared Sub OpenMasters()
+        Dim ini As Object = GetGlobal("basFanPlanning", "gIni")
+        Dim link As Object = GetGlobal("basFanPlanning", "L_W")
+
+        SetMember(ini, "strMstaFolder", MdataFolder())
+        SetMember(ini, "intEcoMode", 0)
+        SetMember(link, "PlanGroupNo", 1)
+        SetMember(link, "Hz", 50)
+        mAsm.GetType("EFanPlanPh04.basCommon", True).InvokeMember("OpenMstDB", BindingFlags.InvokeMethod Or mcFlags, Nothing, Nothing, Nothing)
+        mAsm.GetType("EFanPlanPh04.basFigure", True).InvokeMember("OpenAutoPESDB", BindingFlags.InvokeMethod Or mcFlags, Nothing, Nothing, Nothing)
+    End Sub
+
+    ' Shows the main form and runs its first activation (the start path).
+    Private Function StartMain(ByVal driver As DialogDriver) As Form
+        Dim main As Form = DefaultForm("frmMain")
+
+        driver.Start()
+        main.Show()
+        Application.DoEvents()
+        EnsureActivated(main)
+        Application.DoEvents()
+        Return main
+    End Function
+
+    ' Selects the first row of the constant-ventilation grid with the model, for 品番変更.
+    Private Function SelectRow(ByVal main As Form, ByVal strHinban As String) As Integer
+        Dim flex As Object = Grid(main, "flexSelect")
+        Dim i As Integer
+
+        For i = 3 To flex.Rows.Count - 1
+            If Trim(CStr(flex(i, 23))) = strHinban Then
+                flex.Row = i
+                Return i
+            End If
+        Next
+        Throw New Xunit.Sdk.XunitException(strHinban & " is not in the room grid.")
+    End Function
+
+    ' Puts another model into the row, as a model change in frmHinban leaves it (part number,
+    ' equipment type and flag), so that frmHinban opens on it.
+    Private Sub SetModel(ByVal main As Form, ByVal intRow As Integer, ByVal strHinban As String, ByVal intKikiFlg_N As Integer, ByVal intKikiType As Short)
+        Dim flex As Object = Grid(main, "flexSelect")
+
+        flex(intRow, 23) = strHinban
+        flex(intRow, 52) = strHinban
+        flex(intRow, 22) = Hinmei(strHinban)
+        flex(intRow, 40) = intKikiType
+        flex(intRow, 55) = intKikiFlg_N
+        flex.Row = intRow
+    End Sub
+
+    ' A duct kind by its code: the combo and the hidden code list run in parallel.
+    Private Shared Sub SelectDuct(ByVal f As Object, ByVal strCombo As String, ByVal strCode As String)
+        Dim lst As ListBox = DirectCast(Ctl(f, "lstSyurui"), ListBox)
+        Dim i As Integer = lst.Items.IndexOf(strCode)
+
+        Assert.True(i >= 0, strCode & " is not in the duct kinds.")
+        DirectCast(Ctl(f, strCombo), ComboBox).SelectedIndex = i
+    End Sub
+
+    ' A notch button as the mouse presses it: the button takes the focus, then the click.
+    Private Shared Sub PressNotch(ByVal d As Form, ByVal intNotch As Integer)
+        Dim btn As Button = DirectCast(Ctl(d, "cmdCalc_" & intNotch), Button)
+
+        If Not btn.Focus() Then SetMember(d, "mintNoti_On", 1S)
+        btn.PerformClick()
+    End Sub
+
+    Private Function Hinmei(ByVal strHinban As String) As String
+        Return CStr(mAsm.GetType("EFanPlanPh04.basSetData", True).InvokeMember("SetHinmei", BindingFlags.InvokeMethod Or mcFlags, Nothing, Nothing, New Object() {strHinban}))
+    End Function
+
+    ' Disposes the default instances the test used and closes the project database, without the
+    ' main form's closing path (which would copy the project).
+    Private Shared Sub CloseAll()
+        Dim forms As Object = MyForms()
+
+        For Each fi As FieldInfo In forms.GetType().GetFields(mcFlags)
+            If GetType(Form).IsAssignableFrom(fi.FieldType) AndAlso fi.GetValue(forms) IsNot Nothing Then
+                DirectCast(fi.GetValue(forms), Form).Dispose()
+                fi.SetValue(forms, Nothing)
+            End If
+        Next
+        DirectCast(GetGlobal("basFanPlanning", "gcnDatabase"), IDbConnection).Close()
+    End Sub
+
+    '===============================================================================
+    '  Dialogs
+    '===============================================================================
+
+    ' Answers the modal dialogs as they open: each tick takes the topmost modal form once, runs its
+    ' first activation when no window manager gave it one, notes its name and runs the action
+    ' queued for it (unexpected dialogs and message boxes are cancelled; a failed action is kept).
+    Private Class DialogDriver
+        Public ReadOnly Seen As New List(Of String)
+        Public Failure As Exception
+        Private ReadOnly mActions As New Dictionary(Of String, Queue(Of Action(Of Form)))
+        Private ReadOnly mDone As New List(Of Form)
+        Private WithEvents mTimer As System.Windows.Forms.Timer
+
+        Public Sub Add(ByVal strName As String, ByVal act As Action(Of Form))
+            If Not mActions.ContainsKey(strName) Then mActions(strName) = New Queue(Of Action(Of Form))
+            mActions(strName).Enqueue(act)
+        End Sub
+
+        Public Sub Start()
+            mTimer = New System.Windows.Forms.Timer With {.Interval = 200}
+            mTimer.Start()
+        End Sub
+
+        Public Sub [Stop]()
+            If mTimer IsNot Nothing Then mTimer.Stop()
+        End Sub
+
+        Private Sub mTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles mTimer.Tick
+            Dim top As Form = Nothing
+            Dim strName As String
+
+            mDone.RemoveAll(Function(f) f.IsDisposed OrElse Not f.Visible)
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                If f.Visible AndAlso f.Modal Then top = f
+            Next
+            If top Is Nothing OrElse mDone.Contains(top) Then Exit Sub
+            mDone.Add(top)
+
+            If top.GetType().Assembly Is mAsm Then
+                strName = top.GetType().Name
+                EnsureActivated(top)
+                Seen.Add(strName)
+            Else
+                strName = "MessageBox"
+                Seen.Add(strName & ":" & top.Text)
+            End If
+            Dim act As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Cancel
+            If mActions.ContainsKey(strName) AndAlso mActions(strName).Count > 0 Then act = mActions(strName).Dequeue()
+            ' Run from the message loop, so that a dialog the action opens is answered by later ticks.
+            top.BeginInvoke(Sub()
+                                Try
+                                    act(top)
+                                Catch ex As Exception
+                                    If Failure Is Nothing Then Failure = ex
+                                    top.DialogResult = DialogResult.Cancel
+                                End Try
+                            End Sub)
+        End Sub
+    End Class
+
+    Private Shared Sub EnsureActivated(ByVal f As Form)
+        If CStr(f.Tag) = "Initialize" Then
+            GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
+        End If
+    End Sub
+
+    Private Shared Sub ClickButton(ByVal f As Object, ByVal strName As String)
+        DirectCast(Ctl(f, strName), Button).PerformClick()
+    End Sub
+
+    ' A control of a form by its name (WithEvents fields are properties).
+    Private Shared Function Ctl(ByVal f As Object, ByVal strName As String) As Control
+        Dim pi As PropertyInfo = f.GetType().GetProperty(strName, mcFlags)
+        If pi IsNot Nothing Then Return DirectCast(pi.GetValue(f), Control)
+        Return DirectCast(f, Control).Controls.Find(strName, True)(0)
+    End Function
+
+    Private Shared Function Grid(ByVal f As Object, ByVal strName As String) As Object
+        Return Ctl(f, strName)
+    End Function
+
+    Private Shared Sub InvokeHandler(ByVal f As Form, ByVal strName As String, ByVal sender As Object)
+        f.GetType().GetMethod(strName, mcFlags).Invoke(f, New Object() {sender, EventArgs.Empty})
+    End Sub
+
+    ' Runs the body on its own STA thread with a message loop of its own, as the program's UI thread.
+    Private Shared Sub RunUi(ByVal driver As DialogDriver, ByVal body As Action)
+        Dim err As Exception = Nothing
+        Dim th As New Thread(Sub()
+                                 Try
+                                     body()
+                                 Catch ex As Exception
+                                     err = ex
+                                 Finally
+                                     If driver IsNot Nothing Then driver.Stop()
+                                     CloseAll()
+                                 End Try
+                                 If err Is Nothing AndAlso driver IsNot Nothing Then err = driver.Failure
+                             End Sub)
+        th.IsBackground = True
+        th.SetApartmentState(ApartmentState.STA)
+        th.Start()
+        If Not th.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("The program's dialogs did not finish.")
+        If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(If(TypeOf err Is TargetInvocationException, err.InnerException, err)).Throw()
+    End Sub
+
+    '===============================================================================
+    '  Reflection and databases
+    '===============================================================================
+
+    Private Shared Function MyForms() As Object
+        Return mAsm.GetType("EFanPlanPh04.My.MyProject", True).GetProperty("Forms", mcFlags).GetValue(Nothing)
+    End Function
+
+    ' The program's default instance (My.Forms.<name>), as its modules use it.
+    Private Shared Function DefaultForm(ByVal strName As String) As Form
+        Dim forms As Object = MyForms()
+        Return DirectCast(forms.GetType().GetProperty(strName, mcFlags).GetValue(forms), Form)
+    End Function
+
+    Private Shared Function GetGlobal(ByVal strModule As String, ByVal strName As String) As Object
+        Return mAsm.GetType("EFanPlanPh04." & strModule, True).GetField(strName, mcFlags).GetValue(Nothing)
+    End Function
+
+    Private Shared Sub SetGlobal(ByVal strModule As String, ByVal strName As String, ByVal objValue As Object)
+        mAsm.GetType("EFanPlanPh04." & strModule, True).GetField(strName, mcFlags).SetValue(Nothing, objValue)
+    End Sub
+
+    Private Shared Sub SetMember(ByVal obj As Object, ByVal strName As String, ByVal objValue As Object)
+        Dim fi As FieldInfo = obj.GetType().GetField(strName, mcFlags)
+        fi.SetValue(obj, Convert.ChangeType(objValue, fi.FieldType))
+    End Sub
+
+    ' Mdata folder built beside the program (CodeBase: the runner may run a shadow copy).
+    Private Shared Function MdataFolder() As String
+        Return Path.Combine(Path.GetDirectoryName(New Uri(mAsm.CodeBase).LocalPath), "Mdata")
+    End Function
+
+    Private Shared Sub Execute(ByVal strDb As String, ByVal strSql As String)
+        Using cn As New SqliteConnection("Data Source=" & strDb)
+            cn.Open()
+            Using cmd As New SqliteCommand(strSql, cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    ' The rows of a query, columns joined by "|", rows by ";".
+    Private Shared Function ReadRows(ByVal strDb As String, ByVal strSql As String) As String
+        Dim lst As New List(Of String)
+
+        Using cn As New SqliteConnection("Data Source=" & strDb)
+            cn.Open()
+            Using cmd As New SqliteCommand(strSql, cn)
+                Using rd As SqliteDataReader = cmd.ExecuteReader()
+                    Do While rd.Read()
+                        lst.Add(String.Join("|", Enumerable.Range(0, rd.FieldCount).Select(Function(i) rd(i).ToString())))
+                    Loop
+                End Using
+            End Using
+        End Using
+        Return String.Join(";", lst)
+    End Function
+End Class

@@ -1,0 +1,773 @@
+Option Strict Off
+Option Explicit On
+
+Imports System.Reflection
+Imports System.Runtime.CompilerServices
+Imports System.Runtime.InteropServices
+Imports System.Threading
+Imports Mono.Data.Sqlite
+
+' Jobs P1 (start), P3 (selection conditions), P4 (re-selection), P7 (equipment rows), P9 (switches),
+' P10 (views) and P11 (room values) of EFanPlanPh04, run through the program's own main form and
+' dialogs, and its early exits (no KanriNo, no work copy, a second instance) run as a process of its
+' own. Each test makes its own work folder with a copy of the project template (Mdata beside this
+' assembly) holding the sample house of the phase stand-in (stubs/EFanPlanPh00/sample.sql: plan 21 of
+' group 1, rooms on 1F and 2F), shows frmMain and answers the modal dialogs from a timer. Modules and
+' controls are Friend, so they are reached by reflection. Expected models come from the rules in
+' data/Mdata (MstHinAutoPES / MstHinE), read back from the masters where a test compares with them.
+<Collection("Ph04 program state")>
+Public Class StartTests
+
+    Private Const mcFlags As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
+    Private Shared ReadOnly mAsm As Assembly = GetType(EFanPlanPh04.frmMain).Assembly
+
+    '-------------------------------------------------------------------------------
+    '  P1: start on a handed-over project
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P1_Start_RoomsModelsAndJudgement()
+        Dim strDb As String = NewProject("P1START")
+        Dim driver As New DialogDriver()
+        Dim strTitle As String = ""
+        Dim lstFloor As String = ""
+        Dim blnPrint As Boolean = True
+        Dim blnImport As Boolean = False
+        Dim intRooms As Integer = 0
+        Dim strNeed As String = ""
+        Dim strJudge As String = ""
+        Dim lstModel As List(Of String) = Nothing
+        Dim lngPrice As Long = 0
+
+        ' 帳票印刷 is locked (8) in the project's phase flags.
+        Execute(strDb, "UPDATE tblPhase SET mcintPhasePrint=8")
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          strTitle = main.Text
+                          lstFloor = String.Join("|", DirectCast(Ctl(main, "lstFloor"), ListBox).Items.Cast(Of Object))
+                          blnPrint = ToolButton(main, "tlsMenuBtn8").Enabled
+                          blnImport = ToolButton(main, "tlsMenuBtn3").Enabled
+                          intRooms = Grid(main, "flexRoom").Rows.Count - 1
+                          strNeed = Ctl(main, "lblKanki_0").Text
+                          strJudge = Ctl(main, "lblKanki_1").Text
+                          lstModel = Column(Grid(main, "flexSelect"), 3, 23)
+                          lngPrice = CLng(Grid(main, "flexSelect")(3, 37))
+                      End Sub)
+
+        Assert.Empty(driver.Seen)
+        Assert.Equal("V-upⅢ いい換気プラン - 機器選定 - (P1START) - サンプル邸 新築工事", strTitle)
+        Assert.Equal(ReadRows(Path.Combine(MdataFolder(), "MstHinE.mdb"), "select Name from CodeIndexD where Code1='Floor' order by RecNo").Replace(";", "|"), lstFloor)
+        Assert.False(blnPrint)
+        Assert.True(blnImport)
+        Assert.Equal(8S, PhaseFlag(14))
+        Assert.Equal(2S, Link("ZumenCnt"))
+        ' All 15 rooms are in the area totals; the required airflow of the shared area (共用1) is the
+        ' sum of volume x 0.5 of its rooms, saved per area beside the work folder.
+        Assert.Equal(15, intRooms)
+        Assert.Equal(SharedNeedQ(strDb), CDec(strNeed))
+        Assert.True(File.Exists(Path.Combine(CStr(GetMember(GetGlobal("basFanPlanning", "gIni"), "strWorkFolder")), "flexArea_1.xls")))
+        ' Models selected for every room with a rule (plan 21): the toilet's constant fan, the
+        ' living room's supply opening, and a price for each.
+        Assert.Contains(RuleModel(21, "トイレ 常時"), lstModel)
+        Assert.True(lngPrice > 0)
+        Assert.Equal("適合", strJudge)
+    End Sub
+
+    <Fact>
+    Public Sub ZZ_Explore()
+        Dim strDb As String = NewProject("EXPL")
+        Dim driver As New DialogDriver()
+        Dim sb As New System.Text.StringBuilder
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          driver.Add("diaKiki", Sub(f)
+                                                    DirectCast(Ctl(f, "optAuto_1"), RadioButton).Checked = True
+                                                    sb.AppendLine("link=" & CStr(GetMember(f, "mintLinkSw")) & " tag=" & CStr(f.Tag))
+                                                    Choose(f, "cboZai_EA_0", 1, "cboFD_OA_0_SelectionChangeCommitted")
+                                                    For Each c As Control In AllControls(f)
+                                                        If c.Name.StartsWith("lblMsg") OrElse c.Name.StartsWith("cboZai") OrElse c.Name.StartsWith("cboQhiZai") Then sb.AppendLine(c.Name & "=" & c.Text)
+                                                        If c.Name.StartsWith("pan_") Then sb.AppendLine(c.Name & " tag=" & CStr(c.Tag))
+                                                    Next
+                                                    ClickButton(f, "Cancel_Button")
+                                                End Sub)
+                          InvokeHandler(main, "cmdKikiInit_Click", Ctl(main, "cmdKikiInit"))
+                      End Sub)
+        File.WriteAllText("/tmp/start/explore.txt", String.Join(vbLf, driver.Seen) & vbLf & sb.ToString())
+    End Sub
+
+    Private Shared Sub Dump(ByVal sb As System.Text.StringBuilder, ByVal main As Form, ByVal strTag As String)
+        Dim g As Object = Grid(main, "flexSelect")
+        sb.AppendLine("== " & strTag & " row=" & CStr(g.Row))
+        For i As Integer = 3 To g.Rows.Count - 1
+            sb.AppendLine("S" & i & ": " & CStr(g(i, 2)) & " | " & CStr(g(i, 23)) & " x" & CStr(g(i, 24)) & " | " & CStr(g(i, 26)) & " | " & CStr(g(i, 30)) & " x" & CStr(g(i, 31)) & " | 41=" & CStr(g(i, 41)) & " 14=" & CStr(g(i, 14)) & " 17=" & CStr(g(i, 17)) & " h=" & CStr(g.Rows(i).HeightDisplay))
+        Next
+        Dim o As Object = Grid(main, "flexOther")
+        For i As Integer = 1 To o.Rows.Count - 1
+            sb.AppendLine("O" & i & ": " & CStr(o(i, 1)) & " | " & CStr(o(i, 6)) & " | " & CStr(o(i, 9)) & " | " & CStr(o(i, 13)) & " x" & CStr(o(i, 14)) & " | 24=" & CStr(o(i, 24)))
+        Next
+        sb.AppendLine("need=" & Ctl(main, "lblKanki_0").Text & " design=" & Ctl(main, "lblKanki_2").Text & " judge=" & Ctl(main, "lblKanki_1").Text)
+    End Sub
+
+    Private Shared Function AllControls(ByVal c As Control) As List(Of Control)
+        Dim lst As New List(Of Control)
+        For Each ch As Control In c.Controls
+            lst.Add(ch)
+            lst.AddRange(AllControls(ch))
+        Next
+        Return lst
+    End Function
+
+    '-------------------------------------------------------------------------------
+    '  P3: selection conditions (diaKiki) for 常時/局所 with the re-selection they call for, and
+    '      the hood replacement (屋外ﾌｰﾄﾞのみ変更 with diaHoodChg)
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P3_SelectionConditions_ReselectAndReplaceHoods()
+        Dim strDb As String = NewProject("P3KIKI")
+        Dim driver As New DialogDriver()
+        Dim strHoodLabel As String = ""
+        Dim intZai0, intZai1, intSwType As Short
+        Dim strKept As String = Nothing
+        Dim strModel As String = ""
+        Dim strSwitch As String = ""
+        Dim strHoodBefore As String = ""
+        Dim strHoodAfter As String = ""
+
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          Dim g As Object = Grid(main, "flexSelect")
+                          Dim intLD As Integer = RowOf(g, "ＬＤ")
+                          Dim intToilet As Integer = RowOf(g, "トイレ")
+
+                          ' The living room's equipment cleared, so that the re-selection shows.
+                          g.Row = intLD
+                          InvokeHandler(main, "cmdKikiCls_Click", Ctl(main, "cmdKikiCls"))
+
+                          ' Settings not linked; exhaust hoods in stainless for 常時 and for 局所, switches
+                          ' with cover; OK stores them and tells to re-select (再自動選定).
+                          driver.Add("diaKiki", Sub(f)
+                                                    DirectCast(Ctl(f, "optAuto_1"), RadioButton).Checked = True
+                                                    Choose(f, "cboZai_EA_0", 1, "cboFD_OA_0_SelectionChangeCommitted")
+                                                    Choose(f, "cboZai_EA_1", 1, "cboFD_OA_0_SelectionChangeCommitted")
+                                                    Choose(f, "cboSWC", 1, "cboSW_SelectionChangeCommitted")
+                                                    strHoodLabel = Ctl(f, "lblMsgHood_EA_0").Text
+                                                    ClickButton(f, "OK_Button")
+                                                End Sub)
+                          driver.Add("MessageBox", Sub(f) f.DialogResult = DialogResult.OK)
+                          InvokeHandler(main, "cmdKikiInit_Click", Ctl(main, "cmdKikiInit"))
+                          intZai0 = KikiBase(0, "Zai_EA")
+                          intZai1 = KikiBase(1, "Zai_EA")
+                          intSwType = KikiBase(0, "SwType")
+                          strKept = Trim(CStr(g(intLD, 23)))
+                          driver.Add("DiaHinAuto", Sub(f) ClickButton(f, "OK_Button"))
+                          InvokeHandler(main, "cmdAuto_Click", Ctl(main, "cmdAuto"))
+                          strModel = Trim(CStr(g(intLD, 23)))
+                          strSwitch = Trim(CStr(g(intToilet, 30)))
+
+                          ' 屋外ﾌｰﾄﾞのみ変更, all hoods: the supply hoods follow the hood table.
+                          strHoodBefore = Trim(CStr(g(intLD, 26)))
+                          driver.Add("diaKiki", Sub(f) ClickButton(f, "cmdHoodRev"))
+                          driver.Add("diaHoodChg", Sub(f)
+                                                       DirectCast(Ctl(f, "optHoodChg_0"), RadioButton).Checked = True
+                                                       ClickButton(f, "OK_Button")
+                                                   End Sub)
+                          InvokeHandler(main, "cmdKikiInit_Click", Ctl(main, "cmdKikiInit"))
+                          strHoodAfter = Trim(CStr(g(intLD, 26)))
+                      End Sub)
+
+        Assert.Equal(New String() {"diaKiki", "MessageBox:機器基本設定変更", "DiaHinAuto", "diaKiki", "diaHoodChg"}, driver.Seen.ToArray())
+        Assert.Equal(1S, intZai0)
+        Assert.Equal(1S, intZai1)
+        Assert.Equal(1S, intSwType)
+        Assert.Contains(MasterValue("MstHinAutoPES.mdb", "select FY_Hinban from tblHinHood where GroupNo=1 and duct=100 and Zaisitu=1 and Keijyou=0 and Youto=0 and Fuzoku_Garari=0 and Fuzoku_Musiami=0"), strHoodLabel)
+        Assert.Equal("", strKept)
+        Assert.StartsWith(RuleModel(21, "居室 常時"), strModel)
+        Assert.Equal(MasterValue("MstHinE.mdb", "select SWCHinban from MstHinS0New where MainPN='" & RuleModel(21, "トイレ 常時") & "'"), strSwitch)
+        Assert.NotEqual(strHoodBefore, strHoodAfter)
+        Assert.NotEqual("", MasterValue("MstHinAutoPES.mdb", "select FY_Hinban from tblHinHood where GroupNo=1 and FY_Hinban='" & strHoodAfter & "'"))
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    '  P4: 再自動選定 (DiaHinAuto), with and without clearing the local ventilation
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P4_Reselect_WithAndWithoutLocal()
+        Dim strDb As String = NewProject("P4AUTO")
+        Dim driver As New DialogDriver()
+        Dim strSel1 As String = ""
+        Dim strOther1 As String = ""
+        Dim strSel2 As String = ""
+        Dim strOther2 As String = ""
+
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          Dim g As Object = Grid(main, "flexSelect")
+                          Dim o As Object = Grid(main, "flexOther")
+                          Dim intLD As Integer = RowOf(g, "ＬＤ")
+                          Dim intRange As Integer = RowOf(o, "キッチン", 1)
+
+                          ' Models changed by hand in both grids.
+                          g(intLD, 23) = "" : g(intLD, 22) = ""
+                          o(intRange, 6) = "" : o(intRange, 5) = ""
+
+                          driver.Add("DiaHinAuto", Sub(f)
+                                                       DirectCast(Ctl(f, "chkKyoku"), CheckBox).Checked = False
+                                                       ClickButton(f, "OK_Button")
+                                                   End Sub)
+                          InvokeHandler(main, "cmdAuto_Click", Ctl(main, "cmdAuto"))
+                          strSel1 = Trim(CStr(g(intLD, 23)))
+                          strOther1 = Trim(CStr(o(intRange, 6)))
+
+                          driver.Add("DiaHinAuto", Sub(f)
+                                                       DirectCast(Ctl(f, "chkKyoku"), CheckBox).Checked = True
+                                                       ClickButton(f, "OK_Button")
+                                                   End Sub)
+                          InvokeHandler(main, "cmdAuto_Click", Ctl(main, "cmdAuto"))
+                          strSel2 = Trim(CStr(g(intLD, 23)))
+                          strOther2 = Trim(CStr(o(intRange, 6)))
+                      End Sub)
+
+        Assert.Equal(New String() {"DiaHinAuto", "DiaHinAuto"}, driver.Seen.ToArray())
+        Assert.StartsWith(RuleModel(21, "居室 常時"), strSel1)
+        Assert.Equal("", strOther1)
+        Assert.StartsWith(RuleModel(21, "居室 常時"), strSel2)
+        Assert.Equal(RuleModel(21, "台所 局所"), strOther2)
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    '  P7: clear equipment, add equipment to the room (tblDuctPipe renumbered), delete it again
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P7_ClearAddDeleteEquipmentRows()
+        Dim strDb As String = NewProject("P7ROWS")
+        Dim driver As New DialogDriver()
+        Dim decDesignBefore, decDesignAfter As Decimal
+        Dim lstSub As New List(Of String)
+        Dim intRowsAdded, intRowsDeleted As Integer
+
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          Dim g As Object = Grid(main, "flexSelect")
+                          Dim intToilet As Integer = RowOf(g, "トイレ")
+                          Dim intLD As Integer
+                          Dim intRows As Integer
+
+                          ' 機器クリア on the toilet: its fan no longer counts in the design airflow.
+                          decDesignBefore = CDec(Ctl(main, "lblKanki_2").Text)
+                          g.Row = intToilet
+                          InvokeHandler(main, "cmdKikiCls_Click", Ctl(main, "cmdKikiCls"))
+                          Assert.Equal("", Trim(CStr(g(intToilet, 23))))
+                          decDesignAfter = CDec(Ctl(main, "lblKanki_2").Text)
+
+                          ' 機器追加 twice on the living room: the first added row becomes number 2
+                          ' when the second is inserted above it, and its duct records follow.
+                          intLD = RowOf(g, "ＬＤ")
+                          intRows = g.Rows.Count
+                          g.Row = intLD
+                          InvokeHandler(main, "cmdAddKiki_Click", Ctl(main, "cmdAddKiki"))
+                          g(intLD + 1, 42) = 1
+                          Execute(strDb, "INSERT INTO tblDuctPipe (RoomID, RoomIDSub, KikiType) VALUES (1, 1, 0)")
+                          Execute(strDb, "INSERT INTO tblDuctPipeMulti (RoomID, RoomIDSub) VALUES (1, 1)")
+                          g.Row = intLD
+                          InvokeHandler(main, "cmdAddKiki_Click", Ctl(main, "cmdAddKiki"))
+                          intRowsAdded = g.Rows.Count - intRows
+                          lstSub.Add(CStr(g(intLD, 41)) & "," & CStr(g(intLD + 1, 41)) & "," & CStr(g(intLD + 2, 41)))
+
+                          ' 追加した機器削除: refused on the room's own row, done on an added row.
+                          g.Row = intLD
+                          InvokeHandler(main, "cmdDelKiki_Click", Ctl(main, "cmdDelKiki"))
+                          g.Row = intLD + 1
+                          InvokeHandler(main, "cmdDelKiki_Click", Ctl(main, "cmdDelKiki"))
+                          intRowsDeleted = intRows + intRowsAdded - g.Rows.Count
+                      End Sub)
+
+        Assert.Equal(decDesignBefore - CDec(MasterValue("MstHinE.mdb", "select 40")), decDesignAfter)
+        Assert.Equal(2, intRowsAdded)
+        Assert.Equal("0,1,2", lstSub(0))
+        Assert.Equal("2", ReadRows(strDb, "select RoomIDSub from tblDuctPipe where RoomID=1"))
+        Assert.Equal("2", ReadRows(strDb, "select RoomIDSub from tblDuctPipeMulti where RoomID=1"))
+        Assert.Equal(New String() {"MessageBox:追加機器削除"}, driver.Seen.ToArray())
+        Assert.Equal(1, intRowsDeleted)
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    '  P9: the switch combos and 反映
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P9_SwitchCombosAndApply()
+        Dim strDb As String = NewProject("P9SW")
+        Dim driver As New DialogDriver()
+        Dim strNone As String = ""
+        Dim strCover As String = ""
+
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          Dim g As Object = Grid(main, "flexSelect")
+                          Dim intToilet As Integer = RowOf(g, "トイレ")
+
+                          ' 両方なし: the reminder, then 反映 (Yes) leaves the switches without a count.
+                          driver.Add("MessageBox", Sub(f) f.DialogResult = DialogResult.OK)
+                          driver.Add("MessageBox", Sub(f) f.DialogResult = DialogResult.Yes)
+                          Choose(main, "cboSW", 1, "cboSW_SelectionChangeCommitted")
+                          InvokeHandler(main, "cmdSWFlg_Click", Ctl(main, "cmdSWFlg"))
+                          strNone = Trim(CStr(g(intToilet, 30))) & "|" & CStr(g(intToilet, 31)) & "|" & CStr(g(intToilet, 57))
+
+                          ' 両方あり with switch covers: the cover model of each fan, one per fan.
+                          driver.Add("MessageBox", Sub(f) f.DialogResult = DialogResult.OK)
+                          driver.Add("MessageBox", Sub(f) f.DialogResult = DialogResult.OK)
+                          driver.Add("MessageBox", Sub(f) f.DialogResult = DialogResult.Yes)
+                          Choose(main, "cboSW", 0, "cboSW_SelectionChangeCommitted")
+                          Choose(main, "cboSWC", 1, "cboSW_SelectionChangeCommitted")
+                          InvokeHandler(main, "cmdSWFlg_Click", Ctl(main, "cmdSWFlg"))
+                          strCover = Trim(CStr(g(intToilet, 30))) & "|" & CStr(g(intToilet, 31)) & "|" & CStr(g(intToilet, 57))
+                      End Sub)
+
+        Assert.Equal(New String() {"MessageBox:スイッチ一括設定", "MessageBox:スイッチ一括設定", "MessageBox:スイッチ一括設定", "MessageBox:スイッチ一括設定", "MessageBox:スイッチ一括設定"}, driver.Seen.ToArray())
+        Assert.Equal(MasterValue("MstHinE.mdb", "select SWHinban from MstHinS0New where MainPN='" & RuleModel(21, "トイレ 常時") & "'") & "|0|1", strNone)
+        Assert.Equal(MasterValue("MstHinE.mdb", "select SWCHinban from MstHinS0New where MainPN='" & RuleModel(21, "トイレ 常時") & "'") & "|1|0", strCover)
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    '  P10: area filter, 常時/局所 view, judgement list/detail, damper side
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P10_Views()
+        Dim strDb As String = NewProject("P10VIEW")
+        Dim driver As New DialogDriver()
+        Dim lstShown As New List(Of String)
+        Dim strView As String = ""
+        Dim strPanels As String = ""
+        Dim decExhaust, decSupply As Decimal
+
+        ' The rooms of 2F make a second shared area (共用2).
+        Execute(strDb, "UPDATE tblRoom SET ApplyKbn=52, AreaNo=2 WHERE FloorID=2 AND ApplyKbn=51")
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          Dim g As Object = Grid(main, "flexSelect")
+                          Dim intToilet As Integer = RowOf(g, "トイレ")
+
+                          ' Filter: 個別, then 共用2, then all.
+                          DirectCast(Ctl(main, "optApplyKbn_7"), RadioButton).Checked = True
+                          lstShown.Add(String.Join(",", ShownRooms(g)))
+                          DirectCast(Ctl(main, "optApplyKbn_2"), RadioButton).Checked = True
+                          lstShown.Add(String.Join(",", ShownRooms(g)))
+                          DirectCast(Ctl(main, "optApplyKbn_0"), RadioButton).Checked = True
+                          lstShown.Add(CStr(ShownRooms(g).Count))
+
+                          ' 局所換気 shows the local grid, 常時換気 the constant one.
+                          DirectCast(Ctl(main, "optZyouji_1"), RadioButton).Checked = True
+                          strView = Ctl(main, "flexSelect").Visible & "," & Ctl(main, "flexOther").Visible & "," & CStr(GetGlobal("basFanPlanning", "gintHinbanSw"))
+                          DirectCast(Ctl(main, "optZyouji_0"), RadioButton).Checked = True
+                          strView &= "/" & Ctl(main, "flexSelect").Visible & "," & Ctl(main, "flexOther").Visible & "," & CStr(GetGlobal("basFanPlanning", "gintHinbanSw"))
+
+                          ' Judgement: two areas start with the list, 詳細表示 switches to the detail.
+                          strPanels = Ctl(main, "panHantei_0").Visible & "," & Ctl(main, "panHantei_1").Visible
+                          DirectCast(Ctl(main, "optHanteiMode_1"), RadioButton).Checked = True
+                          strPanels &= "/" & Ctl(main, "panHantei_0").Visible & "," & Ctl(main, "panHantei_1").Visible
+
+                          ' Damper side: a fan without supply airflow counts on the exhaust side only.
+                          g(intToilet, 18) = 0
+                          DirectCast(Ctl(main, "optRASA_1"), RadioButton).Checked = True
+                          InvokeHandler(main, "optRASA_0_CheckedChanged", Ctl(main, "optRASA_0"))
+                          decExhaust = CDec(g(intToilet, 17))
+                          DirectCast(Ctl(main, "optRASA_0"), RadioButton).Checked = True
+                          decSupply = CDec(g(intToilet, 17))
+                      End Sub)
+
+        Assert.Equal("書斎", lstShown(0))
+        Assert.Equal("主寝室,子供室１,子供室２,トイレ,ホール", lstShown(1))
+        Assert.Equal("12", lstShown(2))
+        Assert.Equal("False,True,1/True,False,0", strView)
+        Assert.Equal("True,False/False,True", strPanels)
+        Assert.Equal(40D, decExhaust)
+        Assert.Equal(0D, decSupply)
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    '  P11: editing area, height, ventilation rate and remarks, with the recalculation
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P11_EditRoomValues_Recalculates()
+        Dim strDb As String = NewProject("P11EDIT")
+        Dim driver As New DialogDriver()
+        Dim lstCancel As New List(Of Boolean)
+        Dim lstRow As New List(Of String)
+        Dim strRemark As String = ""
+        Dim decShared As Decimal
+
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          Dim g As Object = Grid(main, "flexSelect")
+                          Dim intStudy As Integer = RowOf(g, "書斎")
+
+                          ' Only area, height, rate and remarks are editable.
+                          For Each intCol As Integer In New Integer() {7, 8, 11, 43, 2, 14, 23}
+                              lstCancel.Add(BeforeEdit(main, intStudy, intCol))
+                          Next
+
+                          ' The study (個別) is judged on its own: its fan gives 35 m3/h.
+                          lstRow.Add(NeedAndJudge(g, intStudy))
+                          Edit(main, intStudy, 7, 30)
+                          lstRow.Add(NeedAndJudge(g, intStudy))
+                          Edit(main, intStudy, 8, 2)
+                          lstRow.Add(NeedAndJudge(g, intStudy))
+                          Edit(main, intStudy, 11, 0.7)
+                          lstRow.Add(NeedAndJudge(g, intStudy))
+                          Edit(main, intStudy, 43, "南面に給気口")
+                          strRemark = CStr(g(intStudy, 43))
+
+                          ' A room of the shared area: its required airflow follows the new rate.
+                          Edit(main, RowOf(g, "ＬＤ"), 11, 0.7)
+                          decShared = CDec(g(RowOf(g, "ＬＤ"), 14))
+                      End Sub)
+
+        Assert.Equal(New Boolean() {False, False, False, False, True, True, True}, lstCancel.ToArray())
+        Assert.EndsWith("|適合", lstRow(0))
+        Assert.Equal(New String() {
+                         lstRow(0),
+                         RoundCap(1, RoundCap(0, 30D * 2.4D) * 0.5D) & "|不適合",
+                         RoundCap(1, RoundCap(0, 30D * 2D) * 0.5D) & "|適合",
+                         RoundCap(1, RoundCap(0, 30D * 2D) * 0.7D) & "|不適合"}, lstRow.ToArray())
+        Assert.Equal("南面に給気口", strRemark)
+        Assert.Equal(RoundCap(1, RoundCap(0, 19.87D * 2.4D) * 0.7D), decShared)
+    End Sub
+
+    ' Required airflow (column 14) and individual judgement (column 19) of a row.
+    Private Shared Function NeedAndJudge(ByVal g As Object, ByVal intRow As Integer) As String
+        Return CDec(g(intRow, 14)).ToString() & "|" & Trim(CStr(g(intRow, 19)))
+    End Function
+
+    '-------------------------------------------------------------------------------
+    '  Grid editing as the grid does it: BeforeEdit (may cancel), the new value, AfterEdit
+    '-------------------------------------------------------------------------------
+    Private Shared Function BeforeEdit(ByVal main As Form, ByVal intRow As Integer, ByVal intCol As Integer) As Boolean
+        Dim e As New C1.Win.C1FlexGrid.RowColEventArgs(intRow, intCol)
+        main.GetType().GetMethod("flexSelect_BeforeEdit", mcFlags).Invoke(main, New Object() {Grid(main, "flexSelect"), e})
+        Return e.Cancel
+    End Function
+
+    Private Shared Sub Edit(ByVal main As Form, ByVal intRow As Integer, ByVal intCol As Integer, ByVal objValue As Object)
+        Dim g As Object = Grid(main, "flexSelect")
+        Assert.False(BeforeEdit(main, intRow, intCol))
+        g(intRow, intCol) = objValue
+        main.GetType().GetMethod("sender_AfterEdit1", mcFlags).Invoke(main, New Object() {g, New C1.Win.C1FlexGrid.RowColEventArgs(intRow, intCol)})
+    End Sub
+
+    ' Rooms (column 2) of the rows shown (height above 0), from row 3.
+    Private Shared Function ShownRooms(ByVal g As Object) As List(Of String)
+        Dim lst As New List(Of String)
+        For i As Integer = 3 To g.Rows.Count - 1
+            If g.Rows(i).HeightDisplay > 0 Then lst.Add(Trim(CStr(g(i, 2))))
+        Next
+        Return lst
+    End Function
+
+    ' First data row whose room name (column 2 of flexSelect, 1 of flexOther) is the given one.
+    Private Shared Function RowOf(ByVal g As Object, ByVal strRoom As String, Optional ByVal intCol As Integer = 2) As Integer
+        For i As Integer = g.Rows.Fixed To g.Rows.Count - 1
+            If Trim(CStr(g(i, intCol))) = strRoom Then Return i
+        Next
+        Throw New InvalidOperationException("No row for " & strRoom)
+    End Function
+
+    ' Picks an entry of a combo and raises its commit handler, as a user's choice does.
+    Private Shared Sub Choose(ByVal f As Form, ByVal strCombo As String, ByVal intIndex As Integer, ByVal strHandler As String)
+        Dim cbo As ComboBox = DirectCast(Ctl(f, strCombo), ComboBox)
+        cbo.SelectedIndex = intIndex
+        InvokeHandler(f, strHandler, cbo)
+    End Sub
+
+    Private Function KikiBase(ByVal intIndex As Integer, ByVal strName As String) As Short
+        Dim arr As Array = DirectCast(GetGlobal("basKikiBaseSet", "KikiBaseFlgNew"), Array)
+        Return CShort(GetMember(arr.GetValue(intIndex), strName))
+    End Function
+
+    ' The first value of a query on a master database beside this assembly ("" when none).
+    Private Shared Function MasterValue(ByVal strMdb As String, ByVal strSql As String) As String
+        Return ReadRows(Path.Combine(MdataFolder(), strMdb), strSql).Split(";"c)(0)
+    End Function
+
+    '===============================================================================
+    '  The program
+    '===============================================================================
+
+    ' A work copy of the project template with the sample house, and the program's folders and
+    ' [Link] values pointing at it, as the phase stand-in leaves them. Returns the work copy's path.
+    Private Function NewProject(ByVal strKanriNo As String, <CallerFilePath> Optional ByVal strSource As String = "") As String
+        Dim strHome As String = Path.Combine(Path.GetTempPath(), "start-" & Guid.NewGuid().ToString("N"))
+        Dim strWork As String = Path.Combine(strHome, "EFanPlan", "Work")
+        Dim strDb As String = Path.Combine(strWork, strKanriNo, "EFanPlan.mdb")
+        Dim ini As Object = GetGlobal("basFanPlanning", "gIni")
+        Dim link As Object = GetGlobal("basFanPlanning", "L_W")
+
+        Directory.CreateDirectory(Path.GetDirectoryName(strDb))
+        File.Copy(Path.Combine(MdataFolder(), "EFanPlanOriginal.mdb"), strDb)
+        Execute(strDb, File.ReadAllText(SampleSql(strSource)))
+        Execute(strDb, "UPDATE tblBukken SET KanriNo='" & strKanriNo & "'")
+
+        Environment.SetEnvironmentVariable("HOME", strHome)
+        SetMember(ini, "strMstaFolder", MdataFolder())
+        SetMember(ini, "strWorkFolder", strWork)
+        SetMember(ini, "strDataFolder", Path.Combine(strHome, "EFanPlan", "Data"))
+        SetMember(ini, "strUserFolder", Path.Combine(strHome, "EFanPlan", "User"))
+        SetMember(ini, "strPictFolder", Path.Combine(strHome, "PicData"))
+        SetMember(ini, "intEcoMode", 0)
+        SetMember(ini, "intCustomer", 0)
+        SetMember(link, "KanriNo", strKanriNo)
+        SetMember(link, "Kenmei", "サンプル邸 新築工事")
+        SetMember(link, "PhaseNo", 7)
+        SetMember(link, "Hz", 50)
+        SetMember(link, "Hz_chg", 0)
+        SetMember(link, "Vent", 0.5)
+        SetMember(link, "Location", 5)
+        SetMember(link, "ZumenCnt", 0)
+        SetMember(link, "ZumenID", 1)
+        SetMember(link, "Floor_1", "1F")
+        SetMember(link, "Floor_2", "2F")
+        Return strDb
+    End Function
+
+    Private Shared Function SampleSql(ByVal strSource As String) As String
+        Return Path.Combine(Path.GetDirectoryName(strSource), "..", "..", "stubs", "EFanPlanPh00", "sample.sql")
+    End Function
+
+    ' Shows the main form (its Load runs the program's own start checks and set-up) and runs its
+    ' first activation (the start path) with the driver answering the dialogs. Under a window
+    ' manager the activation also comes by itself; the form's Tag makes it run once.
+    Private Function StartMain(ByVal driver As DialogDriver) As Form
+        Dim main As Form = DefaultForm("frmMain")
+
+        driver.Start()
+        main.Show()
+        Application.DoEvents()
+        EnsureActivated(main)
+        Application.DoEvents()
+        Return main
+    End Function
+
+    ' Disposes the default instances the test used (the next use makes new ones) and closes the
+    ' databases, without the main form's closing path (which would copy the project).
+    Private Sub CloseAll()
+        Dim forms As Object = MyForms()
+
+        For Each fi As FieldInfo In forms.GetType().GetFields(mcFlags)
+            If GetType(Form).IsAssignableFrom(fi.FieldType) AndAlso fi.GetValue(forms) IsNot Nothing Then
+                DirectCast(fi.GetValue(forms), Form).Dispose()
+                fi.SetValue(forms, Nothing)
+            End If
+        Next
+        DirectCast(GetGlobal("basFanPlanning", "gcnDatabase"), IDbConnection).Close()
+    End Sub
+
+    ' Required airflow of the shared area (共用1 rooms), rounded as the program rounds it
+    ' (fRound_Cap with the rules of MethodDB: rule 0 the volume, rule 1 the airflow).
+    Private Shared Function SharedNeedQ(ByVal strDb As String) As Decimal
+        Dim decSum As Decimal = 0
+        Dim decVolume As Decimal
+
+        For Each strRow As String In ReadRows(strDb, "select RoomArea, RoomHeight, Ventilation from tblRoom where ApplyKbn=51 order by SeqNumber").Split(";"c)
+            Dim v() As String = strRow.Split("|"c)
+            decVolume = RoundCap(0, CDec(v(0)) * CDec(v(1)))
+            decSum += RoundCap(1, decVolume * CDec(v(2)))
+        Next
+        Return RoundCap(1, decSum)
+    End Function
+
+    Private Shared Function RoundCap(ByVal intID As Short, ByVal decValue As Decimal) As Decimal
+        Return CDec(mAsm.GetType("EFanPlanPh04.basRoomList", True).InvokeMember("fRound_Cap", BindingFlags.InvokeMethod Or mcFlags, Nothing, Nothing, New Object() {intID, decValue}))
+    End Function
+
+    ' The model the plan's rule (tblHinAuto, by its memo) picks.
+    Private Shared Function RuleModel(ByVal intPlanNo As Short, ByVal strMemo As String) As String
+        Return ReadRows(Path.Combine(MdataFolder(), "MstHinAutoPES.mdb"), "select QStr from tblHinAuto where GroupNo=1 and ButtonNo=" & intPlanNo & " and Memo='" & strMemo & "'")
+    End Function
+
+    Private Function PhaseFlag(ByVal intPhase As Integer) As Short
+        Return CShort(DirectCast(GetGlobal("basMenu", "gtblPhaseFlg"), Short())(intPhase))
+    End Function
+
+    Private Function Link(ByVal strName As String) As Object
+        Return GetMember(GetGlobal("basFanPlanning", "L_W"), strName)
+    End Function
+
+    ' Cells of one column (trimmed text) from a first row on.
+    Private Shared Function Column(ByVal grid As Object, ByVal intFirst As Integer, ByVal intCol As Integer) As List(Of String)
+        Dim lst As New List(Of String)
+        Dim i As Integer
+
+        For i = intFirst To grid.Rows.Count - 1
+            lst.Add(Trim(CStr(grid(i, intCol))))
+        Next
+        Return lst
+    End Function
+
+    '===============================================================================
+    '  Dialogs
+    '===============================================================================
+
+    ' Answers the modal dialogs as they open: each tick takes the topmost modal form once, runs its
+    ' first activation when no window manager gave it one, notes its name (a message box by its
+    ' caption) and runs the next action queued for it. Unexpected dialogs are cancelled.
+    Private Class DialogDriver
+        Public ReadOnly Seen As New List(Of String)
+        Public Failure As Exception
+        Private ReadOnly mActions As New Dictionary(Of String, Queue(Of Action(Of Form)))
+        Private ReadOnly mDone As New List(Of Form)
+        Private WithEvents mTimer As System.Windows.Forms.Timer
+
+        Public Sub Add(ByVal strName As String, ByVal act As Action(Of Form))
+            If Not mActions.ContainsKey(strName) Then mActions(strName) = New Queue(Of Action(Of Form))
+            mActions(strName).Enqueue(act)
+        End Sub
+
+        Public Sub Start()
+            mTimer = New System.Windows.Forms.Timer With {.Interval = 200}
+            mTimer.Start()
+        End Sub
+
+        Public Sub [Stop]()
+            If mTimer IsNot Nothing Then mTimer.Dispose()
+        End Sub
+
+        Private Sub mTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles mTimer.Tick
+            Dim top As Form = Nothing
+            Dim strName As String
+
+            mDone.RemoveAll(Function(f) f.IsDisposed OrElse Not f.Visible)
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                If f.Visible AndAlso f.Modal Then top = f
+            Next
+            If top Is Nothing OrElse mDone.Contains(top) Then Exit Sub
+            mDone.Add(top)
+
+            If top.GetType().Assembly Is mAsm Then
+                strName = top.GetType().Name
+                EnsureActivated(top)
+                Seen.Add(strName)
+            Else
+                strName = "MessageBox"
+                Seen.Add(strName & ":" & top.Text)
+            End If
+            Dim act As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Cancel
+            If mActions.ContainsKey(strName) AndAlso mActions(strName).Count > 0 Then act = mActions(strName).Dequeue()
+            ' Run from the message loop, so that a dialog the action opens is answered by later ticks.
+            top.BeginInvoke(Sub()
+                                Try
+                                    act(top)
+                                Catch ex As Exception
+                                    If Failure Is Nothing Then Failure = ex
+                                    If Not top.IsDisposed Then top.DialogResult = DialogResult.Cancel
+                                End Try
+                            End Sub)
+        End Sub
+    End Class
+
+    Private Shared Sub EnsureActivated(ByVal f As Form)
+        If CStr(f.Tag) = "Initialize" Then
+            GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
+        End If
+    End Sub
+
+    Private Shared Sub ClickButton(ByVal f As Form, ByVal strName As String)
+        DirectCast(Ctl(f, strName), Button).PerformClick()
+    End Sub
+
+    Private Shared Function Ctl(ByVal f As Control, ByVal strName As String) As Control
+        Return f.Controls.Find(strName, True)(0)
+    End Function
+
+    Private Shared Function ToolButton(ByVal f As Form, ByVal strName As String) As ToolStripItem
+        Return DirectCast(Ctl(f, "tlsMenu"), ToolStrip).Items(strName)
+    End Function
+
+    Private Shared Function Grid(ByVal f As Form, ByVal strName As String) As Object
+        Return Ctl(f, strName)
+    End Function
+
+    Private Shared Sub InvokeHandler(ByVal f As Form, ByVal strName As String, ByVal sender As Object)
+        f.GetType().GetMethod(strName, mcFlags).Invoke(f, New Object() {sender, EventArgs.Empty})
+    End Sub
+
+    ' Runs the body on its own STA thread, as the program's UI thread, then disposes the program's
+    ' forms; a failure inside a dialog's action comes back here too.
+    Private Sub RunUi(ByVal driver As DialogDriver, ByVal body As Action)
+        Dim err As Exception = Nothing
+        Dim th As New Thread(Sub()
+                                 Try
+                                     body()
+                                 Catch ex As Exception
+                                     err = ex
+                                 Finally
+                                     driver.Stop()
+                                     CloseAll()
+                                 End Try
+                                 If err Is Nothing Then err = driver.Failure
+                             End Sub)
+        th.IsBackground = True
+        th.SetApartmentState(ApartmentState.STA)
+        th.Start()
+        If Not th.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("The program's dialogs did not finish.")
+        If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(If(TypeOf err Is TargetInvocationException, err.InnerException, err)).Throw()
+    End Sub
+
+    '===============================================================================
+    '  Reflection and databases
+    '===============================================================================
+
+    Private Shared Function MyForms() As Object
+        Return mAsm.GetType("EFanPlanPh04.My.MyProject", True).GetProperty("Forms", mcFlags).GetValue(Nothing)
+    End Function
+
+    ' The program's default instance (My.Forms.<name>), as its modules use it.
+    Private Shared Function DefaultForm(ByVal strName As String) As Form
+        Dim forms As Object = MyForms()
+        Return DirectCast(forms.GetType().GetProperty(strName, mcFlags).GetValue(forms), Form)
+    End Function
+
+    Private Shared Function GetGlobal(ByVal strModule As String, ByVal strName As String) As Object
+        Return mAsm.GetType("EFanPlanPh04." & strModule, True).GetField(strName, mcFlags).GetValue(Nothing)
+    End Function
+
+    Private Shared Sub SetGlobal(ByVal strModule As String, ByVal strName As String, ByVal objValue As Object)
+        mAsm.GetType("EFanPlanPh04." & strModule, True).GetField(strName, mcFlags).SetValue(Nothing, objValue)
+    End Sub
+
+    Private Shared Function GetMember(ByVal obj As Object, ByVal strName As String) As Object
+        Return obj.GetType().GetField(strName, mcFlags).GetValue(obj)
+    End Function
+
+    Private Shared Sub SetMember(ByVal obj As Object, ByVal strName As String, ByVal objValue As Object)
+        Dim fi As FieldInfo = obj.GetType().GetField(strName, mcFlags)
+        fi.SetValue(obj, Convert.ChangeType(objValue, fi.FieldType))
+    End Sub
+
+    ' Mdata beside this test assembly (its own folder, not the shadow copy it runs from).
+    Private Shared Function MdataFolder() As String
+        Return Path.Combine(Path.GetDirectoryName(New Uri(GetType(StartTests).Assembly.CodeBase).LocalPath), "Mdata")
+    End Function
+
+    Private Shared Sub Execute(ByVal strDb As String, ByVal strSql As String)
+        Using cn As New SqliteConnection("Data Source=" & strDb)
+            cn.Open()
+            Using cmd As New SqliteCommand(strSql, cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    ' The rows of a query, columns joined by "|", rows by ";".
+    Private Shared Function ReadRows(ByVal strDb As String, ByVal strSql As String) As String
+        Dim lst As New List(Of String)
+
+        Using cn As New SqliteConnection("Data Source=" & strDb)
+            cn.Open()
+            Using cmd As New SqliteCommand(strSql, cn)
+                Using rd As SqliteDataReader = cmd.ExecuteReader()
+                    Do While rd.Read()
+                        lst.Add(String.Join("|", Enumerable.Range(0, rd.FieldCount).Select(Function(i) rd(i).ToString())))
+                    Loop
+                End Using
+            End Using
+        End Using
+        Return String.Join(";", lst)
+    End Function
+End Class
