@@ -687,6 +687,15 @@ Module basFanPlanning
     '　引数：なし
     '　戻値：起動中ならFalse/無ければTrue
     '********************************************************************************
+    ' Mono reads a process's name when asked: one that ended after the listing gives ""
+    Private Function ProcName(ByVal proc As Process) As String
+        Try
+            Return proc.ProcessName
+        Catch ex As InvalidOperationException
+            Return ""
+        End Try
+    End Function
+
     Public Function chkVup2Proc() As Boolean
         ' Returns False if any listed program other than this one is running, and True otherwise.
         Dim proc As System.Diagnostics.Process
@@ -703,7 +712,7 @@ Module basFanPlanning
         procList = System.Diagnostics.Process.GetProcesses()
         For Each currentProcess In procList
 
-            Select Case UCase(currentProcess.ProcessName)
+            Select Case UCase(ProcName(currentProcess))
 
                 ' ProcessName has no ".exe" and is upper-cased only for this comparison.
                 Case "EFANPLAN", "EFANPLANPH00", _
