@@ -482,9 +482,9 @@ Partial Public Class frmHinPQDuctMulti
             Exit Sub
         End If
 
-        If mintZetaHandB1 = 1 And ZetaOK(txtZeta) = False Then Exit Sub
-        If mintZetaHandA1 = 1 And ZetaOK(txtZetaA1) = False Then Exit Sub
-        If mintZetaHandA2 = 1 And mintGrilleCnt = 2 And ZetaOK(txtZetaA2) = False Then Exit Sub
+        If mintZetaHandB1 = 1 AndAlso ZetaOK(txtZeta) = False Then Exit Sub
+        If mintZetaHandA1 = 1 AndAlso ZetaOK(txtZetaA1) = False Then Exit Sub
+        If mintZetaHandA2 = 1 AndAlso mintGrilleCnt = 2 AndAlso ZetaOK(txtZetaA2) = False Then Exit Sub
 
         If ApplyData() = False Then
             Exit Sub

@@ -91,6 +91,11 @@ Partial Public Class frmMain
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         ChangePhase(Index, blnUnload)
         Me.Cursor = System.Windows.Forms.Cursors.Default
+        '次の画面のEXEが無く画面に残る時、LinkExeが閉じたDBを開き直す
+        If blnUnload = False And gcnDatabase.State <> ConnectionState.Open Then
+            OpenKenDB(L_W.KanriNo, gIni.strWorkFolder)
+            OpenMstDB()
+        End If
 
         '終了処理実行
         If blnUnload = True Then

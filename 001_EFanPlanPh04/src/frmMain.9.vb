@@ -562,6 +562,7 @@ NextRecord2:
         '   メニューフォームからきた場合の設定
         L_W.PhaseNo = 7
         OpenKenDB(L_W.KanriNo, gIni.strWorkFolder)
+        OpenMstDB()
 
         Dim i As Short
         ' flexSelect rows start at 3 here. A "#" in column 23 clears that cell and column 22.

@@ -79,7 +79,6 @@ Partial Class frmQhiDuct
         Me.nudBuzai_0.Name = "nudBuzai_0"
         Me.nudBuzai_0.Size = New System.Drawing.Size(50, 19)
         Me.nudBuzai_0.TabIndex = 0
-        Me.nudBuzai_0.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lblBuzai_1
         '
@@ -95,7 +94,6 @@ Partial Class frmQhiDuct
         Me.nudBuzai_1.Name = "nudBuzai_1"
         Me.nudBuzai_1.Size = New System.Drawing.Size(50, 19)
         Me.nudBuzai_1.TabIndex = 1
-        Me.nudBuzai_1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lblBuzai_2
         '
@@ -111,7 +109,6 @@ Partial Class frmQhiDuct
         Me.nudBuzai_2.Name = "nudBuzai_2"
         Me.nudBuzai_2.Size = New System.Drawing.Size(50, 19)
         Me.nudBuzai_2.TabIndex = 2
-        Me.nudBuzai_2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lblBuzai_3
         '
@@ -127,7 +124,6 @@ Partial Class frmQhiDuct
         Me.nudBuzai_3.Name = "nudBuzai_3"
         Me.nudBuzai_3.Size = New System.Drawing.Size(50, 19)
         Me.nudBuzai_3.TabIndex = 3
-        Me.nudBuzai_3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lblBuzai_4
         '
@@ -143,7 +139,6 @@ Partial Class frmQhiDuct
         Me.nudBuzai_4.Name = "nudBuzai_4"
         Me.nudBuzai_4.Size = New System.Drawing.Size(50, 19)
         Me.nudBuzai_4.TabIndex = 4
-        Me.nudBuzai_4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lblBuzai_5
         '
@@ -159,7 +154,6 @@ Partial Class frmQhiDuct
         Me.nudBuzai_5.Name = "nudBuzai_5"
         Me.nudBuzai_5.Size = New System.Drawing.Size(50, 19)
         Me.nudBuzai_5.TabIndex = 5
-        Me.nudBuzai_5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lblBuzai_6
         '
@@ -175,7 +169,6 @@ Partial Class frmQhiDuct
         Me.nudBuzai_6.Name = "nudBuzai_6"
         Me.nudBuzai_6.Size = New System.Drawing.Size(50, 19)
         Me.nudBuzai_6.TabIndex = 6
-        Me.nudBuzai_6.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'OK_Button
         '

@@ -265,7 +265,10 @@ Public Class DuctTests
                            driver.Start()
                            OpenMasters()
                            Dim d As Object = DefaultForm("frmHinPQDuct")
+                           ' As the start-up recalculation (frmMain.CalcPQPipe) prepares the dialog.
+                           d.Tag = "Initialize"
                            d.InitilizeControls()
+                           d.Tag = ""
                            SetGlobal("basPqPrint", "mintPQDuctMode", 1S)
                            SetGlobal("basPqPrint", "msngDuctD", 0.1F)
                            d.txtInput(0).Text = "0.02"
@@ -306,6 +309,8 @@ Public Class DuctTests
                            OpenMasters()
                            Dim d As Object = DefaultForm("frmHinPQDuctMulti")
                            Dim i As Integer
+                           ' As the start-up recalculation (frmMain.CalcPQPipeMulti) prepares the dialog.
+                           d.Tag = "Initialize"
                            d.InitilizeControls()
                            SetGlobal("basPqPrint", "mintPQDuctMode", 3S)
                            SetGlobal("basPqPrint", "msngDuctD", 0.15F)

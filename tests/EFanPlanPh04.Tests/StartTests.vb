@@ -72,50 +72,6 @@ Public Class StartTests
         Assert.Equal("適合", strJudge)
     End Sub
 
-    <Fact>
-    Public Sub ZZ_Explore()
-        Dim strDb As String = NewProject("EXPL")
-        Dim driver As New DialogDriver()
-        Dim sb As New System.Text.StringBuilder
-        RunUi(driver, Sub()
-                          Dim main As Form = StartMain(driver)
-                          driver.Add("diaKiki", Sub(f)
-                                                    DirectCast(Ctl(f, "optAuto_1"), RadioButton).Checked = True
-                                                    sb.AppendLine("link=" & CStr(GetMember(f, "mintLinkSw")) & " tag=" & CStr(f.Tag))
-                                                    Choose(f, "cboZai_EA_0", 1, "cboFD_OA_0_SelectionChangeCommitted")
-                                                    For Each c As Control In AllControls(f)
-                                                        If c.Name.StartsWith("lblMsg") OrElse c.Name.StartsWith("cboZai") OrElse c.Name.StartsWith("cboQhiZai") Then sb.AppendLine(c.Name & "=" & c.Text)
-                                                        If c.Name.StartsWith("pan_") Then sb.AppendLine(c.Name & " tag=" & CStr(c.Tag))
-                                                    Next
-                                                    ClickButton(f, "Cancel_Button")
-                                                End Sub)
-                          InvokeHandler(main, "cmdKikiInit_Click", Ctl(main, "cmdKikiInit"))
-                      End Sub)
-        File.WriteAllText("/tmp/start/explore.txt", String.Join(vbLf, driver.Seen) & vbLf & sb.ToString())
-    End Sub
-
-    Private Shared Sub Dump(ByVal sb As System.Text.StringBuilder, ByVal main As Form, ByVal strTag As String)
-        Dim g As Object = Grid(main, "flexSelect")
-        sb.AppendLine("== " & strTag & " row=" & CStr(g.Row))
-        For i As Integer = 3 To g.Rows.Count - 1
-            sb.AppendLine("S" & i & ": " & CStr(g(i, 2)) & " | " & CStr(g(i, 23)) & " x" & CStr(g(i, 24)) & " | " & CStr(g(i, 26)) & " | " & CStr(g(i, 30)) & " x" & CStr(g(i, 31)) & " | 41=" & CStr(g(i, 41)) & " 14=" & CStr(g(i, 14)) & " 17=" & CStr(g(i, 17)) & " h=" & CStr(g.Rows(i).HeightDisplay))
-        Next
-        Dim o As Object = Grid(main, "flexOther")
-        For i As Integer = 1 To o.Rows.Count - 1
-            sb.AppendLine("O" & i & ": " & CStr(o(i, 1)) & " | " & CStr(o(i, 6)) & " | " & CStr(o(i, 9)) & " | " & CStr(o(i, 13)) & " x" & CStr(o(i, 14)) & " | 24=" & CStr(o(i, 24)))
-        Next
-        sb.AppendLine("need=" & Ctl(main, "lblKanki_0").Text & " design=" & Ctl(main, "lblKanki_2").Text & " judge=" & Ctl(main, "lblKanki_1").Text)
-    End Sub
-
-    Private Shared Function AllControls(ByVal c As Control) As List(Of Control)
-        Dim lst As New List(Of Control)
-        For Each ch As Control In c.Controls
-            lst.Add(ch)
-            lst.AddRange(AllControls(ch))
-        Next
-        Return lst
-    End Function
-
     '-------------------------------------------------------------------------------
     '  P3: selection conditions (diaKiki) for 常時/局所 with the re-selection they call for, and
     '      the hood replacement (屋外ﾌｰﾄﾞのみ変更 with diaHoodChg)
@@ -241,6 +197,7 @@ Public Class StartTests
         Dim strDb As String = NewProject("P7ROWS")
         Dim driver As New DialogDriver()
         Dim decDesignBefore, decDesignAfter As Decimal
+        Dim decToilet As Decimal
         Dim lstSub As New List(Of String)
         Dim intRowsAdded, intRowsDeleted As Integer
 
@@ -253,6 +210,7 @@ Public Class StartTests
 
                           ' 機器クリア on the toilet: its fan no longer counts in the design airflow.
                           decDesignBefore = CDec(Ctl(main, "lblKanki_2").Text)
+                          decToilet = CDec(g(intToilet, 17))
                           g.Row = intToilet
                           InvokeHandler(main, "cmdKikiCls_Click", Ctl(main, "cmdKikiCls"))
                           Assert.Equal("", Trim(CStr(g(intToilet, 23))))
@@ -280,7 +238,8 @@ Public Class StartTests
                           intRowsDeleted = intRows + intRowsAdded - g.Rows.Count
                       End Sub)
 
-        Assert.Equal(decDesignBefore - CDec(MasterValue("MstHinE.mdb", "select 40")), decDesignAfter)
+        Assert.True(decToilet > 0)
+        Assert.Equal(decDesignBefore - decToilet, decDesignAfter)
         Assert.Equal(2, intRowsAdded)
         Assert.Equal("0,1,2", lstSub(0))
         Assert.Equal("2", ReadRows(strDb, "select RoomIDSub from tblDuctPipe where RoomID=1"))
@@ -486,13 +445,212 @@ Public Class StartTests
         Return ReadRows(Path.Combine(MdataFolder(), strMdb), strSql).Split(";"c)(0)
     End Function
 
+    '-------------------------------------------------------------------------------
+    '  Early exits, each in a process of its own (they end the program): no KanriNo, no work copy,
+    '  a second instance. The program shows its message (a window titled with the program's name)
+    '  and ends when it is closed, without opening the project.
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub E2_NoKanriNo_MessageThenEnd()
+        Dim strApp As String = NewApp("")
+
+        Using proc As Process = StartApp(strApp)
+            Dim x As New X11()
+            x.ActivateMain()
+            Assert.True(x.WaitMessage(), "no message")
+            x.CloseMessage()
+            Assert.True(proc.WaitForExit(30000), "the program did not end")
+            Assert.Equal(0, proc.ExitCode)
+        End Using
+        Assert.False(Directory.Exists(Path.Combine(strApp, "..", "home", "EFanPlan", "Work")))
+    End Sub
+
+    <Fact>
+    Public Sub E4_NoWorkCopy_MessageThenEnd()
+        Dim strApp As String = NewApp("NOWORK")
+
+        Using proc As Process = StartApp(strApp)
+            Dim x As New X11()
+            x.ActivateMain()
+            Assert.True(x.WaitMessage(), "no message")
+            x.CloseMessage()
+            Assert.True(proc.WaitForExit(30000), "the program did not end")
+            Assert.Equal(0, proc.ExitCode)
+        End Using
+        Assert.False(File.Exists(Path.Combine(strApp, "..", "home", "EFanPlan", "Work", "NOWORK", "EFanPlan.mdb")))
+    End Sub
+
+    <Fact>
+    Public Sub E1_SecondInstance_MessageThenEnd()
+        Dim strApp As String = NewApp("E1FIRST")
+        Dim strDb As String = Path.Combine(strApp, "..", "home", "EFanPlan", "Work", "E1FIRST", "EFanPlan.mdb")
+
+        Directory.CreateDirectory(Path.GetDirectoryName(strDb))
+        File.Copy(Path.Combine(strApp, "Mdata", "EFanPlanOriginal.mdb"), strDb)
+        Execute(strDb, File.ReadAllText(SampleSql()))
+        Using first As Process = StartApp(strApp)
+            Try
+                Dim x As New X11()
+                Assert.True(x.WaitMain(), "the first instance shows no window")
+                Using second As Process = StartApp(strApp)
+                    Assert.True(x.WaitMessage(), "no message")
+                    x.CloseMessage()
+                    Assert.True(second.WaitForExit(30000), "the second instance did not end")
+                    Assert.Equal(0, second.ExitCode)
+                End Using
+                Assert.False(first.HasExited)
+            Finally
+                If Not first.HasExited Then first.Kill()
+            End Try
+        End Using
+    End Sub
+
+    ' A copy of the program (this assembly's folder: the exe, its libraries and Mdata) with a
+    ' [Link] section naming the project; HOME beside it. Returns the program's folder.
+    Private Shared Function NewApp(ByVal strKanriNo As String) As String
+        Dim strRoot As String = Path.Combine(Path.GetTempPath(), "start-" & Guid.NewGuid().ToString("N"))
+        Dim strApp As String = Path.Combine(strRoot, "app")
+        Dim strHere As String = Path.GetDirectoryName(MdataFolder())
+
+        Directory.CreateDirectory(Path.Combine(strApp, "Mdata"))
+        Directory.CreateDirectory(Path.Combine(strRoot, "home"))
+        For Each strFile As String In Directory.GetFiles(strHere)
+            If strFile.EndsWith(".dll") OrElse Path.GetFileName(strFile).StartsWith("EFanPlanPh04.exe") Then
+                File.Copy(strFile, Path.Combine(strApp, Path.GetFileName(strFile)))
+            End If
+        Next
+        For Each strFile As String In Directory.GetFiles(MdataFolder())
+            File.Copy(strFile, Path.Combine(strApp, "Mdata", Path.GetFileName(strFile)))
+        Next
+        If strKanriNo <> "" Then
+            File.WriteAllText(Path.Combine(strApp, "EFanLink_10.ini"), "[Link]" & vbCrLf & "KanriNo=" & strKanriNo & vbCrLf & "PhaseNo=7" & vbCrLf)
+        End If
+        Return strApp
+    End Function
+
+    Private Shared Function StartApp(ByVal strApp As String) As Process
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(strApp, "EFanPlanPh04.exe") & """")
+        psi.UseShellExecute = False
+        psi.WorkingDirectory = strApp
+        psi.EnvironmentVariables("HOME") = Path.Combine(strApp, "..", "home")
+        psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        Return Process.Start(psi)
+    End Function
+
+    ' The program's windows on the X display the tests run on (Xvfb): their titles, the first
+    ' activation a window manager would give the main form (_NET_ACTIVE_WINDOW), and closing the
+    ' message window as its close box does (WM_DELETE_WINDOW).
+    Private Class X11
+        <DllImport("libX11.so.6")> Private Shared Function XOpenDisplay(ByVal name As IntPtr) As IntPtr
+        End Function
+        <DllImport("libX11.so.6")> Private Shared Function XDefaultRootWindow(ByVal display As IntPtr) As IntPtr
+        End Function
+        <DllImport("libX11.so.6")> Private Shared Function XQueryTree(ByVal display As IntPtr, ByVal w As IntPtr, ByRef root As IntPtr, ByRef parent As IntPtr, ByRef children As IntPtr, ByRef count As Integer) As Integer
+        End Function
+        <DllImport("libX11.so.6")> Private Shared Function XFetchName(ByVal display As IntPtr, ByVal w As IntPtr, ByRef name As IntPtr) As Integer
+        End Function
+        <DllImport("libX11.so.6")> Private Shared Function XFree(ByVal data As IntPtr) As Integer
+        End Function
+        <DllImport("libX11.so.6")> Private Shared Function XInternAtom(ByVal display As IntPtr, ByVal name As String, ByVal onlyIfExists As Boolean) As IntPtr
+        End Function
+        <DllImport("libX11.so.6")> Private Shared Function XChangeProperty(ByVal display As IntPtr, ByVal w As IntPtr, ByVal prop As IntPtr, ByVal type As IntPtr, ByVal format As Integer, ByVal mode As Integer, ByRef data As IntPtr, ByVal count As Integer) As Integer
+        End Function
+        <DllImport("libX11.so.6")> Private Shared Function XSendEvent(ByVal display As IntPtr, ByVal w As IntPtr, ByVal propagate As Boolean, ByVal mask As IntPtr, ByVal ev() As IntPtr) As Integer
+        End Function
+        <DllImport("libX11.so.6")> Private Shared Function XFlush(ByVal display As IntPtr) As Integer
+        End Function
+
+        Private Const mcstrMessage As String = "EFanPlanPh04"       ' MsgBox caption: the program's title
+        Private ReadOnly mDisplay As IntPtr
+        Private ReadOnly mRoot As IntPtr
+
+        Public Sub New()
+            mDisplay = XOpenDisplay(IntPtr.Zero)
+            If mDisplay = IntPtr.Zero Then Throw New InvalidOperationException("No X display (run the tests under xvfb-run).")
+            mRoot = XDefaultRootWindow(mDisplay)
+        End Sub
+
+        ' Top-level windows with their titles (UTF-8, as the program stores them).
+        Private Function TopWindows() As List(Of KeyValuePair(Of IntPtr, String))
+            Dim lst As New List(Of KeyValuePair(Of IntPtr, String))
+            Dim root, parent, children As IntPtr
+            Dim intCount As Integer
+
+            If XQueryTree(mDisplay, mRoot, root, parent, children, intCount) = 0 Then Return lst
+            For i As Integer = 0 To intCount - 1
+                Dim w As IntPtr = Marshal.ReadIntPtr(children, i * IntPtr.Size)
+                Dim pName As IntPtr = IntPtr.Zero
+                Dim strName As String = ""
+                If XFetchName(mDisplay, w, pName) <> 0 AndAlso pName <> IntPtr.Zero Then
+                    Dim intLen As Integer = 0
+                    Do While Marshal.ReadByte(pName, intLen) <> 0
+                        intLen += 1
+                    Loop
+                    Dim bytes(intLen - 1) As Byte
+                    Marshal.Copy(pName, bytes, 0, intLen)
+                    strName = System.Text.Encoding.UTF8.GetString(bytes)
+                    XFree(pName)
+                End If
+                lst.Add(New KeyValuePair(Of IntPtr, String)(w, strName))
+            Next
+            If children <> IntPtr.Zero Then XFree(children)
+            Return lst
+        End Function
+
+        Private Function WaitFor(ByVal match As Func(Of String, Boolean), ByRef w As IntPtr) As Boolean
+            Dim dtEnd As DateTime = DateTime.Now.AddSeconds(60)
+            Do While DateTime.Now < dtEnd
+                For Each kv In TopWindows()
+                    If match(kv.Value) Then
+                        w = kv.Key
+                        Return True
+                    End If
+                Next
+                Thread.Sleep(250)
+            Loop
+            Return False
+        End Function
+
+        ' The main form: a titled window other than Mono's own and the message.
+        Public Function WaitMain() As Boolean
+            Return WaitFor(Function(s) s <> "" AndAlso s <> "mono" AndAlso s <> mcstrMessage, IntPtr.Zero)
+        End Function
+
+        Public Sub ActivateMain()
+            Dim w As IntPtr
+            If Not WaitFor(Function(s) s <> "" AndAlso s <> "mono" AndAlso s <> mcstrMessage, w) Then Throw New TimeoutException("The program shows no window.")
+            XChangeProperty(mDisplay, mRoot, XInternAtom(mDisplay, "_NET_ACTIVE_WINDOW", False), New IntPtr(33), 32, 0, w, 1)
+            XFlush(mDisplay)
+        End Sub
+
+        Public Function WaitMessage() As Boolean
+            Return WaitFor(Function(s) s = mcstrMessage, IntPtr.Zero)
+        End Function
+
+        Public Sub CloseMessage()
+            Dim w As IntPtr
+            If Not WaitFor(Function(s) s = mcstrMessage, w) Then Exit Sub
+            ' XClientMessageEvent: type, serial, send_event, display, window, message_type, format, data.
+            Dim ev(23) As IntPtr
+            ev(0) = New IntPtr(33)
+            ev(2) = New IntPtr(1)
+            ev(3) = mDisplay
+            ev(4) = w
+            ev(5) = XInternAtom(mDisplay, "WM_PROTOCOLS", False)
+            ev(6) = New IntPtr(32)
+            ev(7) = XInternAtom(mDisplay, "WM_DELETE_WINDOW", False)
+            XSendEvent(mDisplay, w, False, IntPtr.Zero, ev)
+            XFlush(mDisplay)
+        End Sub
+    End Class
+
     '===============================================================================
     '  The program
     '===============================================================================
 
     ' A work copy of the project template with the sample house, and the program's folders and
     ' [Link] values pointing at it, as the phase stand-in leaves them. Returns the work copy's path.
-    Private Function NewProject(ByVal strKanriNo As String, <CallerFilePath> Optional ByVal strSource As String = "") As String
+    Private Function NewProject(ByVal strKanriNo As String) As String
         Dim strHome As String = Path.Combine(Path.GetTempPath(), "start-" & Guid.NewGuid().ToString("N"))
         Dim strWork As String = Path.Combine(strHome, "EFanPlan", "Work")
         Dim strDb As String = Path.Combine(strWork, strKanriNo, "EFanPlan.mdb")
@@ -501,7 +659,7 @@ Public Class StartTests
 
         Directory.CreateDirectory(Path.GetDirectoryName(strDb))
         File.Copy(Path.Combine(MdataFolder(), "EFanPlanOriginal.mdb"), strDb)
-        Execute(strDb, File.ReadAllText(SampleSql(strSource)))
+        Execute(strDb, File.ReadAllText(SampleSql()))
         Execute(strDb, "UPDATE tblBukken SET KanriNo='" & strKanriNo & "'")
 
         Environment.SetEnvironmentVariable("HOME", strHome)
@@ -526,7 +684,8 @@ Public Class StartTests
         Return strDb
     End Function
 
-    Private Shared Function SampleSql(ByVal strSource As String) As String
+    ' The phase stand-in's sample, found from this source file's place in the repository.
+    Private Shared Function SampleSql(<CallerFilePath> Optional ByVal strSource As String = "") As String
         Return Path.Combine(Path.GetDirectoryName(strSource), "..", "..", "stubs", "EFanPlanPh00", "sample.sql")
     End Function
 
