@@ -167,9 +167,9 @@ StrVBToAnsi_Err:
         ' ".
         strVB = strVB & Space(intLength)
         vntArray = System.Text.Encoding.GetEncoding("Shift_JIS").GetBytes(strVB)
-        ' Bytes are made with Shift-JIS but read back with the system ANSI code page, so the two
-        ' agree only where that code page is Shift-JIS.
-        AnsiLeftB = System.Text.Encoding.Default.GetString(vntArray, 0, intLength)
+        ' Bytes are made and read back with Shift-JIS, so the cut falls on Shift-JIS byte counts
+        ' whatever the system code page is.
+        AnsiLeftB = System.Text.Encoding.GetEncoding("Shift_JIS").GetString(vntArray, 0, intLength)
 
         On Error GoTo 0
         Exit Function
@@ -483,9 +483,8 @@ GetPartData_Err:
         On Error GoTo Open_Check_Err
 
         Open_Check = False
-        ' True is returned on both paths, whether Close succeeds or raises, so the result does not
-        ' report the connection state.
-        gcnDatabase.Close()
+        ' True is returned on both paths, so the result does not report the connection state, and
+        ' the connection stays open for the caller's writes.
 
         Open_Check = True
         On Error GoTo 0

@@ -43,7 +43,7 @@ Partial Module basNotes
             Exit Sub
         End If
 
-        ' A value of 0 reads the file in the system code page and 1 reads it as UTF-8. Any other
+        ' A value of 0 reads the file as Shift_JIS (the Notes export) and 1 as UTF-8. Any other
         ' value skips both the line scan and LoadGrid, so the grid stays empty and every slot
         ' stays empty.
         Select Case intUTF8
@@ -166,7 +166,7 @@ Partial Module basNotes
 
         Select Case intUTF8
             Case 0
-                frmMain.flexNotes.LoadGrid(strFileName, C1.Win.C1FlexGrid.FileFormatEnum.TextComma, C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells, System.Text.Encoding.Default)
+                frmMain.flexNotes.LoadGrid(strFileName, C1.Win.C1FlexGrid.FileFormatEnum.TextComma, C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells, System.Text.Encoding.GetEncoding("Shift_JIS"))
             Case 1
                 frmMain.flexNotes.LoadGrid(strFileName, C1.Win.C1FlexGrid.FileFormatEnum.TextComma, C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells, System.Text.Encoding.UTF8)
 

@@ -405,17 +405,18 @@ Err_cmdData_Click:
                Case 0
                    '版－２０１１．０２までの読み込みルーティン
                    intFF = FreeFile()
-                   ' LockReadWrite keeps other processes from opening the file while it is read.
-                   FileOpen(intFF, s, OpenMode.Input, OpenAccess.Read, OpenShare.LockReadWrite)
+                   ' The Notes file is Shift_JIS text. FileShare.None keeps other processes from
+                   ' opening the file while it is read.
+                   Dim srNots As New System.IO.StreamReader(New System.IO.FileStream(s, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.None), System.Text.Encoding.GetEncoding("Shift_JIS"))
                    Str = ""
                    strf = ""
-                   Do Until EOF(intFF)
-                       Str = LineInput(intFF)
+                   Do Until srNots.EndOfStream
+                       Str = srNots.ReadLine()
                        ' Lines are joined without separators, so the text is split on commas as
                        ' one record.
                        strf = strf & Str
                    Loop
-                   FileClose(intFF)
+                   srNots.Close()
 
                    ' Field 2 fills the client label and field 29 the subject, then the scan
                    ' stops. Each value is the text between the first pair of double quotes, so

@@ -74,8 +74,9 @@ Partial Public Class frmMain
         Dim retAPI As Integer = FindExecutable(strDocPath, Nothing, strbuf22)
         If retAPI > 32 Then
             strPdfApp = strbuf22.ToString()
-            ' Quotes keep a folder path with spaces as one argument to the viewer.
-            strDocPath = """" & gIni.strDocFolder & "\" & strFname & """"
+            ' Quotes keep a folder path with spaces as one argument to the viewer, which gets the
+            ' file's own name and the system's path form.
+            strDocPath = """" & IO.Path.GetFullPath(strDocPath) & """"
 
             Shell(strPdfApp & " " & strDocPath, AppWinStyle.NormalFocus)
 

@@ -100,6 +100,8 @@ Partial Public Class frmMain
         'プライスリビジョンの日付を参照し更新を確認する
 
         '同じRev_Noがあるか？
+        ' A hand-over that did not start its program has closed the master, so it is opened again.
+        OpenMstDB()
         gcmdMst.CommandText = "select * from tbl_Price_Revision_Date WHERE Revision_id=" _
                 & RevisionId _
                 & " ORDER BY Revision_id"
