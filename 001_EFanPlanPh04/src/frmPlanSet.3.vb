@@ -200,13 +200,16 @@ Partial Public Class frmPlanSet
     '*  機能　：　仕様（プラングループ）変更
     '*******************************************************************************
     Private Sub cboSiyou_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboSiyou.SelectedIndexChanged
+        Dim intIndex As Short
+
         If cboSiyou.SelectedIndex < 0 Then Exit Sub
         mintSelectPlanGroupNoSelectIndex = cboSiyou.SelectedIndex
         mintSelectPlanGroupNo = CShort(lstSiyou.Items(cboSiyou.SelectedIndex))
         Call SetPlanButton()
         '選択中のプランがこの仕様に無い時は選択を外す
         If mintSelectPlanNo <> 0 Then
-            If cmdPlan(Array.IndexOf(mtblPlanNo, mintSelectPlanNo)).Enabled Then
+            intIndex = Array.IndexOf(mtblPlanNo, mintSelectPlanNo)
+            If intIndex >= 0 AndAlso cmdPlan(intIndex).Enabled Then
                 Call tabSyurui_Click(tabSyurui, New System.EventArgs())
             Else
                 mintSelectPlanNo = 0

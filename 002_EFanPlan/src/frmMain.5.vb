@@ -119,7 +119,12 @@ Partial Public Class frmMain
 
         ' 指定したURLをブラウザで開く
         ' ブラウザは既定のもの
-        System.Diagnostics.Process.Start(strURL)
+        Try
+            System.Diagnostics.Process.Start(strURL)
+        Catch ex As System.ComponentModel.Win32Exception
+            ' Mono on Linux hands no URL to the desktop; its opener (xdg-open) takes it there.
+            System.Diagnostics.Process.Start("xdg-open", strURL)
+        End Try
     End Sub
 
     Private Sub BukkenDataToWork(ByRef strKanriNo As String)

@@ -647,3 +647,7 @@ INSERT INTO tblHinDisplayList_ND (GroupNo, Node, RecNo, NodeName, KikiFlg_N, Mai
 INSERT INTO tblHinDuctList (GroupNo, Code2, mesc, mesc_ND) VALUES (1, 'D0', 0, 0);
 INSERT INTO tblHinDuctList (GroupNo, Code2, mesc, mesc_ND) VALUES (1, 'F0', 0, 0);
 INSERT INTO tblHinDuctList (GroupNo, Code2, mesc, mesc_ND) VALUES (1, 'S0', 0, 0);
+-- duct master rows: the duct fan, chamber and Q-hi bodies in the model-change list
+INSERT INTO tblHinDisplayList_ND (GroupNo, Node, RecNo, NodeName, KikiFlg_N, MainPN, HoodCtrl, SW_ONOFF, mesc) VALUES (1, 1, 41, 'バランスチャンバー', '110202', 'ZB-15M', 1, 1, 0);
+INSERT INTO tblHinDisplayList_ND (GroupNo, Node, RecNo, NodeName, KikiFlg_N, MainPN, HoodCtrl, SW_ONOFF, mesc) VALUES (1, 1, 42, '斜流ダクトファン', '110105', 'ZF-10A', 1, 1, 0);
+INSERT INTO tblHinDisplayList_ND (GroupNo, Node, RecNo, NodeName, KikiFlg_N, MainPN, HoodCtrl, SW_ONOFF, mesc) VALUES (1, 1, 43, 'Q-hi 天井埋込形', '30001', 'ZQ-10T', 1, 1, 0);

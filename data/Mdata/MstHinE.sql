@@ -838,3 +838,122 @@ INSERT INTO CodeIndexD (Code1, Code2, Name, MESC, RecNo) VALUES ('Hood_Iro', 'K'
 INSERT INTO CodeIndexD (Code1, Code2, Name, MESC, RecNo) VALUES ('Hood_Iro', 'B', 'ブラウン/ベージュ', 0, 3);
 INSERT INTO CodeIndexD (Code1, Code2, Name, MESC, RecNo) VALUES ('Hood_Iro', 'W', 'ホワイト/アイボリー', 0, 4);
 INSERT INTO CodeIndexD (Code1, Code2, Name, MESC, RecNo) VALUES ('Hood_Iro', 'O', 'その他', 0, 5);
+
+-- duct master rows
+-- Duct calculation (duct helper). Part numbers and values are invented, like the rows above; they only
+-- have to agree with each other so that the duct dialogs compute their results from them.
+-- tbl_fan_pq: the fan curves per notch and frequency that basPqPrint.DisplayPrePQ_NonDuct loads into
+-- frmMain.flexPQPoint: SAEA 'EA'/'SA', Noti (notch 1..),
+-- Hz (50/60), QPa ('Q' airflow m3/h, 'P' static pressure Pa), data (number of points), d1..d20.
+-- Notch 1 at 50 Hz is the curve of tbl_fan_pq_M where the unit has one; the weak notch runs at 0.7 and
+-- 60 Hz at 1.05 of the speed (airflow x n, pressure x n^2). Rows without these columns only mark a curve.
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5, d6) VALUES ('ZD-10A', 'EA', 1, 50, 'Q', 6, 0, 50, 100, 150, 200, 230);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5, d6) VALUES ('ZD-10A', 'EA', 1, 50, 'P', 6, 190, 175, 150, 110, 45, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5, d6) VALUES ('ZD-10A', 'EA', 2, 50, 'Q', 6, 0, 35, 70, 105, 140, 161);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5, d6) VALUES ('ZD-10A', 'EA', 2, 50, 'P', 6, 93.1, 85.7, 73.5, 53.9, 22, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5, d6) VALUES ('ZD-10A', 'EA', 1, 60, 'Q', 6, 0, 52.5, 105, 157.5, 210, 241.5);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5, d6) VALUES ('ZD-10A', 'EA', 1, 60, 'P', 6, 209.5, 192.9, 165.4, 121.3, 49.6, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5, d6) VALUES ('ZD-10A', 'EA', 2, 60, 'Q', 6, 0, 36.8, 73.5, 110.2, 147, 169);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5, d6) VALUES ('ZD-10A', 'EA', 2, 60, 'P', 6, 102.6, 94.5, 81, 59.4, 24.3, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5, d6) VALUES ('ZD-15A', 'EA', 1, 50, 'Q', 6, 0, 100, 200, 300, 400, 450);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5, d6) VALUES ('ZD-15A', 'EA', 1, 50, 'P', 6, 240, 220, 185, 130, 50, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5, d6) VALUES ('ZD-15A', 'EA', 2, 50, 'Q', 6, 0, 70, 140, 210, 280, 315);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5, d6) VALUES ('ZD-15A', 'EA', 2, 50, 'P', 6, 117.6, 107.8, 90.6, 63.7, 24.5, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5, d6) VALUES ('ZD-15A', 'EA', 1, 60, 'Q', 6, 0, 105, 210, 315, 420, 472.5);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5, d6) VALUES ('ZD-15A', 'EA', 1, 60, 'P', 6, 264.6, 242.6, 204, 143.3, 55.1, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5, d6) VALUES ('ZD-15A', 'EA', 2, 60, 'Q', 6, 0, 73.5, 147, 220.5, 294, 330.8);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5, d6) VALUES ('ZD-15A', 'EA', 2, 60, 'P', 6, 129.7, 118.8, 99.9, 70.2, 27, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZW-10A', 'EA', 1, 50, 'Q', 5, 0, 30, 60, 90, 105);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZW-10A', 'EA', 1, 50, 'P', 5, 60, 50, 32, 10, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZW-10A', 'EA', 2, 50, 'Q', 5, 0, 21, 42, 63, 73.5);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZW-10A', 'EA', 2, 50, 'P', 5, 29.4, 24.5, 15.7, 4.9, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZW-10A', 'EA', 1, 60, 'Q', 5, 0, 31.5, 63, 94.5, 110.2);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZW-10A', 'EA', 1, 60, 'P', 5, 66.2, 55.1, 35.3, 11, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZW-10A', 'EA', 2, 60, 'Q', 5, 0, 22.1, 44.1, 66.2, 77.2);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZW-10A', 'EA', 2, 60, 'P', 5, 32.4, 27, 17.3, 5.4, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4) VALUES ('ZP-10A', 'EA', 1, 50, 'Q', 4, 0, 15, 30, 40);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4) VALUES ('ZP-10A', 'EA', 1, 50, 'P', 4, 60, 45, 25, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4) VALUES ('ZP-10A', 'EA', 2, 50, 'Q', 4, 0, 10.5, 21, 28);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4) VALUES ('ZP-10A', 'EA', 2, 50, 'P', 4, 29.4, 22, 12.2, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4) VALUES ('ZP-10A', 'EA', 1, 60, 'Q', 4, 0, 15.8, 31.5, 42);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4) VALUES ('ZP-10A', 'EA', 1, 60, 'P', 4, 66.2, 49.6, 27.6, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4) VALUES ('ZP-10A', 'EA', 2, 60, 'Q', 4, 0, 11, 22.1, 29.4);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4) VALUES ('ZP-10A', 'EA', 2, 60, 'P', 4, 32.4, 24.3, 13.5, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4) VALUES ('ZP-10A', 'SA', 1, 50, 'Q', 4, 0, 15, 30, 40);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4) VALUES ('ZP-10A', 'SA', 1, 50, 'P', 4, 55, 40, 22, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4) VALUES ('ZP-10A', 'SA', 2, 50, 'Q', 4, 0, 10.5, 21, 28);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4) VALUES ('ZP-10A', 'SA', 2, 50, 'P', 4, 26.9, 19.6, 10.8, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4) VALUES ('ZP-10A', 'SA', 1, 60, 'Q', 4, 0, 15.8, 31.5, 42);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4) VALUES ('ZP-10A', 'SA', 1, 60, 'P', 4, 60.6, 44.1, 24.3, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4) VALUES ('ZP-10A', 'SA', 2, 60, 'Q', 4, 0, 11, 22.1, 29.4);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4) VALUES ('ZP-10A', 'SA', 2, 60, 'P', 4, 29.7, 21.6, 11.9, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZK-15A', 'EA', 1, 50, 'Q', 5, 0, 60, 120, 180, 230);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZK-15A', 'EA', 1, 50, 'P', 5, 170, 150, 115, 60, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZK-15A', 'EA', 2, 50, 'Q', 5, 0, 42, 84, 126, 161);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZK-15A', 'EA', 2, 50, 'P', 5, 83.3, 73.5, 56.3, 29.4, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZK-15A', 'EA', 1, 60, 'Q', 5, 0, 63, 126, 189, 241.5);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZK-15A', 'EA', 1, 60, 'P', 5, 187.4, 165.4, 126.8, 66.2, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZK-15A', 'EA', 2, 60, 'Q', 5, 0, 44.1, 88.2, 132.3, 169);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZK-15A', 'EA', 2, 60, 'P', 5, 91.8, 81, 62.1, 32.4, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZB-15M', 'EA', 1, 50, 'Q', 5, 0, 80, 160, 240, 300);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZB-15M', 'EA', 1, 50, 'P', 5, 220, 200, 160, 90, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZB-15M', 'EA', 2, 50, 'Q', 5, 0, 56, 112, 168, 210);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZB-15M', 'EA', 2, 50, 'P', 5, 107.8, 98, 78.4, 44.1, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZB-15M', 'EA', 1, 60, 'Q', 5, 0, 84, 168, 252, 315);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZB-15M', 'EA', 1, 60, 'P', 5, 242.6, 220.5, 176.4, 99.2, 0);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZB-15M', 'EA', 2, 60, 'Q', 5, 0, 58.8, 117.6, 176.4, 220.5);
+INSERT INTO tbl_fan_pq (PN, SAEA, Noti, Hz, QPa, data, d1, d2, d3, d4, d5) VALUES ('ZB-15M', 'EA', 2, 60, 'P', 5, 118.8, 108, 86.4, 48.6, 0);
+
+-- Duct kinds: friction factor lambda and bend loss zeta per size (GetDuctMas reads zeta3, then zeta1, zeta2),
+-- and the sizes offered in plan group 1 and 2 (chkDuctHin: tblDuctHin Syu / Code = size / GroupFlg<n> = 1).
+INSERT INTO tbl_duct (Syu, duct, lambda, zeta1, zeta2, zeta3, PriceCheck) VALUES ('D0', 100, 0.02, 0.3, 0.3, 0.3, 1);
+INSERT INTO tbl_duct (Syu, duct, lambda, zeta1, zeta2, zeta3, PriceCheck) VALUES ('D0', 150, 0.02, 0.3, 0.3, 0.3, 1);
+INSERT INTO tbl_duct (Syu, duct, lambda, zeta1, zeta2, zeta3, PriceCheck) VALUES ('F0', 100, 0.04, 0.5, 0.5, 0.5, 1);
+INSERT INTO tbl_duct (Syu, duct, lambda, zeta1, zeta2, zeta3, PriceCheck) VALUES ('F0', 150, 0.035, 0.5, 0.5, 0.5, 1);
+INSERT INTO tbl_duct (Syu, duct, lambda, zeta1, zeta2, zeta3, PriceCheck) VALUES ('S0', 100, 0.02, 0.35, 0.35, 0.35, 1);
+INSERT INTO tbl_duct (Syu, duct, lambda, zeta1, zeta2, zeta3, PriceCheck) VALUES ('S0', 150, 0.018, 0.35, 0.35, 0.35, 1);
+INSERT INTO tblDuctHin (Syu, Code, Hinban, GroupFlg1, GroupFlg2) VALUES ('D0', 100, 'ZDS-10', 1, 1);
+INSERT INTO tblDuctHin (Syu, Code, Hinban, GroupFlg1, GroupFlg2) VALUES ('D0', 150, 'ZDS-15', 1, 1);
+INSERT INTO tblDuctHin (Syu, Code, Hinban, GroupFlg1, GroupFlg2) VALUES ('F0', 100, 'ZDF-10', 1, 1);
+INSERT INTO tblDuctHin (Syu, Code, Hinban, GroupFlg1, GroupFlg2) VALUES ('F0', 150, 'ZDF-15', 1, 1);
+INSERT INTO tblDuctHin (Syu, Code, Hinban, GroupFlg1, GroupFlg2) VALUES ('S0', 100, 'ZDV-10', 1, 1);
+INSERT INTO tblDuctHin (Syu, Code, Hinban, GroupFlg1, GroupFlg2) VALUES ('S0', 150, 'ZDV-15', 1, 1);
+
+-- Grilles (indoor terminals of the several-room duct): tbl_Hood rows of grille equipment flag 1302xx
+-- (IsGril_12) listed by basPqPrint.Gril_Set by their size; FY-GLP04 is the grille the code names as bundled.
+INSERT INTO tbl_Hood (Hinban_H, Comment, duct, Fuzoku_FD, Fuzoku_Garari, Fuzoku_Musiami, Iro, Keijyou, KikiFlg_N, VB, Youto, Zaisitu, zetaEA, zetaOA, GroupFlg1, GroupFlg2) VALUES ('FY-GLP04', '天井グリル 同梱品', 100, 0, 0, 0, 'W', 0, 130201, 0, 0, 0, 1.2, 1.0, 0, 0);
+
+-- Bodies for the other duct dialogs: ZB-15M a balance chamber for two rooms (two grilles of 100, primary
+-- duct 150: duct calculation for several rooms), ZF-10A a mixed-flow duct fan of equipment kind 4 (pipe duct,
+-- no PQ calculation), ZQ-10T a Q-hi ceiling fan (IsQhi_Ten: Q-hi parts).
+INSERT INTO MstHinS0New (MainPN, PName1, PName2, PName3, KikiFlg_N, KikiFlg_1, KikiFlg_2, Kokei, HDType, HDHinban, HDNum, SWType, SWHinban, SWCHinban, SWNum, LVMainPN, LVType, GHinban, GNum, GHinban_INI, grille, wind, Flg_Jouji, T1, T2, T3) VALUES ('ZB-15M', 'バランスチャンバー 2室用 φ150', '', '', 110202, 11, 2, 150, 'H1', 'ZH-15AD', 1, 'A', 'ZS-1', 'ZS-1C', 1, NULL, NULL, NULL, NULL, NULL, 2, 'EA', 1, 1, 1, 1);
+INSERT INTO MstHinS0New (MainPN, PName1, PName2, PName3, KikiFlg_N, KikiFlg_1, KikiFlg_2, Kokei, HDType, HDHinban, HDNum, SWType, SWHinban, SWCHinban, SWNum, LVMainPN, LVType, GHinban, GNum, GHinban_INI, grille, wind, Flg_Jouji, T1, T2, T3) VALUES ('ZF-10A', '斜流ダクトファン φ100', '', '', 110105, 11, 1, 100, 'H1', 'ZH-10AD', 1, 'A', 'ZS-1', 'ZS-1C', 1, NULL, NULL, NULL, NULL, NULL, 0, 'EA', 1, 1, 1, 1);
+INSERT INTO MstHinS0New (MainPN, PName1, PName2, PName3, KikiFlg_N, KikiFlg_1, KikiFlg_2, Kokei, HDType, HDHinban, HDNum, SWType, SWHinban, SWCHinban, SWNum, LVMainPN, LVType, GHinban, GNum, GHinban_INI, grille, wind, Flg_Jouji, T1, T2, T3) VALUES ('ZQ-10T', 'Q-hi 天井埋込形換気扇 φ100', '', '', 30001, 3, 1, 100, 'H1', 'ZH-10AD', 1, 'A', 'ZS-1', 'ZS-1C', 1, NULL, NULL, NULL, NULL, NULL, 0, 'EA', 1, 1, 1, 1);
+INSERT INTO tbl_Hontai (MainPN, grille, dc, notch, notchtype, RA1_SizeP, RA_Max, SA1_SizeP, SA_Max, Effect_EA, Effect_SA) VALUES ('ZB-15M', 2, 0, 1, 2, 100, 2, 100, 2, NULL, NULL);
+INSERT INTO tbl_Hontai (MainPN, grille, dc, notch, notchtype, RA1_SizeP, RA_Max, SA1_SizeP, SA_Max, Effect_EA, Effect_SA) VALUES ('ZF-10A', 0, 0, 1, 2, 100, 1, 100, 1, NULL, NULL);
+INSERT INTO tbl_Hontai (MainPN, grille, dc, notch, notchtype, RA1_SizeP, RA_Max, SA1_SizeP, SA_Max, Effect_EA, Effect_SA) VALUES ('ZQ-10T', 0, 0, 1, 2, 100, 1, 100, 1, NULL, NULL);
+INSERT INTO tblKikiFlg (KikiFlg_N, DuctCode, flg_Estimate, KikiType, ShapeNo) VALUES (110202, 'F0', 1, 6, NULL);
+INSERT INTO tblKikiFlg (KikiFlg_N, DuctCode, flg_Estimate, KikiType, ShapeNo) VALUES (110105, 'D0', 1, 4, NULL);
+INSERT INTO tblKikiFlg (KikiFlg_N, DuctCode, flg_Estimate, KikiType, ShapeNo) VALUES (30001, 'Z9', 1, 23, NULL);
+INSERT INTO MstHinS1New (MainPN, Length_flg, Q1_EV50, Q1_EV60, Q1_RA50, Q1_RA60, Q1_SA50, Q1_SA60, Q2_EV50, Q2_EV60, Q2_RA50, Q2_RA60, Q2_SA50, Q2_SA60) VALUES ('ZB-15M', 1, 240, 252, 240, 252, 240, 252, 160, 168, 160, 168, 160, 168);
+INSERT INTO MstHinS1New (MainPN, Length_flg, Q1_EV50, Q1_EV60, Q1_RA50, Q1_RA60, Q1_SA50, Q1_SA60, Q2_EV50, Q2_EV60, Q2_RA50, Q2_RA60, Q2_SA50, Q2_SA60) VALUES ('ZF-10A', 1, 120, 126, 120, 126, 120, 126, 80, 84, 80, 84, 80, 84);
+INSERT INTO MstHinS1New (MainPN, Length_flg, Q1_EV50, Q1_EV60, Q1_RA50, Q1_RA60, Q1_SA50, Q1_SA60, Q2_EV50, Q2_EV60, Q2_RA50, Q2_RA60, Q2_SA50, Q2_SA60) VALUES ('ZQ-10T', 1, 100, 105, 100, 105, 100, 105, 60, 63, 60, 63, 60, 63);
+INSERT INTO MstHinSPEC (MainPN, wind, notch, grille, PowerConsumption50, PowerConsumption60, SensibleHeat50, SensibleHeat60) VALUES ('ZB-15M', 'EA', 1, 2, 30, 33, 24, 26.4);
+INSERT INTO MstHinSPEC (MainPN, wind, notch, grille, PowerConsumption50, PowerConsumption60, SensibleHeat50, SensibleHeat60) VALUES ('ZB-15M', 'EA', 2, 2, 18, 19.8, 14.4, 15.8);
+INSERT INTO MstHinSPEC (MainPN, wind, notch, grille, PowerConsumption50, PowerConsumption60, SensibleHeat50, SensibleHeat60) VALUES ('ZF-10A', 'EA', 1, 0, 24, 26.4, 19.2, 21.1);
+INSERT INTO MstHinSPEC (MainPN, wind, notch, grille, PowerConsumption50, PowerConsumption60, SensibleHeat50, SensibleHeat60) VALUES ('ZF-10A', 'EA', 2, 0, 14, 15.4, 11.2, 12.3);
+INSERT INTO MstHinSPEC (MainPN, wind, notch, grille, PowerConsumption50, PowerConsumption60, SensibleHeat50, SensibleHeat60) VALUES ('ZQ-10T', 'EA', 1, 0, 20, 22, 16, 17.6);
+INSERT INTO MstHinSPEC (MainPN, wind, notch, grille, PowerConsumption50, PowerConsumption60, SensibleHeat50, SensibleHeat60) VALUES ('ZQ-10T', 'EA', 2, 0, 11, 12.1, 8.8, 9.7);
+
+-- Names and prices: the new bodies, the bundled grille and the Q-hi parts of frmQhiDuct (frmMain.UpdateQhiDuct).
+INSERT INTO MstHin0New (Hinban, Hinmei, MainPN, NoEstimate, OEM_Kbn, Tanka1, Tanka2, SeisanEnd) VALUES ('ZB-15M', 'バランスチャンバー 2室用 φ150', 'ZB-15M', 0, NULL, 52000, 56200, NULL);
+INSERT INTO MstHin0New (Hinban, Hinmei, MainPN, NoEstimate, OEM_Kbn, Tanka1, Tanka2, SeisanEnd) VALUES ('ZF-10A', '斜流ダクトファン φ100', 'ZF-10A', 0, NULL, 31000, 33500, NULL);
+INSERT INTO MstHin0New (Hinban, Hinmei, MainPN, NoEstimate, OEM_Kbn, Tanka1, Tanka2, SeisanEnd) VALUES ('ZQ-10T', 'Q-hi 天井埋込形換気扇 φ100', 'ZQ-10T', 0, NULL, 26000, 28100, NULL);
+INSERT INTO MstHin0New (Hinban, Hinmei, MainPN, NoEstimate, OEM_Kbn, Tanka1, Tanka2, SeisanEnd) VALUES ('FY-GLP04', '天井グリル φ100 同梱品', 'FY-GLP04', 0, NULL, 0, 0, NULL);
+INSERT INTO MstHin0New (Hinban, Hinmei, MainPN, NoEstimate, OEM_Kbn, Tanka1, Tanka2, SeisanEnd) VALUES ('FY-PIW04', '延長パイプ φ100', 'FY-PIW04', 0, NULL, 1600, 1700, NULL);
+INSERT INTO MstHin0New (Hinban, Hinmei, MainPN, NoEstimate, OEM_Kbn, Tanka1, Tanka2, SeisanEnd) VALUES ('FY-ETH04', 'エルボ 水平 φ100', 'FY-ETH04', 0, NULL, 1200, 1300, NULL);
+INSERT INTO MstHin0New (Hinban, Hinmei, MainPN, NoEstimate, OEM_Kbn, Tanka1, Tanka2, SeisanEnd) VALUES ('FY-ETV04', 'エルボ 垂直 φ100', 'FY-ETV04', 0, NULL, 1200, 1300, NULL);
+INSERT INTO MstHin0New (Hinban, Hinmei, MainPN, NoEstimate, OEM_Kbn, Tanka1, Tanka2, SeisanEnd) VALUES ('FY-PW041', '接続パイプ φ100 1m', 'FY-PW041', 0, NULL, 900, 1000, NULL);
+INSERT INTO MstHin0New (Hinban, Hinmei, MainPN, NoEstimate, OEM_Kbn, Tanka1, Tanka2, SeisanEnd) VALUES ('FY-PW042', '接続パイプ φ100 2m', 'FY-PW042', 0, NULL, 1500, 1600, NULL);
+INSERT INTO MstHin0New (Hinban, Hinmei, MainPN, NoEstimate, OEM_Kbn, Tanka1, Tanka2, SeisanEnd) VALUES ('FY-PFW04', 'フレキシブルパイプ φ100', 'FY-PFW04', 0, NULL, 1100, 1200, NULL);
+INSERT INTO MstHin0New (Hinban, Hinmei, MainPN, NoEstimate, OEM_Kbn, Tanka1, Tanka2, SeisanEnd) VALUES ('FY-MWP04', '壁取付パイプ φ100', 'FY-MWP04', 0, NULL, 1400, 1500, NULL);

@@ -233,7 +233,6 @@ Namespace C1.Win.C1FlexGrid
 		Friend Sub RowsChanged()
 			Dim intRow As Integer = mintRow
 			If intRow >= mRows.Count Then intRow = mRows.Count - 1
-			If intRow <> mintRow AndAlso intRow < mRows.Fixed Then intRow = -1
 			If mintRowSel >= mRows.Count Then mintRowSel = Math.Max(intRow, mRows.Count - 1)
 			If intRow <> mintRow Then ClampCursor(intRow, mintCol)
 			LayoutChanged()

@@ -29,6 +29,7 @@ Public Class DuctTests
         Dim sngP As Single
         Dim blnGraph As Boolean
         Dim strTotal As String = ""
+        Dim sngRowQ As Single
 
         RunUi(driver, Sub()
                           Dim main As Form = StartMain(driver)
@@ -53,6 +54,8 @@ Public Class DuctTests
                           InvokeHandler(main, "cmdHinban_Click", Ctl(main, "cmdHinban_0"))
                           Assert.Equal(New String() {"frmHinban", "frmHinPQDuct"}, driver.Seen.ToArray())
                           Assert.Equal("1", CStr(Grid(main, "flexSelect")(intRow, 42)))
+                          ' The room row takes the airflow of the operating point (one unit).
+                          sngRowQ = CSng(Grid(main, "flexSelect")(intRow, 16))
 
                           ' The operating point lies on the fan curve (free airflow 230 m3/h) below its
                           ' maximum, where the duct pressure equals the fan pressure.
@@ -74,6 +77,7 @@ Public Class DuctTests
                           Assert.Equal(New String() {"frmHinban"}, driver.Seen.ToArray())
                       End Sub)
 
+        Assert.Equal(sngQ, sngRowQ)
         Assert.Equal("0", ReadRows(strDb, "select count(*) from tblDuctPipe"))
     End Sub
 
@@ -473,7 +477,8 @@ Public Class DuctTests
                 fi.SetValue(forms, Nothing)
             End If
         Next
-        DirectCast(GetGlobal("basFanPlanning", "gcnDatabase"), IDbConnection).Close()
+        Dim cnProject As Object = GetGlobal("basFanPlanning", "gcnDatabase")
+        cnProject.Close()
     End Sub
 
     '===============================================================================
@@ -570,11 +575,15 @@ Public Class DuctTests
                                      body()
                                  Catch ex As Exception
                                      err = ex
-                                 Finally
+                                 End Try
+                                 ' A failed dialog action is the cause of what follows it.
+                                 If driver IsNot Nothing AndAlso driver.Failure IsNot Nothing Then err = driver.Failure
+                                 Try
                                      If driver IsNot Nothing Then driver.Stop()
                                      CloseAll()
+                                 Catch ex As Exception
+                                     If err Is Nothing Then err = ex
                                  End Try
-                                 If err Is Nothing AndAlso driver IsNot Nothing Then err = driver.Failure
                              End Sub)
         th.IsBackground = True
         th.SetApartmentState(ApartmentState.STA)

@@ -455,12 +455,16 @@ Public Class StartTests
         Dim strApp As String = NewApp("")
 
         Using proc As Process = StartApp(strApp)
-            Dim x As New X11()
-            x.ActivateMain()
-            Assert.True(x.WaitMessage(), "no message")
-            x.CloseMessage()
-            Assert.True(proc.WaitForExit(30000), "the program did not end")
-            Assert.Equal(0, proc.ExitCode)
+            Try
+                Dim x As New X11()
+                x.ActivateMain()
+                Assert.True(x.WaitMessage(), "no message")
+                x.CloseMessage()
+                Assert.True(proc.WaitForExit(30000), "the program did not end")
+                Assert.Equal(0, proc.ExitCode)
+            Finally
+                If Not proc.HasExited Then proc.Kill()
+            End Try
         End Using
         Assert.False(Directory.Exists(Path.Combine(strApp, "..", "home", "EFanPlan", "Work")))
     End Sub
@@ -470,12 +474,16 @@ Public Class StartTests
         Dim strApp As String = NewApp("NOWORK")
 
         Using proc As Process = StartApp(strApp)
-            Dim x As New X11()
-            x.ActivateMain()
-            Assert.True(x.WaitMessage(), "no message")
-            x.CloseMessage()
-            Assert.True(proc.WaitForExit(30000), "the program did not end")
-            Assert.Equal(0, proc.ExitCode)
+            Try
+                Dim x As New X11()
+                x.ActivateMain()
+                Assert.True(x.WaitMessage(), "no message")
+                x.CloseMessage()
+                Assert.True(proc.WaitForExit(30000), "the program did not end")
+                Assert.Equal(0, proc.ExitCode)
+            Finally
+                If Not proc.HasExited Then proc.Kill()
+            End Try
         End Using
         Assert.False(File.Exists(Path.Combine(strApp, "..", "home", "EFanPlan", "Work", "NOWORK", "EFanPlan.mdb")))
     End Sub
@@ -489,17 +497,23 @@ Public Class StartTests
         File.Copy(Path.Combine(strApp, "Mdata", "EFanPlanOriginal.mdb"), strDb)
         Execute(strDb, File.ReadAllText(SampleSql()))
         Using first As Process = StartApp(strApp)
+            Dim second As Process = Nothing
             Try
                 Dim x As New X11()
-                Assert.True(x.WaitMain(), "the first instance shows no window")
-                Using second As Process = StartApp(strApp)
-                    Assert.True(x.WaitMessage(), "no message")
-                    x.CloseMessage()
-                    Assert.True(second.WaitForExit(30000), "the second instance did not end")
-                    Assert.Equal(0, second.ExitCode)
-                End Using
+                ' The first instance past its start: its project loaded (the area totals saved).
+                x.ActivateMain()
+                Assert.True(WaitFile(Path.Combine(strApp, "..", "home", "EFanPlan", "Work", "flexArea_1.xls")), "the first instance did not start")
+                second = StartApp(strApp)
+                Assert.True(x.WaitMessage(), "no message")
+                x.CloseMessage()
+                ' A debug build asks on closing whether to save the project (frmCopy); its close box
+                ' cancels that, and the program ends all the same.
+                If Not second.WaitForExit(5000) Then x.CloseWindow("物件ファイル更新の確認")
+                Assert.True(second.WaitForExit(30000), "the second instance did not end")
+                Assert.Equal(0, second.ExitCode)
                 Assert.False(first.HasExited)
             Finally
+                If second IsNot Nothing AndAlso Not second.HasExited Then second.Kill()
                 If Not first.HasExited Then first.Kill()
             End Try
         End Using
@@ -526,6 +540,15 @@ Public Class StartTests
             File.WriteAllText(Path.Combine(strApp, "EFanLink_10.ini"), "[Link]" & vbCrLf & "KanriNo=" & strKanriNo & vbCrLf & "PhaseNo=7" & vbCrLf)
         End If
         Return strApp
+    End Function
+
+    Private Shared Function WaitFile(ByVal strFile As String) As Boolean
+        Dim dtEnd As DateTime = DateTime.Now.AddSeconds(60)
+        Do While DateTime.Now < dtEnd
+            If File.Exists(strFile) Then Return True
+            Thread.Sleep(250)
+        Loop
+        Return False
     End Function
 
     Private Shared Function StartApp(ByVal strApp As String) As Process
@@ -611,11 +634,6 @@ Public Class StartTests
             Return False
         End Function
 
-        ' The main form: a titled window other than Mono's own and the message.
-        Public Function WaitMain() As Boolean
-            Return WaitFor(Function(s) s <> "" AndAlso s <> "mono" AndAlso s <> mcstrMessage, IntPtr.Zero)
-        End Function
-
         Public Sub ActivateMain()
             Dim w As IntPtr
             If Not WaitFor(Function(s) s <> "" AndAlso s <> "mono" AndAlso s <> mcstrMessage, w) Then Throw New TimeoutException("The program shows no window.")
@@ -628,8 +646,12 @@ Public Class StartTests
         End Function
 
         Public Sub CloseMessage()
+            CloseWindow(mcstrMessage)
+        End Sub
+
+        Public Sub CloseWindow(ByVal strTitle As String)
             Dim w As IntPtr
-            If Not WaitFor(Function(s) s = mcstrMessage, w) Then Exit Sub
+            If Not WaitFor(Function(s) s = strTitle, w) Then Exit Sub
             ' XClientMessageEvent: type, serial, send_event, display, window, message_type, format, data.
             Dim ev(23) As IntPtr
             ev(0) = New IntPtr(33)
