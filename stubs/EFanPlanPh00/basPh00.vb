@@ -26,6 +26,7 @@ Module basPh00
         Dim strDB As String
         Dim cn As SqliteConnection
         Dim intWait As Short
+        Dim strExe As String
 
         Try
             ChDir(My.Application.Info.DirectoryPath)
@@ -70,23 +71,45 @@ Module basPh00
             cn.Close()
             L_W.WriteSettings()
 
-            '前の機器選定が終わるまで待つ（二重起動のチェックに掛からないように）
-            For intWait = 1 To 100
-                If Process.GetProcessesByName(mcstrPh04).Length = 0 Then Exit For
-                Threading.Thread.Sleep(100)
-            Next intWait
-
-            If My.Computer.FileSystem.FileExists(mcstrPh04 & ".exe") = False Then
+            ' The path is joined with the system's separator: Mono takes the program's folder from it.
+            strExe = System.IO.Path.Combine(My.Application.Info.DirectoryPath, mcstrPh04 & ".exe")
+            If System.IO.File.Exists(strExe) = False Then
                 MsgBox("ファイルが見つかりません。" & vbCrLf & mcstrPh04 & ".exe", MsgBoxStyle.Exclamation, My.Application.Info.Title)
                 Exit Sub
             End If
-            ' The path is joined with the system's separator: Mono takes the program's folder from it.
-            Process.Start(System.IO.Path.Combine(My.Application.Info.DirectoryPath, mcstrPh04 & ".exe"))
+
+            '前の機器選定が終わるまで待つ（二重起動のチェックに掛からないように）
+            For intWait = 1 To 100
+                If IsRunning(strExe) = False Then Exit For
+                Threading.Thread.Sleep(100)
+            Next intWait
+            Process.Start(strExe)
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, My.Application.Info.Title)
         End Try
     End Sub
+
+    '起動中か（Monoでは他のプロセスが実行環境の名前で見えるので、コマンドラインのプログラムファイルで探す）
+    Private Function IsRunning(ByVal strExe As String) As Boolean
+        Dim strArg As String
+
+        For Each p As Process In Process.GetProcesses()
+            If p.Id <> Process.GetCurrentProcess().Id Then
+                If p.ProcessName = mcstrPh04 Then Return True
+                Try
+                    If System.IO.File.Exists("/proc/" & p.Id & "/cmdline") Then
+                        For Each strArg In System.IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Split(Chr(0))
+                            If strArg <> "" AndAlso System.IO.Path.GetFullPath(strArg.Replace("\", "/")) = strExe Then Return True
+                        Next
+                    End If
+                Catch ex As Exception
+                    '終了したプロセス
+                End Try
+            End If
+        Next
+        Return False
+    End Function
 
     '行数
     Private Function CountRows(ByVal cn As SqliteConnection, ByVal strTable As String) As Integer

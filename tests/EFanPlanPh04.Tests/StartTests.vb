@@ -68,6 +68,7 @@ Public Class StartTests
         ' Models selected for every room with a rule (plan 21): the toilet's constant fan, the
         ' living room's supply opening, and a price for each.
         Assert.Contains(RuleModel(21, "トイレ 常時"), lstModel)
+        Assert.StartsWith(RuleModel(21, "居室 常時"), lstModel(0))
         Assert.True(lngPrice > 0)
         Assert.Equal("適合", strJudge)
     End Sub
@@ -907,10 +908,6 @@ Public Class StartTests
     Private Shared Function GetGlobal(ByVal strModule As String, ByVal strName As String) As Object
         Return mAsm.GetType("EFanPlanPh04." & strModule, True).GetField(strName, mcFlags).GetValue(Nothing)
     End Function
-
-    Private Shared Sub SetGlobal(ByVal strModule As String, ByVal strName As String, ByVal objValue As Object)
-        mAsm.GetType("EFanPlanPh04." & strModule, True).GetField(strName, mcFlags).SetValue(Nothing, objValue)
-    End Sub
 
     Private Shared Function GetMember(ByVal obj As Object, ByVal strName As String) As Object
         Return obj.GetType().GetField(strName, mcFlags).GetValue(obj)
