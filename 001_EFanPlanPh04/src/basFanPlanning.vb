@@ -687,6 +687,36 @@ Module basFanPlanning
     '　引数：なし
     '　戻値：起動中ならFalse/無ければTrue
     '********************************************************************************
+    ''' <summary>
+    ''' Other running instances of this program that GetProcessesByName misses: under Mono they are
+    ''' listed by the runtime's name (mono-sgen), so each process's command line (/proc/&lt;id&gt;/cmdline)
+    ''' is searched for this program's file. Where there is no /proc (Windows) the result is 0.
+    ''' </summary>
+    Public Function CntExecuteMono() As Integer
+        Dim strExistence As System.Diagnostics.Process  '列挙子
+        Dim strSelf As String                           '自分のプログラムファイル
+        Dim strArg As String
+        Dim intCnt As Integer = 0
+
+        If System.Reflection.Assembly.GetEntryAssembly() Is Nothing Then Return 0
+        strSelf = System.IO.Path.GetFullPath(System.Reflection.Assembly.GetEntryAssembly().Location)
+        For Each strExistence In System.Diagnostics.Process.GetProcesses()
+            If strExistence.Id <> Process.GetCurrentProcess.Id And System.IO.File.Exists("/proc/" & strExistence.Id & "/cmdline") Then
+                Try
+                    For Each strArg In System.IO.File.ReadAllText("/proc/" & strExistence.Id & "/cmdline").Split(Chr(0))
+                        If strArg <> "" AndAlso System.IO.Path.GetFullPath(strArg.Replace("\", "/")) = strSelf Then
+                            intCnt = intCnt + 1
+                            Exit For
+                        End If
+                    Next
+                Catch ex As Exception
+                    '終了したプロセスは数えない
+                End Try
+            End If
+        Next
+        Return intCnt
+    End Function
+
     ' Mono reads a process's name when asked: one that ended after the listing gives ""
     Private Function ProcName(ByVal proc As Process) As String
         Try

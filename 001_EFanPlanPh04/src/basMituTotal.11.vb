@@ -185,7 +185,9 @@ Partial Module basMituTotal
         Else
             gcmdMstHinAuto.Connection = gcnMstHinAutoSPDatabase
         End If
-        gcmdMstHinAuto.CommandText = "select * from tblHinGroupName_ACHRate WHERE GroupNo=" & L_W.PlanGroupNo & " ORDER BY RecNo"
+        gcmdMstHinAuto.Parameters.Clear()
+        gcmdMstHinAuto.CommandText = "select * from tblHinGroupName_ACHRate WHERE GroupNo=? ORDER BY RecNo"
+        gcmdMstHinAuto.Parameters.AddWithValue("@GroupNo", L_W.PlanGroupNo)
         gdbRDMstHinAuto = gcmdMstHinAuto.ExecuteReader
         If gdbRDMstHinAuto.Read() Then
             strDuctFlg = Trim(gdbRDMstHinAuto.Item("DuctFlg").ToString)
@@ -207,12 +209,13 @@ Partial Module basMituTotal
                 'この種類・口径のダクト品番と一本の長さ・単価
                 intCnt = 0
                 cmdMst.Parameters.Clear()
-                cmdMst.CommandText = "select * from tblDuctHin WHERE Syu=? AND Code=" & intDsize
+                cmdMst.CommandText = "select * from tblDuctHin WHERE Syu=? AND Code=?"
                 If strDuctFlg <> "" Then
                     cmdMst.CommandText &= " AND " & strDuctFlg & "=1"
                 End If
                 cmdMst.CommandText &= " Order by Syu,Code,Hinban"
                 cmdMst.Parameters.AddWithValue("@Syu", strCode)
+                cmdMst.Parameters.AddWithValue("@Code", intDsize)
                 rdMst = cmdMst.ExecuteReader()
                 Do While rdMst.Read()
                     If intCnt > 14 Then Exit Do

@@ -186,8 +186,6 @@ Module basPqPrint
     '　機能：配管表示（本体のダクト径と基準風量・基準動圧）
     '***************************************************************************************
     Public Sub DisplayPQPipeNew(ByVal strMainPN As String)
-        Dim cmd As OleDbCommand
-        Dim rd As OleDbDataReader
         Dim sngQData(50) As Single
         Dim sngPData(50) As Single
         Dim sngMaxQ As Single
@@ -200,16 +198,7 @@ Module basPqPrint
         Dim intCnt As Short
         Dim k As Short
 
-        msngDuctD = 0
-        cmd = New OleDbCommand
-        cmd.Connection = gcnMstDatabase
-        cmd.CommandText = "select * from MstHinS0New WHERE MainPN=?"
-        cmd.Parameters.AddWithValue("@MainPN", If(strMainPN, ""))
-        rd = cmd.ExecuteReader()
-        If rd.Read() Then
-            msngDuctD = CIntSafty(rd("Kokei").ToString) / 1000
-        End If
-        rd.Close()
+        msngDuctD = GetDuctD(strMainPN)
 
         '基準風量は強ノッチの最大風量
         intHz = L_W.Hz
@@ -249,6 +238,25 @@ Module basPqPrint
             End With
         End If
     End Sub
+
+    '***************************************************************************************
+    '　機能：本体のダクト径 D (m)（MstHinS0New.Kokei / 1000、行が無ければ 0）
+    '***************************************************************************************
+    Public Function GetDuctD(ByVal strMainPN As String) As Single
+        Dim cmd As OleDbCommand
+        Dim rd As OleDbDataReader
+
+        GetDuctD = 0
+        cmd = New OleDbCommand
+        cmd.Connection = gcnMstDatabase
+        cmd.CommandText = "select * from MstHinS0New WHERE MainPN=?"
+        cmd.Parameters.AddWithValue("@MainPN", If(strMainPN, ""))
+        rd = cmd.ExecuteReader()
+        If rd.Read() Then
+            GetDuctD = CIntSafty(rd("Kokei").ToString) / 1000
+        End If
+        rd.Close()
+    End Function
 
     '***************************************************************************************
     '　機能：単品ダクトの圧力損失 Pr=(ｲ)+(ﾛ)（frmHinPQDuct の入力値）

@@ -1351,6 +1351,9 @@ readend:
         'フード ζ値の手入力判定
         chkZetaHand(Trim(lblFDHinban.Text))
 
+        ' 画面を出さない再計算（frmMain.CalcPQPipe）は Activated を通らないので、本体口径をここで取る
+        If msngKokei = 0 Then msngKokei = GetDuctD(GetMainPN(lblHinban.Text))
+
         ' chkZetaHand must run first, because ReadDuctPipeData reads the saved hood ζ only when
         ' mintZetaHand is 1.
         ReadDuctPipeData() ' 配管ダクトデータ読込

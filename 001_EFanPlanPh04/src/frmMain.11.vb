@@ -148,7 +148,7 @@ Partial Public Class frmMain
 
                 w_sngVentCntWHi = basCommon.CDecSafty(sender(e.Row, _
                   SelectTextMatrixIndex.gcintSelectIdx_VentCnt))
-                sender.SetData(e.Row, SelectTextMatrixIndex.gcintSelectIdx_VentCntAfter, w_sngVentCntWHi)    'CalcEffectが使う換気回数
+                Call basReadRoomDataSen.CalcNeedQforflexSelect(e.Row)    'CalcEffectが使う換気回数(44列)
                 '==========================
 
                 w_sngVentSU = w_sngSubVal * w_sngVentCntWHi

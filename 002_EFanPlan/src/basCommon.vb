@@ -644,7 +644,7 @@ AnsiRightB_Err:
 
 
         ' プロセスの名前を取得し、起動チェックをする
-        If Process.GetProcessesByName(Process.GetCurrentProcess().ProcessName).GetUpperBound(0) > 0 Then
+        If Process.GetProcessesByName(Process.GetCurrentProcess().ProcessName).GetUpperBound(0) + CntExecuteMono() > 0 Then
             mstrMsg = "既に起動されています。複数同時に起動することは出来ません。"
             MsgBox(mstrMsg, MsgBoxStyle.Exclamation, My.Application.Info.Title)
             Exit Function

@@ -808,10 +808,10 @@ INSERT INTO CodeIndexD (Code1, Code2, Name, MESC, RecNo) VALUES ('RoomType3', '2
 INSERT INTO CodeIndexD (Code1, Code2, Name, MESC, RecNo) VALUES ('RoomType3', '3', '浴室', 0, 3);
 INSERT INTO CodeIndexD (Code1, Code2, Name, MESC, RecNo) VALUES ('RoomType3', '4', '洗面所', 0, 4);
 INSERT INTO CodeIndexD (Code1, Code2, Name, MESC, RecNo) VALUES ('RoomType3', '6', '台所', 0, 5);
+INSERT INTO CodeIndexD (Code1, Code2, Name, MESC, RecNo) VALUES ('DuctSyu', '999', 'ダクトなし', 0, 0);
 INSERT INTO CodeIndexD (Code1, Code2, Name, MESC, RecNo) VALUES ('DuctSyu', 'D0', 'スパイラルダクト', 0, 1);
 INSERT INTO CodeIndexD (Code1, Code2, Name, MESC, RecNo) VALUES ('DuctSyu', 'F0', 'アルミフレキシブルダクト', 0, 2);
 INSERT INTO CodeIndexD (Code1, Code2, Name, MESC, RecNo) VALUES ('DuctSyu', 'S0', '硬質塩化ビニル管', 0, 3);
-INSERT INTO CodeIndexD (Code1, Code2, Name, MESC, RecNo) VALUES ('DuctSyu', '999', 'ダクトなし', 0, 4);
 INSERT INTO CodeIndexD (Code1, Code2, Name, MESC, RecNo) VALUES ('DuctSyu_S', 'D0', 'スパイラル', 0, 1);
 INSERT INTO CodeIndexD (Code1, Code2, Name, MESC, RecNo) VALUES ('DuctSyu_S', 'F0', 'フレキ', 0, 2);
 INSERT INTO CodeIndexD (Code1, Code2, Name, MESC, RecNo) VALUES ('DuctSyu_S', 'S0', '塩ビ管', 0, 3);

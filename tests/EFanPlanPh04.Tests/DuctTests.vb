@@ -82,6 +82,107 @@ Public Class DuctTests
     End Sub
 
     '-------------------------------------------------------------------------------
+    '  P6: the first duct kind is the direct λ/ζ entry (code 999); a spiral duct keeps its name and
+    '  is offered again when the dialog is opened on the saved duct
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P6_SingleDuct_SpiralReopened()
+        Dim strDb As String = NewProject("P6SPIRAL")
+        Dim driver As New DialogDriver()
+        Dim lstFirst As New List(Of String)
+        Dim strSpiral As String = ""
+        Dim strReopened As String = ""
+
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          SelectRow(main, "ZD-10A")
+
+                          driver.Add("frmHinban", Sub(f)
+                                                      driver.Add("frmHinPQDuct", Sub(d)
+                                                                                     Dim cbo As ComboBox = DirectCast(Ctl(d, "cboSyu"), ComboBox)
+                                                                                     lstFirst.Add(CStr(DirectCast(Ctl(d, "lstSyurui"), ListBox).Items(0)))
+                                                                                     lstFirst.Add(CStr(cbo.Items(0)))
+                                                                                     SelectDuct(d, "cboSyu", "D0")
+                                                                                     strSpiral = cbo.Text
+                                                                                     Ctl(d, "txtInput_2").Text = "3"
+                                                                                     Ctl(d, "txtInput_3").Text = "1"
+                                                                                     PressNotch(d, 0)
+                                                                                     ClickButton(d, "cmdApply")
+                                                                                 End Sub)
+                                                      ClickButton(f, "cmdDuctCalc")
+                                                      ClickButton(f, "cmdApply")
+                                                  End Sub)
+                          InvokeHandler(main, "cmdHinban_Click", Ctl(main, "cmdHinban_0"))
+
+                          driver.Add("frmHinban", Sub(f)
+                                                      driver.Add("frmHinPQDuct", Sub(d)
+                                                                                     strReopened = Ctl(d, "cboSyu").Text & "|" & Ctl(d, "txtInput_2").Text
+                                                                                     ClickButton(d, "cmdCancel")
+                                                                                 End Sub)
+                                                      ClickButton(f, "cmdDuctCalc")
+                                                      ClickButton(f, "cmdCancel")
+                                                  End Sub)
+                          InvokeHandler(main, "cmdHinban_Click", Ctl(main, "cmdHinban_0"))
+                      End Sub)
+
+        Assert.Equal(New String() {"frmHinban", "frmHinPQDuct", "frmHinban", "frmHinPQDuct"}, driver.Seen.ToArray())
+        Assert.Equal(New String() {"999", "その他(λ、ζ値を直接入力)"}, lstFirst.ToArray())
+        Assert.Equal("スパイラルダクト", strSpiral)
+        Assert.Equal("スパイラルダクト|3", strReopened)
+        Assert.Equal("ZD-10A|D0", ReadRows(strDb, "select Hinban, DuctCode from tblDuctPipe"))
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    '  P1/P6: a saved single duct is recalculated at start after a change of frequency (Hz_chg),
+    '  without the dialog and without a duct-kind message
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P6_SingleDuct_RecalculatedAfterFrequencyChange()
+        Dim strDb As String = NewProject("P6HZ")
+        Dim driver As New DialogDriver()
+        Dim link As Object = GetGlobal("basFanPlanning", "L_W")
+        Dim sngQ50 As Single
+        Dim sngQ60 As Single
+
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          Dim intRow As Integer = SelectRow(main, "ZD-10A")
+
+                          driver.Add("frmHinban", Sub(f)
+                                                      driver.Add("frmHinPQDuct", Sub(d)
+                                                                                     SelectDuct(d, "cboSyu", "F0")
+                                                                                     Ctl(d, "txtInput_2").Text = "5"
+                                                                                     Ctl(d, "txtInput_3").Text = "2"
+                                                                                     PressNotch(d, 0)
+                                                                                     ClickButton(d, "cmdApply")
+                                                                                 End Sub)
+                                                      ClickButton(f, "cmdDuctCalc")
+                                                      ClickButton(f, "cmdApply")
+                                                  End Sub)
+                          InvokeHandler(main, "cmdHinban_Click", Ctl(main, "cmdHinban_0"))
+                          sngQ50 = CSng(Grid(main, "flexSelect")(intRow, 16))
+                          main.GetType().GetMethod("UpdateRoomDataSen", mcFlags).Invoke(main, Nothing)
+                      End Sub)
+        Assert.Equal(New String() {"frmHinban", "frmHinPQDuct"}, driver.Seen.ToArray())
+
+        ' The next start on 60 Hz: the row's airflow is the operating point on the 60 Hz curve.
+        driver = New DialogDriver()
+        SetMember(link, "Hz", 60)
+        SetMember(link, "Hz_chg", 1)
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          Dim intRow As Integer = SelectRow(main, "ZD-10A")
+                          Assert.Equal("1", CStr(Grid(main, "flexSelect")(intRow, 42)))
+                          sngQ60 = CSng(Grid(main, "flexSelect")(intRow, 16))
+                      End Sub)
+        Assert.Empty(driver.Seen)
+        Assert.Equal(CShort(0), CShort(link.GetType().GetField("Hz_chg", mcFlags).GetValue(link)))
+        Assert.InRange(sngQ60, sngQ50 + 1.0F, 241.0F)
+        ' The saved duct is kept as it was.
+        Assert.Equal("ZD-10A|F0|5|2", ReadRows(strDb, "select Hinban, DuctCode, Dlen, Dpos from tblDuctPipe"))
+    End Sub
+
+    '-------------------------------------------------------------------------------
     '  P6: pipe duct of equipment kind 4 (ZF-10A, eco mode): no PQ part, tblDuctPipe
     '-------------------------------------------------------------------------------
     <Fact>
