@@ -565,7 +565,7 @@ Partial Module basNotes
                 End If
                 strCmp = Trim(Str(j))
                 ' Unlike tblNots01 and tblNots02, an empty field here writes a single space, so
-                ' every column from 1 to 53 is set.
+                ' every column from 1 to 54 is set.
                 If strData <> "" Then
                     row.Cells(j).Value = strData
 
@@ -585,7 +585,7 @@ Partial Module basNotes
                 End If
 
                 j = j + 1
-                ' j stops after 53, so fields 0 to 52 of the grid row are read.
+                ' j stops after 54, so fields 1 to 54 of the grid row are read.
                 If j > 54 Then
                     Exit Do
                 End If

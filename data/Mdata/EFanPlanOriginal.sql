@@ -672,7 +672,7 @@ CREATE TABLE tblNots02 (
 -- Needs >= 54 columns (j = 1..53); rows RecNo 1 and 2.
 CREATE TABLE tblNots022 (
   RecNo                  INTEGER,  -- 002/basNotes.vb:544 (rows RecNo 1 and 2)
-  Field01                TEXT,  -- 002/basNotes.vb:574 UPDATE SET <GetName(j)> WHERE RecNo=1|2 (j=1..53)
+  Field01                TEXT,  -- 002/basNotes.vb:574 UPDATE SET <GetName(j)> WHERE RecNo=1|2 (j=1..54)
   Field02                TEXT,
   Field03                TEXT,
   Field04                TEXT,
@@ -724,7 +724,8 @@ CREATE TABLE tblNots022 (
   Field50                TEXT,
   Field51                TEXT,
   Field52                TEXT,
-  Field53                TEXT
+  Field53                TEXT,
+  Field54                TEXT
 );
 
 CREATE TABLE tblNots03 (

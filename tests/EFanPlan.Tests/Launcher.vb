@@ -105,7 +105,12 @@ Friend NotInheritable Class Launcher
             Application.DoEvents()
             Thread.Sleep(100)
         Loop
-        Return If(File.Exists(strFile), File.ReadAllText(strFile), Nothing)
+        Return If(File.Exists(strFile), ReadLog(strFile), Nothing)
+    End Function
+
+    ' A [Link] section a phase program noted (the program writes its INI files in Shift_JIS).
+    Public Shared Function ReadLog(ByVal strFile As String) As String
+        Return File.ReadAllText(strFile, Text.Encoding.GetEncoding(932))
     End Function
 
     '===============================================================================
@@ -146,12 +151,18 @@ Friend NotInheritable Class Launcher
         Ctl(main, "txtSyoki_0").Text = strCompany
         Ctl(main, "txtSyoki_1").Text = strPerson
         Click(main, "cmdNext")
+        BehindCheck(main)
+        Return main
+    End Function
+
+    ' The menu page as the expiry check leaves it when the use-by date has not passed, in place of the
+    ' expired panel it shows here.
+    Public Shared Sub BehindCheck(ByVal main As Form)
         Assert.True(Ctl(main, "gboxKigen").Visible)
         Ctl(main, "gboxKigen").Visible = False
         Ctl(main, "gboxMenu").Visible = True
         Ctl(main, "lblAcro").Visible = True
-        Return main
-    End Function
+    End Sub
 
     ' The licence document's date as the program stores it once agreed.
     Public Function EulaDate() As String
@@ -199,7 +210,10 @@ Friend NotInheritable Class Launcher
         th.SetApartmentState(ApartmentState.STA)
         th.Start()
         If Not th.Join(TimeSpan.FromMinutes(5)) Then Throw New TimeoutException("The program's dialogs did not finish.")
-        If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(If(TypeOf err Is TargetInvocationException, err.InnerException, err)).Throw()
+        If err IsNot Nothing Then
+            If TypeOf err Is TargetInvocationException Then err = err.InnerException
+            Throw New Exception("Dialogs seen: " & String.Join(" / ", driver.Seen) & vbLf & err.Message, err)
+        End If
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -361,7 +375,7 @@ End Class
 ''' <summary>
 ''' Answers the program's modal dialogs as they open: each tick takes the topmost modal form once, runs its
 ''' first activation when no window manager gave it one, notes it (a program form by its class name, a
-''' message box as "MessageBox:" and its text) and runs the next action queued for that name. Unexpected
+''' message box as "MessageBox:" and its text, the folder dialog as "FolderBrowser") and runs the next action queued for that name. Unexpected
 ''' dialogs are cancelled (message boxes: OK, or No when they ask).
 ''' </summary>
 Friend Class DialogDriver
@@ -414,6 +428,9 @@ Friend Class DialogDriver
             strName = top.GetType().Name
             EnsureActivated(top)
             Seen.Add(strName)
+        ElseIf top.GetType().Name = "DialogForm" Then
+            strName = "FolderBrowser"
+            Seen.Add(strName)
         Else
             strName = "MessageBox"
             Seen.Add(strName & ":" & MessageText(top))
@@ -429,6 +446,14 @@ Friend Class DialogDriver
                                 If Not top.IsDisposed Then top.DialogResult = DialogResult.Cancel
                             End Try
                         End Sub)
+    End Sub
+
+    ' The folder dialog (FolderBrowserDialog): the folder chosen in its tree, then OK.
+    Public Shared Sub ChooseFolder(ByVal f As Form, ByVal strFolder As String)
+        Dim dlg As Object = f.GetType().GetField("owner", Launcher.Flags).GetValue(f)
+
+        dlg.SelectedPath = strFolder
+        dlg.GetType().GetMethod("OnClickOKButton", Launcher.Flags).Invoke(dlg, New Object() {Nothing, EventArgs.Empty})
     End Sub
 
     ' The first activation of a form (its setup runs while Tag is "Initialize").

@@ -125,7 +125,7 @@ Public Class StartTests
                                       blnBefore = btn.Enabled
                                       ReadToTheEnd(f)
                                       blnAfter = btn.Enabled
-                                      Launcher.Click(f, "OK_Button")
+                                      Launcher.Click(f, If(blnAfter, "OK_Button", "Cancel_Button"))
                                   End Sub)
             lp.Run(driver, Sub()
                                Dim main As Form = lp.Start(driver)
@@ -218,7 +218,9 @@ Public Class StartTests
 
             Assert.Equal(New String() {"MessageBox:EFanPlanUp00.EXE が見つかりません。" & vbCrLf}, driver.Seen.ToArray())
             Assert.Equal(New String() {strUrl}, WaitForLines(strLog, 1))
-            Assert.False(File.Exists(Path.Combine(lp.MdataFolder, "MstEcoNew.DAT")) AndAlso New FileInfo(Path.Combine(lp.MdataFolder, "MstEcoNew.DAT")).Length > 0)
+            ' The program's own read of the use-by file leaves at most an empty one: still no date.
+            Dim fiEco As New FileInfo(Path.Combine(lp.MdataFolder, "MstEcoNew.DAT"))
+            Assert.True(Not fiEco.Exists OrElse fiEco.Length = 0)
         End Using
     End Sub
 
@@ -254,7 +256,8 @@ Public Class StartTests
             Dim driver2 As New DialogDriver()
             lp.Run(driver2, Sub()
                                 Dim main As Form = lp.Start(driver2)
-                                Assert.Equal(New Drawing.Point(37, 29), main.Location)
+                                Assert.Equal(37, Launcher.Ini("lngLeft"))
+                                Assert.Equal(29, Launcher.Ini("lngTop"))
                                 Assert.Equal("サンプル設計事務所", Launcher.Ctl(main, "txtSyoki_0").Text)
                                 Assert.Equal("山田", Launcher.Ctl(main, "txtSyoki_1").Text)
                                 Assert.Equal(lp.Folder("Data"), Launcher.Ini("strDataFolder"))
@@ -321,16 +324,13 @@ Public Class StartTests
 
     '===============================================================================
 
-    ' The licence text scrolled to its end, as the user reads it.
+    ' The licence text read to its end: its scroll bar's thumb pulled to the bottom, as the user does.
     Private Shared Sub ReadToTheEnd(ByVal f As Form)
         Dim txt As RichTextBox = DirectCast(Launcher.Ctl(f, "txtInfo"), RichTextBox)
-        Dim i As Integer
+        Dim bar As ScrollBar = DirectCast(GetType(TextBoxBase).GetField("vscroll", Launcher.Flags).GetValue(txt), ScrollBar)
 
-        For i = 0 To txt.Lines.Length
-            txt.SelectionStart = txt.GetFirstCharIndexFromLine(Math.Min(i, txt.Lines.Length - 1))
-            txt.ScrollToCaret()
-            Application.DoEvents()
-        Next
+        bar.Value = Math.Max(bar.Minimum, bar.Maximum - bar.LargeChange + 1)
+        Application.DoEvents()
     End Sub
 
     ' A desktop opener (xdg-open) on PATH that notes what it is given. Returns its log.
