@@ -2,21 +2,21 @@ Option Strict Off
 Option Explicit On
 
 Imports System.Reflection
-Imports System.Runtime.CompilerServices
-Imports System.Threading
-Imports Mono.Data.Sqlite
 
 ' Job P6 of EFanPlanPh04 (ducts: frmHinPQDuct single duct, frmHinPipeDuct pipe duct, frmHinPQDuctMulti
 ' several rooms, the PQ graph, discard; Q-hi parts frmQhiDuct; duct kind frmDuctSyu; duct extension
 ' frmDuctExtension), run as the user does: the main screen on the sample house, 品番変更 on a room row,
-' then the duct buttons of frmHinban, the modal dialogs answered from a timer. Then the rules of the
-' pressure formula of basPqPrint. Modules and controls are Friend, so they are reached by reflection.
+' then the duct buttons of frmHinban, the modal dialogs answered from a timer (Ph04TestSupport). Then
+' the rules of the pressure formula of basPqPrint. Modules and controls are Friend, so they are reached
+' by reflection.
 ' Bodies and curves: the setdata and "duct master rows" of data/Mdata/MstHinE.sql.
 <Collection("Ph04 program state")>
 Public Class DuctTests
+    Implements IDisposable
 
-    Private Const mcFlags As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
-    Private Shared ReadOnly mAsm As Assembly = GetType(EFanPlanPh04.frmHinPQDuctMulti).Assembly
+    Public Sub Dispose() Implements IDisposable.Dispose
+        DeleteTempFolders()
+    End Sub
 
     '-------------------------------------------------------------------------------
     '  P6: single duct (ZD-10A): calculation with the PQ graph, apply, tblDuctPipe; then discard
@@ -459,64 +459,11 @@ Public Class DuctTests
 
     ' A work copy of the project template with the sample house on plan 23 (第三種, its duct fans),
     ' and the program's folders and [Link] values pointing at it. Returns the path of the work copy.
-    Private Function NewProject(ByVal strKanriNo As String, <CallerFilePath> Optional ByVal strSource As String = "") As String
-        Dim strHome As String = Path.Combine(Path.GetTempPath(), "duct-" & Guid.NewGuid().ToString("N"))
-        Dim strWork As String = Path.Combine(strHome, "EFanPlan", "Work")
-        Dim strDb As String = Path.Combine(strWork, strKanriNo, "EFanPlan.mdb")
-        Dim strSample As String = Path.Combine(Path.GetDirectoryName(strSource), "..", "..", "stubs", "EFanPlanPh00", "sample.sql")
-        Dim ini As Object = GetGlobal("basFanPlanning", "gIni")
-        Dim link As Object = GetGlobal("basFanPlanning", "L_W")
+    Private Function NewProject(ByVal strKanriNo As String) As String
+        Dim strDb As String = Ph04TestSupport.NewProject(strKanriNo)
 
-        Directory.CreateDirectory(Path.GetDirectoryName(strDb))
-        File.Copy(Path.Combine(MdataFolder(), "EFanPlanOriginal.mdb"), strDb)
-        Execute(strDb, File.ReadAllText(strSample))
-        Execute(strDb, "UPDATE tblBukken SET KanriNo='" & strKanriNo & "'")
         Execute(strDb, "UPDATE tblPlan SET PlanNo=23, PlanName='ｾﾝｻｰ24システム', PlanNameEdit='ｾﾝｻｰ24システム'")
-
-        Environment.SetEnvironmentVariable("HOME", strHome)
-        SetMember(ini, "strMstaFolder", MdataFolder())
-        SetMember(ini, "strWorkFolder", strWork)
-        SetMember(ini, "strDataFolder", Path.Combine(strHome, "EFanPlan", "Data"))
-        SetMember(ini, "strUserFolder", Path.Combine(strHome, "EFanPlan", "User"))
-        SetMember(ini, "strPictFolder", Path.Combine(strHome, "PicData"))
-        SetMember(ini, "intEcoMode", 0)
-        SetMember(ini, "intCustomer", 0)
-        SetMember(link, "KanriNo", strKanriNo)
-        SetMember(link, "PhaseNo", 7)
-        SetMember(link, "Hz", 50)
-        SetMember(link, "Hz_chg", 0)
-        SetMember(link, "Vent", 0.5)
-        SetMember(link, "Location", 5)
-        SetMember(link, "ZumenCnt", 2)
-        SetMember(link, "ZumenID", 1)
-        SetMember(link, "Floor_1", "1F")
-        SetMember(link, "Floor_2", "2F")
         Return strDb
-    End Function
-
-    ' The masters only, as the program opens them (for the formula tests).
-    Private Shared Sub OpenMasters()
-        Dim ini As Object = GetGlobal("basFanPlanning", "gIni")
-        Dim link As Object = GetGlobal("basFanPlanning", "L_W")
-
-        SetMember(ini, "strMstaFolder", MdataFolder())
-        SetMember(ini, "intEcoMode", 0)
-        SetMember(link, "PlanGroupNo", 1)
-        SetMember(link, "Hz", 50)
-        mAsm.GetType("EFanPlanPh04.basCommon", True).InvokeMember("OpenMstDB", BindingFlags.InvokeMethod Or mcFlags, Nothing, Nothing, Nothing)
-        mAsm.GetType("EFanPlanPh04.basFigure", True).InvokeMember("OpenAutoPESDB", BindingFlags.InvokeMethod Or mcFlags, Nothing, Nothing, Nothing)
-    End Sub
-
-    ' Shows the main form and runs its first activation (the start path).
-    Private Function StartMain(ByVal driver As DialogDriver) As Form
-        Dim main As Form = DefaultForm("frmMain")
-
-        driver.Start()
-        main.Show()
-        Application.DoEvents()
-        EnsureActivated(main)
-        Application.DoEvents()
-        Return main
     End Function
 
     ' Selects the first row of the constant-ventilation grid with the model, for 品番変更.
@@ -562,192 +509,4 @@ Public Class DuctTests
         If Not btn.Focus() Then SetMember(d, "mintNoti_On", 1S)
         btn.PerformClick()
     End Sub
-
-    Private Function Hinmei(ByVal strHinban As String) As String
-        Return CStr(mAsm.GetType("EFanPlanPh04.basSetData", True).InvokeMember("SetHinmei", BindingFlags.InvokeMethod Or mcFlags, Nothing, Nothing, New Object() {strHinban}))
-    End Function
-
-    ' Disposes the default instances the test used and closes the project database, without the
-    ' main form's closing path (which would copy the project).
-    Private Shared Sub CloseAll()
-        Dim forms As Object = MyForms()
-
-        For Each fi As FieldInfo In forms.GetType().GetFields(mcFlags)
-            If GetType(Form).IsAssignableFrom(fi.FieldType) AndAlso fi.GetValue(forms) IsNot Nothing Then
-                DirectCast(fi.GetValue(forms), Form).Dispose()
-                fi.SetValue(forms, Nothing)
-            End If
-        Next
-        Dim cnProject As Object = GetGlobal("basFanPlanning", "gcnDatabase")
-        cnProject.Close()
-    End Sub
-
-    '===============================================================================
-    '  Dialogs
-    '===============================================================================
-
-    ' Answers the modal dialogs as they open: each tick takes the topmost modal form once, runs its
-    ' first activation when no window manager gave it one, notes its name and runs the action
-    ' queued for it (unexpected dialogs and message boxes are cancelled; a failed action is kept).
-    Private Class DialogDriver
-        Public ReadOnly Seen As New List(Of String)
-        Public Failure As Exception
-        Private ReadOnly mActions As New Dictionary(Of String, Queue(Of Action(Of Form)))
-        Private ReadOnly mDone As New List(Of Form)
-        Private WithEvents mTimer As System.Windows.Forms.Timer
-
-        Public Sub Add(ByVal strName As String, ByVal act As Action(Of Form))
-            If Not mActions.ContainsKey(strName) Then mActions(strName) = New Queue(Of Action(Of Form))
-            mActions(strName).Enqueue(act)
-        End Sub
-
-        Public Sub Start()
-            mTimer = New System.Windows.Forms.Timer With {.Interval = 200}
-            mTimer.Start()
-        End Sub
-
-        Public Sub [Stop]()
-            If mTimer IsNot Nothing Then mTimer.Stop()
-        End Sub
-
-        Private Sub mTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles mTimer.Tick
-            Dim top As Form = Nothing
-            Dim strName As String
-
-            mDone.RemoveAll(Function(f) f.IsDisposed OrElse Not f.Visible)
-            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                If f.Visible AndAlso f.Modal Then top = f
-            Next
-            If top Is Nothing OrElse mDone.Contains(top) Then Exit Sub
-            mDone.Add(top)
-
-            If top.GetType().Assembly Is mAsm Then
-                strName = top.GetType().Name
-                EnsureActivated(top)
-                Seen.Add(strName)
-            Else
-                strName = "MessageBox"
-                Seen.Add(strName & ":" & top.Text)
-            End If
-            Dim act As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Cancel
-            If mActions.ContainsKey(strName) AndAlso mActions(strName).Count > 0 Then act = mActions(strName).Dequeue()
-            ' Run from the message loop, so that a dialog the action opens is answered by later ticks.
-            top.BeginInvoke(Sub()
-                                Try
-                                    act(top)
-                                Catch ex As Exception
-                                    If Failure Is Nothing Then Failure = ex
-                                    top.DialogResult = DialogResult.Cancel
-                                End Try
-                            End Sub)
-        End Sub
-    End Class
-
-    Private Shared Sub EnsureActivated(ByVal f As Form)
-        If CStr(f.Tag) = "Initialize" Then
-            GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
-        End If
-    End Sub
-
-    Private Shared Sub ClickButton(ByVal f As Object, ByVal strName As String)
-        DirectCast(Ctl(f, strName), Button).PerformClick()
-    End Sub
-
-    ' A control of a form by its name (WithEvents fields are properties).
-    Private Shared Function Ctl(ByVal f As Object, ByVal strName As String) As Control
-        Dim pi As PropertyInfo = f.GetType().GetProperty(strName, mcFlags)
-        If pi IsNot Nothing Then Return DirectCast(pi.GetValue(f), Control)
-        Return DirectCast(f, Control).Controls.Find(strName, True)(0)
-    End Function
-
-    Private Shared Function Grid(ByVal f As Object, ByVal strName As String) As Object
-        Return Ctl(f, strName)
-    End Function
-
-    Private Shared Sub InvokeHandler(ByVal f As Form, ByVal strName As String, ByVal sender As Object)
-        f.GetType().GetMethod(strName, mcFlags).Invoke(f, New Object() {sender, EventArgs.Empty})
-    End Sub
-
-    ' Runs the body on its own STA thread with a message loop of its own, as the program's UI thread.
-    Private Shared Sub RunUi(ByVal driver As DialogDriver, ByVal body As Action)
-        Dim err As Exception = Nothing
-        Dim th As New Thread(Sub()
-                                 Try
-                                     body()
-                                 Catch ex As Exception
-                                     err = ex
-                                 End Try
-                                 ' A failed dialog action is the cause of what follows it.
-                                 If driver IsNot Nothing AndAlso driver.Failure IsNot Nothing Then err = driver.Failure
-                                 Try
-                                     If driver IsNot Nothing Then driver.Stop()
-                                     CloseAll()
-                                 Catch ex As Exception
-                                     If err Is Nothing Then err = ex
-                                 End Try
-                             End Sub)
-        th.IsBackground = True
-        th.SetApartmentState(ApartmentState.STA)
-        th.Start()
-        If Not th.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("The program's dialogs did not finish.")
-        If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(If(TypeOf err Is TargetInvocationException, err.InnerException, err)).Throw()
-    End Sub
-
-    '===============================================================================
-    '  Reflection and databases
-    '===============================================================================
-
-    Private Shared Function MyForms() As Object
-        Return mAsm.GetType("EFanPlanPh04.My.MyProject", True).GetProperty("Forms", mcFlags).GetValue(Nothing)
-    End Function
-
-    ' The program's default instance (My.Forms.<name>), as its modules use it.
-    Private Shared Function DefaultForm(ByVal strName As String) As Form
-        Dim forms As Object = MyForms()
-        Return DirectCast(forms.GetType().GetProperty(strName, mcFlags).GetValue(forms), Form)
-    End Function
-
-    Private Shared Function GetGlobal(ByVal strModule As String, ByVal strName As String) As Object
-        Return mAsm.GetType("EFanPlanPh04." & strModule, True).GetField(strName, mcFlags).GetValue(Nothing)
-    End Function
-
-    Private Shared Sub SetGlobal(ByVal strModule As String, ByVal strName As String, ByVal objValue As Object)
-        mAsm.GetType("EFanPlanPh04." & strModule, True).GetField(strName, mcFlags).SetValue(Nothing, objValue)
-    End Sub
-
-    Private Shared Sub SetMember(ByVal obj As Object, ByVal strName As String, ByVal objValue As Object)
-        Dim fi As FieldInfo = obj.GetType().GetField(strName, mcFlags)
-        fi.SetValue(obj, Convert.ChangeType(objValue, fi.FieldType))
-    End Sub
-
-    ' Mdata folder built beside the program (CodeBase: the runner may run a shadow copy).
-    Private Shared Function MdataFolder() As String
-        Return Path.Combine(Path.GetDirectoryName(New Uri(mAsm.CodeBase).LocalPath), "Mdata")
-    End Function
-
-    Private Shared Sub Execute(ByVal strDb As String, ByVal strSql As String)
-        Using cn As New SqliteConnection("Data Source=" & strDb)
-            cn.Open()
-            Using cmd As New SqliteCommand(strSql, cn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
-    ' The rows of a query, columns joined by "|", rows by ";".
-    Private Shared Function ReadRows(ByVal strDb As String, ByVal strSql As String) As String
-        Dim lst As New List(Of String)
-
-        Using cn As New SqliteConnection("Data Source=" & strDb)
-            cn.Open()
-            Using cmd As New SqliteCommand(strSql, cn)
-                Using rd As SqliteDataReader = cmd.ExecuteReader()
-                    Do While rd.Read()
-                        lst.Add(String.Join("|", Enumerable.Range(0, rd.FieldCount).Select(Function(i) rd(i).ToString())))
-                    Loop
-                End Using
-            End Using
-        End Using
-        Return String.Join(";", lst)
-    End Function
 End Class

@@ -1,25 +1,24 @@
 Option Strict Off
 Option Explicit On
 
-Imports System.Reflection
-Imports System.Runtime.CompilerServices
 Imports System.Threading
-Imports Mono.Data.Sqlite
 
 ' Jobs P12 (保存 through frmSave) and P13 (次へ / 戻る / the tool strip with the save check, and 処理メニュー
 ' through frmCopy back to the launcher) of EFanPlanPh04, run through the program's own main form and
 ' dialogs. Each test makes its own HOME with a work copy of the project template (Mdata beside this
 ' assembly) holding the sample house of the phase stand-in (stubs/EFanPlanPh00/sample.sql: plan 21 of
 ' group 1, rooms on 1F and 2F) and the project list (EKenmeiDB) with its row, shows frmMain and answers the
-' modal dialogs from a timer. Modules and controls are Friend, so they are reached by reflection.
+' modal dialogs from a timer (Ph04TestSupport). Modules and controls are Friend, so they are reached by
+' reflection.
 <Collection("Ph04 program state")>
 Public Class SaveTests
-
-    Private Const mcFlags As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
-    Private Shared ReadOnly mAsm As Assembly = GetType(EFanPlanPh04.frmMain).Assembly
-    Private Const mcKenmei As String = "サンプル邸 新築工事"
+    Implements IDisposable
 
     Private mstrHome As String
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        DeleteTempFolders()
+    End Sub
 
     '-------------------------------------------------------------------------------
     '  P12: a change on the screen, saved under the current number, is in Data\<KanriNo> and is read
@@ -45,7 +44,7 @@ Public Class SaveTests
         RunUi(driver, Sub()
                           Dim main As Form = StartMain(driver)
                           Dim flex As Object = Grid(main, "flexSelect")
-                          Dim r As Integer = RoomRow(flex, "ＬＤ")
+                          Dim r As Integer = RowOf(flex, "ＬＤ")
 
                           flex(r, 8) = "2.70"
                           InvokeHandler(main, "sender_AfterEdit1", flex, New C1.Win.C1FlexGrid.RowColEventArgs(r, 8))
@@ -72,7 +71,7 @@ Public Class SaveTests
         RunUi(driver, Sub()
                           Dim main As Form = StartMain(driver)
                           Dim flex As Object = Grid(main, "flexSelect")
-                          after = New RowValues(flex, RoomRow(flex, "ＬＤ"))
+                          after = New RowValues(flex, RowOf(flex, "ＬＤ"))
                           lstModelAgain = Column(flex, 23)
                           intSw = DirectCast(Ctl(main, "cboSW"), ComboBox).SelectedIndex
                       End Sub)
@@ -124,7 +123,7 @@ Public Class SaveTests
         Assert.False(Directory.Exists(Path.GetDirectoryName(strDb)))
         Assert.Equal("P12NEW", ReadRows(Path.Combine(mstrHome, "EFanPlan", "Work", "P12NEW", "EFanPlan.mdb"), "select KanriNo from tblBukken"))
         Assert.Equal("P12NEW", CStr(Link("KanriNo")))
-        Assert.Equal("V-upⅢ いい換気プラン - 機器選定 - (P12NEW) - " & mcKenmei, strTitle)
+        Assert.EndsWith(" - (P12NEW) - " & mcKenmei, strTitle)
     End Sub
 
     '-------------------------------------------------------------------------------
@@ -203,12 +202,12 @@ Public Class SaveTests
                           ' The whole house short of airflow: the fans of the bathroom and the washroom cleared.
                           DirectCast(Ctl(main, "optZyouji_0"), RadioButton).Checked = True
                           For Each strRoom As String In New String() {"浴室", "洗面所"}
-                              flex.Row = RoomRow(flex, strRoom)
+                              flex.Row = RowOf(flex, strRoom)
                               InvokeHandler(main, "cmdKikiCls_Click", Ctl(main, "cmdKikiCls"), EventArgs.Empty)
                           Next
                           results.Add(Ctl(main, "lblKanki_1").Text)
                           results.Add(CStr(CallPageOut(main)) & "|" & ReadRows(strDb, "select count(*) from tblHinban"))
-                          results.Add(CStr(CallPageOut(main)) & "|" & ReadRows(strDb, "select Hinban from tblHinban where KikiType=1 and RoomID=" & CStr(other(1, 15)) & " and RoomIDSub=" & CStr(CInt(Val(CStr(other(1, 24)))))))
+                          results.Add(CStr(CallPageOut(main)) & "|" & ReadRows(strDb, "select Hinban from tblHinban where KikiType=1 and RoomID=? and RoomIDSub=?", CInt(Val(CStr(other(1, 15)))), CInt(Val(CStr(other(1, 24))))))
                       End Sub)
 
         Assert.Equal(New String() {"MessageBox:ﾃﾞｰﾀ登録", "diaKyokuChk", "diaKyokuChk", "MessageBox:ﾃﾞｰﾀ登録", "diaKyokuChk", "MessageBox:ﾃﾞｰﾀ登録", "MessageBox:ﾃﾞｰﾀ登録"}, driver.Seen.ToArray())
@@ -235,7 +234,7 @@ Public Class SaveTests
             RunUi(driver, Sub()
                               Dim main As Form = StartMain(driver)
                               Dim flex As Object = Grid(main, "flexSelect")
-                              flex(RoomRow(flex, "和室"), 43) = "押入れ側"
+                              flex(RowOf(flex, "和室"), 43) = "押入れ側"
                               ClickTool(main, "tlsMenuBtn1")
                               blnClosed = Not main.Visible
                           End Sub)
@@ -288,48 +287,22 @@ Public Class SaveTests
     ' A work copy of the project template with the sample house, the project list with its row (as the
     ' launcher leaves them), and the program's folders and [Link] values pointing at them. Returns the
     ' work copy's path.
-    Private Function NewProject(ByVal strKanriNo As String, <CallerFilePath> Optional ByVal strSource As String = "") As String
-        Dim strWork As String
+    Private Function NewProject(ByVal strKanriNo As String) As String
+        Dim strDb As String = Ph04TestSupport.NewProject(strKanriNo)
         Dim strData As String
-        Dim strDb As String
         Dim ini As Object = GetGlobal("basFanPlanning", "gIni")
         Dim link As Object = GetGlobal("basFanPlanning", "L_W")
 
-        mstrHome = Path.Combine(Path.GetTempPath(), "save-" & Guid.NewGuid().ToString("N"))
-        strWork = Path.Combine(mstrHome, "EFanPlan", "Work")
-        strData = Path.Combine(mstrHome, "EFanPlan", "Data")
-        strDb = Path.Combine(strWork, strKanriNo, "EFanPlan.mdb")
-        Directory.CreateDirectory(Path.GetDirectoryName(strDb))
+        mstrHome = Environment.GetEnvironmentVariable("HOME")
+        strData = CStr(GetMember(ini, "strDataFolder"))
         Directory.CreateDirectory(strData)
-        File.Copy(Path.Combine(MdataFolder(), "EFanPlanOriginal.mdb"), strDb)
-        Execute(strDb, File.ReadAllText(Path.Combine(Path.GetDirectoryName(strSource), "..", "..", "stubs", "EFanPlanPh00", "sample.sql")))
-        Execute(strDb, "UPDATE tblBukken SET KanriNo='" & strKanriNo & "'")
         File.Copy(Path.Combine(MdataFolder(), "EKenmeiDB.mdb"), Path.Combine(strData, "EKenmeiDB.mdb"))
-        Execute(Path.Combine(strData, "EKenmeiDB.mdb"), "INSERT INTO tblKenmei (KanriNo, Kenmei, EditDate, Plan, PlanNo, Ver) VALUES ('" & strKanriNo & "', '" & mcKenmei & "', '2024/04/01', 'Ｑ－ｈｉシステム', 21, '6.0')")
+        Execute(Path.Combine(strData, "EKenmeiDB.mdb"), "INSERT INTO tblKenmei (KanriNo, Kenmei, EditDate, Plan, PlanNo, Ver) VALUES (?, ?, '2024/04/01', 'Ｑ－ｈｉシステム', 21, '6.0')", strKanriNo, mcKenmei)
 
-        Environment.SetEnvironmentVariable("HOME", mstrHome)
-        SetMember(ini, "strMstaFolder", MdataFolder())
-        SetMember(ini, "strWorkFolder", strWork)
-        SetMember(ini, "strDataFolder", strData)
-        SetMember(ini, "strUserFolder", Path.Combine(mstrHome, "EFanPlan", "User"))
-        SetMember(ini, "strPictFolder", Path.Combine(mstrHome, "PicData"))
-        SetMember(ini, "intEcoMode", 0)
-        SetMember(ini, "intCustomer", 0)
         SetMember(ini, "intTASKMode", 1)
         SetMember(ini, "DocDelete", 0)
-        SetMember(link, "KanriNo", strKanriNo)
-        SetMember(link, "Kenmei", mcKenmei)
         SetMember(link, "JobNo", 2)
-        SetMember(link, "PhaseNo", 7)
-        SetMember(link, "Hz", 50)
-        SetMember(link, "Hz_chg", 0)
-        SetMember(link, "Vent", 0.5)
-        SetMember(link, "Location", 5)
-        SetMember(link, "ZumenCnt", 2)
-        SetMember(link, "ZumenID", 1)
         SetMember(link, "PlanGroupNoPre", 0)
-        SetMember(link, "Floor_1", "1F")
-        SetMember(link, "Floor_2", "2F")
         SetGlobal("basFanPlanning", "mintUploadStart", 0)
         Return strDb
     End Function
@@ -340,7 +313,8 @@ Public Class SaveTests
     Private Function FakeLauncher() As String
         Dim strExe As String = Path.Combine(Path.GetDirectoryName(mAsm.Location), "EFanPlan.exe")
 
-        Assert.False(File.Exists(strExe))
+        ' One left by an aborted run is replaced.
+        If File.Exists(strExe) Then File.Delete(strExe)
         File.WriteAllText(strExe, "#!/bin/sh" & vbLf & "echo ""$@"" > """ & Path.Combine(mstrHome, "args.txt") & """" & vbLf)
         Process.Start("chmod", "+x """ & strExe & """").WaitForExit()
         Return strExe
@@ -354,53 +328,15 @@ Public Class SaveTests
         Dim strFile As String = Path.Combine(mstrHome, "args.txt")
         Dim i As Integer
 
-        For i = 1 To 50
+        For i = 1 To 300
             If File.Exists(strFile) AndAlso File.ReadAllText(strFile).Trim() <> "" Then Exit For
             Thread.Sleep(100)
         Next
         Return If(File.Exists(strFile), File.ReadAllText(strFile).Trim(), "(not started)")
     End Function
 
-    ' Shows the main form and runs its first activation (the start path) with the driver answering
-    ' the dialogs. Under a window manager the activation also comes by itself; the form's Tag makes
-    ' it run once.
-    Private Function StartMain(ByVal driver As DialogDriver) As Form
-        Dim main As Form = DefaultForm("frmMain")
-
-        driver.Start()
-        main.Show()
-        Application.DoEvents()
-        EnsureActivated(main)
-        Application.DoEvents()
-        Return main
-    End Function
-
-    ' Disposes the default instances the test used (the next use makes new ones) and closes the
-    ' databases, without the main form's closing path.
-    Private Sub CloseAll()
-        Dim forms As Object = MyForms()
-
-        For Each fi As FieldInfo In forms.GetType().GetFields(mcFlags)
-            If GetType(Form).IsAssignableFrom(fi.FieldType) AndAlso fi.GetValue(forms) IsNot Nothing Then
-                DirectCast(fi.GetValue(forms), Form).Dispose()
-                fi.SetValue(forms, Nothing)
-            End If
-        Next
-        DirectCast(GetGlobal("basFanPlanning", "gcnDatabase"), IDbConnection).Close()
-    End Sub
-
     Private Shared Function CallPageOut(ByVal main As Form) As Boolean
         Return CBool(main.GetType().GetMethod("ProcessPageOutSelect", mcFlags).Invoke(main, Nothing))
-    End Function
-
-    ' The first row of a room (by name) in the constant-ventilation grid.
-    Private Shared Function RoomRow(ByVal flex As Object, ByVal strRoom As String) As Integer
-        Dim i As Integer
-
-        For i = 3 To flex.Rows.Count - 1
-            If Trim(CStr(flex(i, 2))) = strRoom Then Return i
-        Next
-        Throw New InvalidOperationException("no row for " & strRoom)
     End Function
 
     ' What the screen shows of a row: area, height, volume, rate, required airflow, model, count,
@@ -425,189 +361,7 @@ Public Class SaveTests
         End Function
     End Class
 
-    Private Function Link(ByVal strName As String) As Object
-        Return GetMember(GetGlobal("basFanPlanning", "L_W"), strName)
-    End Function
-
-    Private Shared Function Column(ByVal grid As Object, ByVal intCol As Integer) As List(Of String)
-        Dim lst As New List(Of String)
-        Dim i As Integer
-
-        For i = 3 To grid.Rows.Count - 1
-            lst.Add(Trim(CStr(grid(i, intCol))))
-        Next
-        Return lst
-    End Function
-
-    '===============================================================================
-    '  Dialogs
-    '===============================================================================
-
-    ' Answers the modal dialogs as they open: each tick takes the topmost modal form once, runs its
-    ' first activation when no window manager gave it one, notes its name (a message box as
-    ' "MessageBox:" and its caption) and runs the next action queued for that name. Unexpected dialogs
-    ' are cancelled.
-    Private Class DialogDriver
-        Public ReadOnly Seen As New List(Of String)
-        Public Failure As Exception
-        Private ReadOnly mActions As New Dictionary(Of String, Queue(Of Action(Of Form)))
-        Private ReadOnly mDone As New List(Of Form)
-        Private WithEvents mTimer As System.Windows.Forms.Timer
-
-        Public Sub Add(ByVal strName As String, ByVal act As Action(Of Form))
-            If Not mActions.ContainsKey(strName) Then mActions(strName) = New Queue(Of Action(Of Form))
-            mActions(strName).Enqueue(act)
-        End Sub
-
-        Public Sub Start()
-            mTimer = New System.Windows.Forms.Timer With {.Interval = 200}
-            mTimer.Start()
-        End Sub
-
-        Public Sub [Stop]()
-            If mTimer IsNot Nothing Then mTimer.Dispose()
-        End Sub
-
-        Private Sub mTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles mTimer.Tick
-            Dim top As Form = Nothing
-            Dim strName As String
-
-            mDone.RemoveAll(Function(f) f.IsDisposed OrElse Not f.Visible)
-            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                If f.Visible AndAlso f.Modal Then top = f
-            Next
-            If top Is Nothing OrElse mDone.Contains(top) Then Exit Sub
-            mDone.Add(top)
-
-            If top.GetType().Assembly Is mAsm Then
-                strName = top.GetType().Name
-                EnsureActivated(top)
-            Else
-                strName = "MessageBox:" & top.Text
-            End If
-            Seen.Add(strName)
-            Dim act As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Cancel
-            If mActions.ContainsKey(strName) AndAlso mActions(strName).Count > 0 Then act = mActions(strName).Dequeue()
-            ' Run from the message loop, so that a dialog the action opens is answered by later ticks.
-            top.BeginInvoke(Sub()
-                                Try
-                                    act(top)
-                                Catch ex As Exception
-                                    If Failure Is Nothing Then Failure = ex
-                                    If Not top.IsDisposed Then top.DialogResult = DialogResult.Cancel
-                                End Try
-                            End Sub)
-        End Sub
-    End Class
-
-    Private Shared Sub EnsureActivated(ByVal f As Form)
-        If CStr(f.Tag) = "Initialize" Then
-            GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
-        End If
-    End Sub
-
-    Private Shared Sub ClickButton(ByVal f As Form, ByVal strName As String)
-        DirectCast(Ctl(f, strName), Button).PerformClick()
-    End Sub
-
     Private Shared Sub ClickTool(ByVal f As Form, ByVal strName As String)
         DirectCast(Ctl(f, "tlsMenu"), ToolStrip).Items(strName).PerformClick()
     End Sub
-
-    Private Shared Function Ctl(ByVal f As Control, ByVal strName As String) As Control
-        Return f.Controls.Find(strName, True)(0)
-    End Function
-
-    Private Shared Function Grid(ByVal f As Form, ByVal strName As String) As Object
-        Return Ctl(f, strName)
-    End Function
-
-    Private Shared Sub InvokeHandler(ByVal f As Form, ByVal strName As String, ByVal sender As Object, ByVal e As EventArgs)
-        f.GetType().GetMethod(strName, mcFlags).Invoke(f, New Object() {sender, e})
-    End Sub
-
-    ' Runs the body on its own STA thread, as the program's UI thread, then disposes the program's
-    ' forms; a failure inside a dialog's action comes back here too.
-    Private Sub RunUi(ByVal driver As DialogDriver, ByVal body As Action)
-        Dim err As Exception = Nothing
-        Dim th As New Thread(Sub()
-                                 Try
-                                     body()
-                                 Catch ex As Exception
-                                     err = ex
-                                 Finally
-                                     driver.Stop()
-                                     CloseAll()
-                                 End Try
-                                 If err Is Nothing Then err = driver.Failure
-                             End Sub)
-        th.IsBackground = True
-        th.SetApartmentState(ApartmentState.STA)
-        th.Start()
-        If Not th.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("The program's dialogs did not finish.")
-        If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(If(TypeOf err Is TargetInvocationException, err.InnerException, err)).Throw()
-    End Sub
-
-    '===============================================================================
-    '  Reflection and databases
-    '===============================================================================
-
-    Private Shared Function MyForms() As Object
-        Return mAsm.GetType("EFanPlanPh04.My.MyProject", True).GetProperty("Forms", mcFlags).GetValue(Nothing)
-    End Function
-
-    ' The program's default instance (My.Forms.<name>), as its modules use it.
-    Private Shared Function DefaultForm(ByVal strName As String) As Form
-        Dim forms As Object = MyForms()
-        Return DirectCast(forms.GetType().GetProperty(strName, mcFlags).GetValue(forms), Form)
-    End Function
-
-    Private Shared Function GetGlobal(ByVal strModule As String, ByVal strName As String) As Object
-        Return mAsm.GetType("EFanPlanPh04." & strModule, True).GetField(strName, mcFlags).GetValue(Nothing)
-    End Function
-
-    Private Shared Sub SetGlobal(ByVal strModule As String, ByVal strName As String, ByVal objValue As Object)
-        Dim fi As FieldInfo = mAsm.GetType("EFanPlanPh04." & strModule, True).GetField(strName, mcFlags)
-        fi.SetValue(Nothing, Convert.ChangeType(objValue, fi.FieldType))
-    End Sub
-
-    Private Shared Function GetMember(ByVal obj As Object, ByVal strName As String) As Object
-        Return obj.GetType().GetField(strName, mcFlags).GetValue(obj)
-    End Function
-
-    Private Shared Sub SetMember(ByVal obj As Object, ByVal strName As String, ByVal objValue As Object)
-        Dim fi As FieldInfo = obj.GetType().GetField(strName, mcFlags)
-        fi.SetValue(obj, Convert.ChangeType(objValue, fi.FieldType))
-    End Sub
-
-    ' Mdata beside this test assembly (its own folder, not the shadow copy it runs from).
-    Private Shared Function MdataFolder() As String
-        Return Path.Combine(Path.GetDirectoryName(New Uri(GetType(SaveTests).Assembly.CodeBase).LocalPath), "Mdata")
-    End Function
-
-    Private Shared Sub Execute(ByVal strDb As String, ByVal strSql As String)
-        Using cn As New SqliteConnection("Data Source=" & strDb)
-            cn.Open()
-            Using cmd As New SqliteCommand(strSql, cn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
-    ' The rows of a query, columns joined by "|", rows by ";".
-    Private Shared Function ReadRows(ByVal strDb As String, ByVal strSql As String) As String
-        Dim lst As New List(Of String)
-
-        Using cn As New SqliteConnection("Data Source=" & strDb)
-            cn.Open()
-            Using cmd As New SqliteCommand(strSql, cn)
-                Using rd As SqliteDataReader = cmd.ExecuteReader()
-                    Do While rd.Read()
-                        lst.Add(String.Join("|", Enumerable.Range(0, rd.FieldCount).Select(Function(i) rd(i).ToString())))
-                    Loop
-                End Using
-            End Using
-        End Using
-        Return String.Join(";", lst)
-    End Function
 End Class

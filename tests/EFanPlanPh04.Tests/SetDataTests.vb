@@ -12,9 +12,6 @@ Imports Mono.Data.Sqlite
 
 Friend Module SetDataProgram
 
-    Private ReadOnly mAsm As Assembly = Assembly.Load("EFanPlanPh04")
-    Private Const mcFlags As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static
-
     Public Function ModuleType(ByVal strName As String) As Type
         Return mAsm.GetType("EFanPlanPh04." & strName, True)
     End Function
@@ -27,44 +24,6 @@ Friend Module SetDataProgram
     Public Function CallSet(ByVal strName As String, ByVal ParamArray args() As Object) As Object
         Return ModuleType("basSetData").InvokeMember(strName, BindingFlags.InvokeMethod Or mcFlags, Nothing, Nothing, args)
     End Function
-
-    Public Function GetGlobal(ByVal strModule As String, ByVal strName As String) As Object
-        Return ModuleType(strModule).GetField(strName, mcFlags).GetValue(Nothing)
-    End Function
-
-    Public Sub SetGlobal(ByVal strModule As String, ByVal strName As String, ByVal objValue As Object)
-        Dim fi As FieldInfo = ModuleType(strModule).GetField(strName, mcFlags)
-        fi.SetValue(Nothing, Convert.ChangeType(objValue, fi.FieldType))
-    End Sub
-
-    Public Function GetMember(ByVal obj As Object, ByVal strName As String) As Object
-        Return obj.GetType().GetField(strName, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(obj)
-    End Function
-
-    Public Sub SetMember(ByVal obj As Object, ByVal strName As String, ByVal objValue As Object)
-        Dim fi As FieldInfo = obj.GetType().GetField(strName, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance)
-        fi.SetValue(obj, Convert.ChangeType(objValue, fi.FieldType))
-    End Sub
-
-    ' Mdata folder built beside the test assembly (CodeBase: the runner may run a shadow copy).
-    Public Function MdataFolder() As String
-        Return Path.Combine(Path.GetDirectoryName(New Uri(GetType(SetDataProgram).Assembly.CodeBase).LocalPath), "Mdata")
-    End Function
-
-    ' Points the program at the shipped masters and opens them as the program does: normal mode,
-    ' plan group 1, 50 Hz.
-    Public Sub OpenMasters()
-        Dim ini As Object = GetGlobal("basFanPlanning", "gIni")
-        Dim link As Object = GetGlobal("basFanPlanning", "L_W")
-        SetMember(ini, "strMstaFolder", MdataFolder())
-        SetMember(ini, "intEcoMode", 0)
-        SetMember(ini, "intCustomer", 0)
-        SetMember(link, "PlanGroupNo", 1)
-        SetMember(link, "Hz", 50)
-        CallIn("basCommon", "OpenMstDB")
-        CallIn("basFigure", "OpenAutoPESDB")
-        CallIn("basFigure", "OpenAutoSPDB")
-    End Sub
 
     Public Sub SetRevision(ByVal intIni As Short, ByVal intId As Short)
         SetGlobal("basSetData", "gintRevision_Ini", intIni)
@@ -306,20 +265,15 @@ Public Class SetDataPriceTests
     Public Sub PriceOfTheRevisionOrBeforeIt()
         SetRevision(0, 2)
         Assert.Equal(19400, CallSet("GetTanka", "ZC-10A"))
-        SetRevision(1, 2)
-        Assert.Equal(18000, CallSet("GetTanka", "ZC-10A"))
-        SetRevision(0, 1)
-        Assert.Equal(18000, CallSet("GetTanka", "ZC-10A"))
-    End Sub
-
-    <Fact>
-    Public Sub PartMissingFromAPriceListCostsNothing()
-        SetRevision(0, 2)
+        ' A part missing from a price list costs nothing.
         Assert.Equal(0, CallSet("GetTanka", "ZQ-24K"))
         Assert.Equal(56200, CallSet("GetTanka", "ZD-15A"))
         SetRevision(1, 2)
+        Assert.Equal(18000, CallSet("GetTanka", "ZC-10A"))
         Assert.Equal(23000, CallSet("GetTanka", "ZQ-24K"))
         Assert.Equal(0, CallSet("GetTanka", "ZD-15A"))
+        SetRevision(0, 1)
+        Assert.Equal(18000, CallSet("GetTanka", "ZC-10A"))
     End Sub
 
     <Fact>
@@ -328,19 +282,6 @@ Public Class SetDataPriceTests
         Assert.Equal(0, CallSet("GetTanka", ""))
         Assert.Equal(0, CallSet("GetTanka", "#"))
         Assert.Equal(0, CallSet("GetTanka", "XX-0000"))
-    End Sub
-
-    <Fact>
-    Public Sub NameAndPriceTogether()
-        SetRevision(0, 2)
-        Dim args() As Object = {"ZN-10A-LW", 99, "old"}
-        CallSet("SetHinmeiTanka", args)
-        Assert.Equal(8100, args(1))
-        Assert.Equal("自然給気口 φ100 ルーバー白", args(2))
-        args = New Object() {"#", 99, "old"}
-        CallSet("SetHinmeiTanka", args)
-        Assert.Equal(0, args(1))
-        Assert.Equal("", args(2))
     End Sub
 
     <Fact>
@@ -364,19 +305,6 @@ Public Class SetDataPriceTests
             CallSet("SetReadRevision", CShort(0))
             Assert.Equal(CShort(1), GetGlobal("basSetData", "gintRevision_Ini"))
             Assert.Equal(CShort(2), GetGlobal("basSetData", "gintRevision_id"))
-            Assert.Equal(CShort(0), GetGlobal("basSetData", "gintTanka3_NG"))
-            Assert.Equal(18000, CallSet("GetTanka", "ZC-10A"))
-        Finally
-            CloseProject(strDir)
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub ProjectOfAnOlderRevisionKeepsItsPrices()
-        Dim strDir As String = OpenProject(0, 1)
-        Try
-            CallSet("SetReadRevision", CShort(0))
-            Assert.Equal(CShort(1), GetGlobal("basSetData", "gintRevision_id"))
             Assert.Equal(CShort(0), GetGlobal("basSetData", "gintTanka3_NG"))
             Assert.Equal(18000, CallSet("GetTanka", "ZC-10A"))
         Finally

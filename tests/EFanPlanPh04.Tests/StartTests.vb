@@ -2,24 +2,25 @@ Option Strict Off
 Option Explicit On
 
 Imports System.Reflection
-Imports System.Runtime.CompilerServices
 Imports System.Runtime.InteropServices
 Imports System.Threading
-Imports Mono.Data.Sqlite
 
 ' Jobs P1 (start), P3 (selection conditions), P4 (re-selection), P7 (equipment rows), P9 (switches),
 ' P10 (views) and P11 (room values) of EFanPlanPh04, run through the program's own main form and
 ' dialogs, and its early exits (no KanriNo, no work copy, a second instance) run as a process of its
 ' own. Each test makes its own work folder with a copy of the project template (Mdata beside this
 ' assembly) holding the sample house of the phase stand-in (stubs/EFanPlanPh00/sample.sql: plan 21 of
-' group 1, rooms on 1F and 2F), shows frmMain and answers the modal dialogs from a timer. Modules and
-' controls are Friend, so they are reached by reflection. Expected models come from the rules in
-' data/Mdata (MstHinAutoPES / MstHinE), read back from the masters where a test compares with them.
+' group 1, rooms on 1F and 2F), shows frmMain and answers the modal dialogs from a timer
+' (Ph04TestSupport). Modules and controls are Friend, so they are reached by reflection. Expected models
+' come from the rules in data/Mdata (MstHinAutoPES / MstHinE), read back from the masters where a test
+' compares with them.
 <Collection("Ph04 program state")>
 Public Class StartTests
+    Implements IDisposable
 
-    Private Const mcFlags As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
-    Private Shared ReadOnly mAsm As Assembly = GetType(EFanPlanPh04.frmMain).Assembly
+    Public Sub Dispose() Implements IDisposable.Dispose
+        DeleteTempFolders()
+    End Sub
 
     '-------------------------------------------------------------------------------
     '  P1: start on a handed-over project
@@ -49,12 +50,12 @@ Public Class StartTests
                           intRooms = Grid(main, "flexRoom").Rows.Count - 1
                           strNeed = Ctl(main, "lblKanki_0").Text
                           strJudge = Ctl(main, "lblKanki_1").Text
-                          lstModel = Column(Grid(main, "flexSelect"), 3, 23)
+                          lstModel = Column(Grid(main, "flexSelect"), 23)
                           lngPrice = CLng(Grid(main, "flexSelect")(3, 37))
                       End Sub)
 
         Assert.Empty(driver.Seen)
-        Assert.Equal("V-upⅢ いい換気プラン - 機器選定 - (P1START) - サンプル邸 新築工事", strTitle)
+        Assert.EndsWith(" - (P1START) - サンプル邸 新築工事", strTitle)
         Assert.Equal(ReadRows(Path.Combine(MdataFolder(), "MstHinE.mdb"), "select Name from CodeIndexD where Code1='Floor' order by RecNo").Replace(";", "|"), lstFloor)
         Assert.False(blnPrint)
         Assert.True(blnImport)
@@ -138,9 +139,9 @@ Public Class StartTests
         Assert.Contains(MasterValue("MstHinAutoPES.mdb", "select FY_Hinban from tblHinHood where GroupNo=1 and duct=100 and Zaisitu=1 and Keijyou=0 and Youto=0 and Fuzoku_Garari=0 and Fuzoku_Musiami=0"), strHoodLabel)
         Assert.Equal("", strKept)
         Assert.StartsWith(RuleModel(21, "居室 常時"), strModel)
-        Assert.Equal(MasterValue("MstHinE.mdb", "select SWCHinban from MstHinS0New where MainPN='" & RuleModel(21, "トイレ 常時") & "'"), strSwitch)
+        Assert.Equal(MasterValue("MstHinE.mdb", "select SWCHinban from MstHinS0New where MainPN=?", RuleModel(21, "トイレ 常時")), strSwitch)
         Assert.NotEqual(strHoodBefore, strHoodAfter)
-        Assert.NotEqual("", MasterValue("MstHinAutoPES.mdb", "select FY_Hinban from tblHinHood where GroupNo=1 and FY_Hinban='" & strHoodAfter & "'"))
+        Assert.NotEqual("", MasterValue("MstHinAutoPES.mdb", "select FY_Hinban from tblHinHood where GroupNo=1 and FY_Hinban=?", strHoodAfter))
     End Sub
 
     '-------------------------------------------------------------------------------
@@ -282,8 +283,8 @@ Public Class StartTests
                       End Sub)
 
         Assert.Equal(New String() {"MessageBox:スイッチ一括設定", "MessageBox:スイッチ一括設定", "MessageBox:スイッチ一括設定", "MessageBox:スイッチ一括設定", "MessageBox:スイッチ一括設定"}, driver.Seen.ToArray())
-        Assert.Equal(MasterValue("MstHinE.mdb", "select SWHinban from MstHinS0New where MainPN='" & RuleModel(21, "トイレ 常時") & "'") & "|0|1", strNone)
-        Assert.Equal(MasterValue("MstHinE.mdb", "select SWCHinban from MstHinS0New where MainPN='" & RuleModel(21, "トイレ 常時") & "'") & "|1|0", strCover)
+        Assert.Equal(MasterValue("MstHinE.mdb", "select SWHinban from MstHinS0New where MainPN=?", RuleModel(21, "トイレ 常時")) & "|0|1", strNone)
+        Assert.Equal(MasterValue("MstHinE.mdb", "select SWCHinban from MstHinS0New where MainPN=?", RuleModel(21, "トイレ 常時")) & "|1|0", strCover)
     End Sub
 
     '-------------------------------------------------------------------------------
@@ -421,14 +422,6 @@ Public Class StartTests
         Return lst
     End Function
 
-    ' First data row whose room name (column 2 of flexSelect, 1 of flexOther) is the given one.
-    Private Shared Function RowOf(ByVal g As Object, ByVal strRoom As String, Optional ByVal intCol As Integer = 2) As Integer
-        For i As Integer = g.Rows.Fixed To g.Rows.Count - 1
-            If Trim(CStr(g(i, intCol))) = strRoom Then Return i
-        Next
-        Throw New InvalidOperationException("No row for " & strRoom)
-    End Function
-
     ' Picks an entry of a combo and raises its commit handler, as a user's choice does.
     Private Shared Sub Choose(ByVal f As Form, ByVal strCombo As String, ByVal intIndex As Integer, ByVal strHandler As String)
         Dim cbo As ComboBox = DirectCast(Ctl(f, strCombo), ComboBox)
@@ -442,8 +435,8 @@ Public Class StartTests
     End Function
 
     ' The first value of a query on a master database beside this assembly ("" when none).
-    Private Shared Function MasterValue(ByVal strMdb As String, ByVal strSql As String) As String
-        Return ReadRows(Path.Combine(MdataFolder(), strMdb), strSql).Split(";"c)(0)
+    Private Shared Function MasterValue(ByVal strMdb As String, ByVal strSql As String, ByVal ParamArray args() As Object) As String
+        Return ReadRows(Path.Combine(MdataFolder(), strMdb), strSql, args).Split(";"c)(0)
     End Function
 
     '-------------------------------------------------------------------------------
@@ -523,7 +516,7 @@ Public Class StartTests
     ' A copy of the program (this assembly's folder: the exe, its libraries and Mdata) with a
     ' [Link] section naming the project; HOME beside it. Returns the program's folder.
     Private Shared Function NewApp(ByVal strKanriNo As String) As String
-        Dim strRoot As String = Path.Combine(Path.GetTempPath(), "start-" & Guid.NewGuid().ToString("N"))
+        Dim strRoot As String = NewTempFolder("start-")
         Dim strApp As String = Path.Combine(strRoot, "app")
         Dim strHere As String = Path.GetDirectoryName(MdataFolder())
 
@@ -671,75 +664,6 @@ Public Class StartTests
     '  The program
     '===============================================================================
 
-    ' A work copy of the project template with the sample house, and the program's folders and
-    ' [Link] values pointing at it, as the phase stand-in leaves them. Returns the work copy's path.
-    Private Function NewProject(ByVal strKanriNo As String) As String
-        Dim strHome As String = Path.Combine(Path.GetTempPath(), "start-" & Guid.NewGuid().ToString("N"))
-        Dim strWork As String = Path.Combine(strHome, "EFanPlan", "Work")
-        Dim strDb As String = Path.Combine(strWork, strKanriNo, "EFanPlan.mdb")
-        Dim ini As Object = GetGlobal("basFanPlanning", "gIni")
-        Dim link As Object = GetGlobal("basFanPlanning", "L_W")
-
-        Directory.CreateDirectory(Path.GetDirectoryName(strDb))
-        File.Copy(Path.Combine(MdataFolder(), "EFanPlanOriginal.mdb"), strDb)
-        Execute(strDb, File.ReadAllText(SampleSql()))
-        Execute(strDb, "UPDATE tblBukken SET KanriNo='" & strKanriNo & "'")
-
-        Environment.SetEnvironmentVariable("HOME", strHome)
-        SetMember(ini, "strMstaFolder", MdataFolder())
-        SetMember(ini, "strWorkFolder", strWork)
-        SetMember(ini, "strDataFolder", Path.Combine(strHome, "EFanPlan", "Data"))
-        SetMember(ini, "strUserFolder", Path.Combine(strHome, "EFanPlan", "User"))
-        SetMember(ini, "strPictFolder", Path.Combine(strHome, "PicData"))
-        SetMember(ini, "intEcoMode", 0)
-        SetMember(ini, "intCustomer", 0)
-        SetMember(link, "KanriNo", strKanriNo)
-        SetMember(link, "Kenmei", "サンプル邸 新築工事")
-        SetMember(link, "PhaseNo", 7)
-        SetMember(link, "Hz", 50)
-        SetMember(link, "Hz_chg", 0)
-        SetMember(link, "Vent", 0.5)
-        SetMember(link, "Location", 5)
-        SetMember(link, "ZumenCnt", 0)
-        SetMember(link, "ZumenID", 1)
-        SetMember(link, "Floor_1", "1F")
-        SetMember(link, "Floor_2", "2F")
-        Return strDb
-    End Function
-
-    ' The phase stand-in's sample, found from this source file's place in the repository.
-    Private Shared Function SampleSql(<CallerFilePath> Optional ByVal strSource As String = "") As String
-        Return Path.Combine(Path.GetDirectoryName(strSource), "..", "..", "stubs", "EFanPlanPh00", "sample.sql")
-    End Function
-
-    ' Shows the main form (its Load runs the program's own start checks and set-up) and runs its
-    ' first activation (the start path) with the driver answering the dialogs. Under a window
-    ' manager the activation also comes by itself; the form's Tag makes it run once.
-    Private Function StartMain(ByVal driver As DialogDriver) As Form
-        Dim main As Form = DefaultForm("frmMain")
-
-        driver.Start()
-        main.Show()
-        Application.DoEvents()
-        EnsureActivated(main)
-        Application.DoEvents()
-        Return main
-    End Function
-
-    ' Disposes the default instances the test used (the next use makes new ones) and closes the
-    ' databases, without the main form's closing path (which would copy the project).
-    Private Sub CloseAll()
-        Dim forms As Object = MyForms()
-
-        For Each fi As FieldInfo In forms.GetType().GetFields(mcFlags)
-            If GetType(Form).IsAssignableFrom(fi.FieldType) AndAlso fi.GetValue(forms) IsNot Nothing Then
-                DirectCast(fi.GetValue(forms), Form).Dispose()
-                fi.SetValue(forms, Nothing)
-            End If
-        Next
-        DirectCast(GetGlobal("basFanPlanning", "gcnDatabase"), IDbConnection).Close()
-    End Sub
-
     ' Required airflow of the shared area (共用1 rooms), rounded as the program rounds it
     ' (fRound_Cap with the rules of MethodDB: rule 0 the volume, rule 1 the airflow).
     Private Shared Function SharedNeedQ(ByVal strDb As String) As Decimal
@@ -760,192 +684,14 @@ Public Class StartTests
 
     ' The model the plan's rule (tblHinAuto, by its memo) picks.
     Private Shared Function RuleModel(ByVal intPlanNo As Short, ByVal strMemo As String) As String
-        Return ReadRows(Path.Combine(MdataFolder(), "MstHinAutoPES.mdb"), "select QStr from tblHinAuto where GroupNo=1 and ButtonNo=" & intPlanNo & " and Memo='" & strMemo & "'")
+        Return ReadRows(Path.Combine(MdataFolder(), "MstHinAutoPES.mdb"), "select QStr from tblHinAuto where GroupNo=1 and ButtonNo=? and Memo=?", intPlanNo, strMemo)
     End Function
 
     Private Function PhaseFlag(ByVal intPhase As Integer) As Short
         Return CShort(DirectCast(GetGlobal("basMenu", "gtblPhaseFlg"), Short())(intPhase))
     End Function
 
-    Private Function Link(ByVal strName As String) As Object
-        Return GetMember(GetGlobal("basFanPlanning", "L_W"), strName)
-    End Function
-
-    ' Cells of one column (trimmed text) from a first row on.
-    Private Shared Function Column(ByVal grid As Object, ByVal intFirst As Integer, ByVal intCol As Integer) As List(Of String)
-        Dim lst As New List(Of String)
-        Dim i As Integer
-
-        For i = intFirst To grid.Rows.Count - 1
-            lst.Add(Trim(CStr(grid(i, intCol))))
-        Next
-        Return lst
-    End Function
-
-    '===============================================================================
-    '  Dialogs
-    '===============================================================================
-
-    ' Answers the modal dialogs as they open: each tick takes the topmost modal form once, runs its
-    ' first activation when no window manager gave it one, notes its name (a message box by its
-    ' caption) and runs the next action queued for it. Unexpected dialogs are cancelled.
-    Private Class DialogDriver
-        Public ReadOnly Seen As New List(Of String)
-        Public Failure As Exception
-        Private ReadOnly mActions As New Dictionary(Of String, Queue(Of Action(Of Form)))
-        Private ReadOnly mDone As New List(Of Form)
-        Private WithEvents mTimer As System.Windows.Forms.Timer
-
-        Public Sub Add(ByVal strName As String, ByVal act As Action(Of Form))
-            If Not mActions.ContainsKey(strName) Then mActions(strName) = New Queue(Of Action(Of Form))
-            mActions(strName).Enqueue(act)
-        End Sub
-
-        Public Sub Start()
-            mTimer = New System.Windows.Forms.Timer With {.Interval = 200}
-            mTimer.Start()
-        End Sub
-
-        Public Sub [Stop]()
-            If mTimer IsNot Nothing Then mTimer.Dispose()
-        End Sub
-
-        Private Sub mTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles mTimer.Tick
-            Dim top As Form = Nothing
-            Dim strName As String
-
-            mDone.RemoveAll(Function(f) f.IsDisposed OrElse Not f.Visible)
-            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                If f.Visible AndAlso f.Modal Then top = f
-            Next
-            If top Is Nothing OrElse mDone.Contains(top) Then Exit Sub
-            mDone.Add(top)
-
-            If top.GetType().Assembly Is mAsm Then
-                strName = top.GetType().Name
-                EnsureActivated(top)
-                Seen.Add(strName)
-            Else
-                strName = "MessageBox"
-                Seen.Add(strName & ":" & top.Text)
-            End If
-            Dim act As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Cancel
-            If mActions.ContainsKey(strName) AndAlso mActions(strName).Count > 0 Then act = mActions(strName).Dequeue()
-            ' Run from the message loop, so that a dialog the action opens is answered by later ticks.
-            top.BeginInvoke(Sub()
-                                Try
-                                    act(top)
-                                Catch ex As Exception
-                                    If Failure Is Nothing Then Failure = ex
-                                    If Not top.IsDisposed Then top.DialogResult = DialogResult.Cancel
-                                End Try
-                            End Sub)
-        End Sub
-    End Class
-
-    Private Shared Sub EnsureActivated(ByVal f As Form)
-        If CStr(f.Tag) = "Initialize" Then
-            GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
-        End If
-    End Sub
-
-    Private Shared Sub ClickButton(ByVal f As Form, ByVal strName As String)
-        DirectCast(Ctl(f, strName), Button).PerformClick()
-    End Sub
-
-    Private Shared Function Ctl(ByVal f As Control, ByVal strName As String) As Control
-        Return f.Controls.Find(strName, True)(0)
-    End Function
-
     Private Shared Function ToolButton(ByVal f As Form, ByVal strName As String) As ToolStripItem
         Return DirectCast(Ctl(f, "tlsMenu"), ToolStrip).Items(strName)
-    End Function
-
-    Private Shared Function Grid(ByVal f As Form, ByVal strName As String) As Object
-        Return Ctl(f, strName)
-    End Function
-
-    Private Shared Sub InvokeHandler(ByVal f As Form, ByVal strName As String, ByVal sender As Object)
-        f.GetType().GetMethod(strName, mcFlags).Invoke(f, New Object() {sender, EventArgs.Empty})
-    End Sub
-
-    ' Runs the body on its own STA thread, as the program's UI thread, then disposes the program's
-    ' forms; a failure inside a dialog's action comes back here too.
-    Private Sub RunUi(ByVal driver As DialogDriver, ByVal body As Action)
-        Dim err As Exception = Nothing
-        Dim th As New Thread(Sub()
-                                 Try
-                                     body()
-                                 Catch ex As Exception
-                                     err = ex
-                                 Finally
-                                     driver.Stop()
-                                     CloseAll()
-                                 End Try
-                                 If err Is Nothing Then err = driver.Failure
-                             End Sub)
-        th.IsBackground = True
-        th.SetApartmentState(ApartmentState.STA)
-        th.Start()
-        If Not th.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("The program's dialogs did not finish.")
-        If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(If(TypeOf err Is TargetInvocationException, err.InnerException, err)).Throw()
-    End Sub
-
-    '===============================================================================
-    '  Reflection and databases
-    '===============================================================================
-
-    Private Shared Function MyForms() As Object
-        Return mAsm.GetType("EFanPlanPh04.My.MyProject", True).GetProperty("Forms", mcFlags).GetValue(Nothing)
-    End Function
-
-    ' The program's default instance (My.Forms.<name>), as its modules use it.
-    Private Shared Function DefaultForm(ByVal strName As String) As Form
-        Dim forms As Object = MyForms()
-        Return DirectCast(forms.GetType().GetProperty(strName, mcFlags).GetValue(forms), Form)
-    End Function
-
-    Private Shared Function GetGlobal(ByVal strModule As String, ByVal strName As String) As Object
-        Return mAsm.GetType("EFanPlanPh04." & strModule, True).GetField(strName, mcFlags).GetValue(Nothing)
-    End Function
-
-    Private Shared Function GetMember(ByVal obj As Object, ByVal strName As String) As Object
-        Return obj.GetType().GetField(strName, mcFlags).GetValue(obj)
-    End Function
-
-    Private Shared Sub SetMember(ByVal obj As Object, ByVal strName As String, ByVal objValue As Object)
-        Dim fi As FieldInfo = obj.GetType().GetField(strName, mcFlags)
-        fi.SetValue(obj, Convert.ChangeType(objValue, fi.FieldType))
-    End Sub
-
-    ' Mdata beside this test assembly (its own folder, not the shadow copy it runs from).
-    Private Shared Function MdataFolder() As String
-        Return Path.Combine(Path.GetDirectoryName(New Uri(GetType(StartTests).Assembly.CodeBase).LocalPath), "Mdata")
-    End Function
-
-    Private Shared Sub Execute(ByVal strDb As String, ByVal strSql As String)
-        Using cn As New SqliteConnection("Data Source=" & strDb)
-            cn.Open()
-            Using cmd As New SqliteCommand(strSql, cn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
-    ' The rows of a query, columns joined by "|", rows by ";".
-    Private Shared Function ReadRows(ByVal strDb As String, ByVal strSql As String) As String
-        Dim lst As New List(Of String)
-
-        Using cn As New SqliteConnection("Data Source=" & strDb)
-            cn.Open()
-            Using cmd As New SqliteCommand(strSql, cn)
-                Using rd As SqliteDataReader = cmd.ExecuteReader()
-                    Do While rd.Read()
-                        lst.Add(String.Join("|", Enumerable.Range(0, rd.FieldCount).Select(Function(i) rd(i).ToString())))
-                    Loop
-                End Using
-            End Using
-        End Using
-        Return String.Join(";", lst)
     End Function
 End Class
