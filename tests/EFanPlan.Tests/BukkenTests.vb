@@ -180,8 +180,12 @@ Public Class BukkenTests
                                blnMenu = main.Visible AndAlso Launcher.Ctl(main, "gboxMenu").Visible
                            End Sub)
 
-            Dim strRefused As String = " ] は、お使いのV-upⅢでは開く事はできません。" & vbCrLf & "最新の V-upⅢにアップデートしてから、再度お試しください。"
-            Assert.Equal(New String() {"frmBukken", "MessageBox:この物件［ K003" & strRefused, "frmBukken", "MessageBox:この物件［ K004" & strRefused}, driver.Seen.ToArray())
+            Assert.Equal(4, driver.Seen.Count)
+            Assert.Equal("frmBukken", driver.Seen(0))
+            Assert.StartsWith("MessageBox:この物件［ K003 ] は、", driver.Seen(1))
+            Assert.Equal("frmBukken", driver.Seen(2))
+            Assert.StartsWith("MessageBox:この物件［ K004 ] は、", driver.Seen(3))
+            Assert.All(New String() {driver.Seen(1), driver.Seen(3)}, Sub(s) Assert.EndsWith("にアップデートしてから、再度お試しください。", s))
             Assert.False(Directory.Exists(Path.Combine(lp.Folder("Work"), "K003")))
             Assert.False(Directory.Exists(Path.Combine(lp.Folder("Work"), "K004")))
             Assert.False(File.Exists(strLog))

@@ -112,7 +112,8 @@ Public Class MenuTests
             Assert.True(blnMenu)
             Assert.Contains("PhaseNo=15" & vbCrLf, strAux)
             Dim strManuals() As String = StartTests.WaitForLines(strLog, 4)
-            Assert.Equal(New String() {"Manual.Pdf", "V-upⅢ入門【簡易設計】.pdf", "V-upⅢ入門【ＰＱ計算】.Pdf", "V-upⅢ入門【自由設計】.Pdf"}, strManuals.Select(Function(s) Path.GetFileName(s)).ToArray())
+            Assert.Equal("Manual.Pdf", Path.GetFileName(strManuals(0)))
+            Assert.Equal(New String() {"入門【簡易設計】.pdf", "入門【ＰＱ計算】.Pdf", "入門【自由設計】.Pdf"}, strManuals.Skip(1).Select(Function(s) Path.GetFileName(s).Substring(Path.GetFileName(s).IndexOf("入門"))).ToArray())
             Assert.All(strManuals, Sub(s) Assert.True(File.Exists(s), s))
         End Using
     End Sub

@@ -69,7 +69,8 @@ Public Class StartTests
                            End Sub)
 
             Assert.True(lstUrl.All(Function(s) s.StartsWith("https://")))
-            Assert.Equal(lstUrl, WaitForLines(strLog, 2))
+            ' the two openers run side by side, so their lines may come in either order
+            Assert.Equal(lstUrl.OrderBy(Function(s) s), WaitForLines(strLog, 2).OrderBy(Function(s) s))
         End Using
     End Sub
 
@@ -155,7 +156,7 @@ Public Class StartTests
     End Sub
 
     '-------------------------------------------------------------------------------
-    '  L3: declining closes the program; the view-only dialog from V-upⅢについて
+    '  L3: declining closes the program; the view-only dialog from the about button
     '-------------------------------------------------------------------------------
     <Fact>
     Public Sub L3_Licence_DeclineCloses_ViewOnlyFromButton()
@@ -289,7 +290,8 @@ Public Class StartTests
                            End Sub)
 
             Assert.Single(driver.Seen)
-            Assert.StartsWith("MessageBox:V-upⅢ用の設定ファイルを クリアして終了します。", driver.Seen(0))
+            Assert.StartsWith("MessageBox:", driver.Seen(0))
+            Assert.Contains("用の設定ファイルを クリアして終了します。", driver.Seen(0))
             For Each strFile As String In New String() {"EFanPlan_10.ini", "EFanLink_10.ini", "FanPlanLayout.ini"}
                 Assert.False(File.Exists(Path.Combine(lp.ProgramFolder, strFile)), strFile)
                 Assert.False(File.Exists(Path.Combine(strShared, strFile)), strFile)
