@@ -132,8 +132,9 @@ Module basPqPrint
         intSA = 0
         cmd = New OleDbCommand
         cmd.Connection = gcnMstDatabase
-        cmd.CommandText = "select * from tbl_fan_pq WHERE PN=? AND Hz=" & L_W.Hz
+        cmd.CommandText = "select * from tbl_fan_pq WHERE PN=? AND Hz=?"
         cmd.Parameters.AddWithValue("@PN", If(strPN, ""))
+        cmd.Parameters.AddWithValue("@Hz", L_W.Hz)
         rd = cmd.ExecuteReader()
         Do While rd.Read()
             If Trim(rd("SAEA").ToString) = "SA" Then
@@ -158,9 +159,10 @@ Module basPqPrint
         With frmMain.flexPQPoint
             .Rows.Clear()
             If .ColumnCount < PQCode.Data + 51 Then .ColumnCount = PQCode.Data + 51
-            cmd.CommandText = "select * from tbl_fan_pq WHERE PN=? AND Hz=" & L_W.Hz & " AND SAEA=? Order by Noti"
+            cmd.CommandText = "select * from tbl_fan_pq WHERE PN=? AND Hz=? AND SAEA=? Order by Noti"
             cmd.Parameters.Clear()
             cmd.Parameters.AddWithValue("@PN", If(strPN, ""))
+            cmd.Parameters.AddWithValue("@Hz", L_W.Hz)
             cmd.Parameters.AddWithValue("@SAEA", strSAEA)
             rd = cmd.ExecuteReader()
             Do While rd.Read()

@@ -47,9 +47,14 @@ Public Class frmDuctSyu
         Dim ushKikiType As Short
 
         GetRoomKey(ushRoomID, ushRoomSubID, ushKikiType)
-        gcmd.CommandText = "SELECT * FROM tblDuctPipe WHERE RoomID=" & ushRoomID & " AND RoomIDSub = " & ushRoomSubID
-        gcmd.CommandText = gcmd.CommandText & " AND KikiType=" & ushKikiType
+        gcmd.Parameters.Clear()
+        gcmd.CommandText = "SELECT * FROM tblDuctPipe WHERE RoomID=? AND RoomIDSub = ?"
+        gcmd.CommandText = gcmd.CommandText & " AND KikiType=?"
+        gcmd.Parameters.AddWithValue("?", ushRoomID)
+        gcmd.Parameters.AddWithValue("?", ushRoomSubID)
+        gcmd.Parameters.AddWithValue("?", ushKikiType)
         gdbRD = gcmd.ExecuteReader
+        gcmd.Parameters.Clear()
         If gdbRD.Read Then
             If Trim(gdbRD("Hinban").ToString) = Trim(lblHinban.Text) Then
                 mstrDuctSyu = gdbRD("DuctCode").ToString
@@ -104,25 +109,33 @@ Public Class frmDuctSyu
         End If
 
         ' The key row is inserted only when missing, so the other columns of the row are kept.
-        gcmd.CommandText = "SELECT * FROM tblDuctPipe WHERE RoomID=" & ushRoomID & " AND RoomIDSub = " & ushRoomSubID
-        gcmd.CommandText = gcmd.CommandText & " AND KikiType=" & ushKikiType
+        ' The ? placeholders are positional: RoomID, RoomIDSub, KikiType.
+        gcmd.Parameters.Clear()
+        gcmd.Parameters.AddWithValue("?", ushRoomID)
+        gcmd.Parameters.AddWithValue("?", ushRoomSubID)
+        gcmd.Parameters.AddWithValue("?", ushKikiType)
+        gcmd.CommandText = "SELECT * FROM tblDuctPipe WHERE RoomID=? AND RoomIDSub = ?"
+        gcmd.CommandText = gcmd.CommandText & " AND KikiType=?"
         gdbRD = gcmd.ExecuteReader
         intRows = 0
         If gdbRD.HasRows Then intRows = 1
         gdbRD.Close()
         If intRows = 0 Then
-            gcmd.CommandText = "INSERT INTO tblDuctPipe (RoomID,RoomIDSub,KikiType) VALUES (" & ushRoomID & "," & ushRoomSubID & "," & ushKikiType & ")"
+            gcmd.CommandText = "INSERT INTO tblDuctPipe (RoomID,RoomIDSub,KikiType) VALUES (?,?,?)"
             intRows = gcmd.ExecuteNonQuery()
         End If
 
         ' KikiFlg 9 (ダクトのみ) keeps the row when the model form applies without a duct calculation.
         gcmd.Parameters.Clear()
         gcmd.CommandText = "UPDATE tblDuctPipe SET Hinban = ?, KikiFlg = 9, Syu = ?, DuctCode = ?"
-        gcmd.CommandText = gcmd.CommandText & " WHERE RoomID=" & ushRoomID & " AND RoomIDSub = " & ushRoomSubID
-        gcmd.CommandText = gcmd.CommandText & " AND KikiType = " & ushKikiType
+        gcmd.CommandText = gcmd.CommandText & " WHERE RoomID=? AND RoomIDSub = ?"
+        gcmd.CommandText = gcmd.CommandText & " AND KikiType = ?"
         gcmd.Parameters.AddWithValue("@Hinban", Trim(lblHinban.Text))
         gcmd.Parameters.AddWithValue("@Syu", Trim(cboSyu.Text))
         gcmd.Parameters.AddWithValue("@DuctCode", Trim(mstrDuctSyu))
+        gcmd.Parameters.AddWithValue("@RoomID", ushRoomID)
+        gcmd.Parameters.AddWithValue("@RoomIDSub", ushRoomSubID)
+        gcmd.Parameters.AddWithValue("@KikiType", ushKikiType)
         intRows = gcmd.ExecuteNonQuery()
         gcmd.Parameters.Clear()
 

@@ -53,12 +53,14 @@ Partial Public Class frmHinPQDuctMulti
 
         'ダクト種類を取得
         intKikiSw = GetKikiFlg_N(strHinban)
-        gcmdMst.CommandText = "select * from tblKikiFlg WHERE KikiFlg_N=" & intKikiSw & " Order by KikiFlg_N"
+        gcmdMst.CommandText = "select * from tblKikiFlg WHERE KikiFlg_N=? Order by KikiFlg_N"
+        gcmdMst.Parameters.AddWithValue("?", intKikiSw)
         gdbRDMst = gcmdMst.ExecuteReader
         If gdbRDMst.Read Then
             strDuctCode = gdbRDMst("DuctCode").ToString
         End If
         gdbRDMst.Close()
+        gcmdMst.Parameters.Clear()
 
         ' 機器フラグよりダクト種類をセット
         If strDuctCode = "" Then
@@ -868,10 +870,15 @@ Partial Public Class frmHinPQDuctMulti
             ushRoomID = CIntSafty(ushDcnt)
         End If
 
-        gcmd.CommandText = "DELETE FROM tblDuctPipeMulti WHERE RoomID=" & ushRoomID & " AND RoomIDSub = " & ushRoomSubID
-        gcmd.CommandText = gcmd.CommandText & " AND KikiType=" & ushKikiType
+        ' The ? placeholders are positional: RoomID, RoomIDSub, KikiType.
+        gcmd.Parameters.Clear()
+        gcmd.Parameters.AddWithValue("?", ushRoomID)
+        gcmd.Parameters.AddWithValue("?", ushRoomSubID)
+        gcmd.Parameters.AddWithValue("?", ushKikiType)
+        gcmd.CommandText = "DELETE FROM tblDuctPipeMulti WHERE RoomID=? AND RoomIDSub = ?"
+        gcmd.CommandText = gcmd.CommandText & " AND KikiType=?"
         intRows = gcmd.ExecuteNonQuery()
-        gcmd.CommandText = "INSERT INTO tblDuctPipeMulti (RoomID,RoomIDSub,KikiType) VALUES (" & ushRoomID & "," & ushRoomSubID & "," & ushKikiType & ")"
+        gcmd.CommandText = "INSERT INTO tblDuctPipeMulti (RoomID,RoomIDSub,KikiType) VALUES (?,?,?)"
         intRows = gcmd.ExecuteNonQuery()
 
         ' The ? placeholders are positional: the parameters follow the order of the ? marks.
@@ -905,35 +912,48 @@ Partial Public Class frmHinPQDuctMulti
                 Case 2
                     gcmd.Parameters.AddWithValue("?", Trim(mstrDuctSyu_2))
             End Select
-            gcmd.CommandText &= " Mas_" & intNo & " =" & CSngSafty(txtInput(4 * intNo).Text) & ","
-            gcmd.CommandText &= " P1_" & intNo & " =" & CSngSafty(txtInput(4 * intNo + 1).Text) & ","
-            gcmd.CommandText &= " Dlen_" & intNo & " =" & CSngSafty(txtInput(4 * intNo + 2).Text) & ","
-            gcmd.CommandText &= " Dpos_" & intNo & " =" & CIntSafty(txtInput(4 * intNo + 3).Text) & ","
+            gcmd.CommandText &= " Mas_" & intNo & " =?,"
+            gcmd.Parameters.AddWithValue("?", CSngSafty(txtInput(4 * intNo).Text))
+            gcmd.CommandText &= " P1_" & intNo & " =?,"
+            gcmd.Parameters.AddWithValue("?", CSngSafty(txtInput(4 * intNo + 1).Text))
+            gcmd.CommandText &= " Dlen_" & intNo & " =?,"
+            gcmd.Parameters.AddWithValue("?", CSngSafty(txtInput(4 * intNo + 2).Text))
+            gcmd.CommandText &= " Dpos_" & intNo & " =?,"
+            gcmd.Parameters.AddWithValue("?", CIntSafty(txtInput(4 * intNo + 3).Text))
         Next
         gcmd.CommandText &= " RoomName_0 =?,"
         gcmd.Parameters.AddWithValue("?", Trim(txtRoom_0.Text))
         gcmd.CommandText &= " RoomName_1 =?,"
         gcmd.Parameters.AddWithValue("?", Trim(txtRoom_1.Text))
         If mintZetaHandB1 = 1 Then
-            gcmd.CommandText &= " zetaB1 =" & CSngSafty(txtZeta.Text) & ","
+            gcmd.CommandText &= " zetaB1 =?,"
+            gcmd.Parameters.AddWithValue("?", CSngSafty(txtZeta.Text))
         Else
             gcmd.CommandText &= " zetaB1 =0,"
         End If
         If mintZetaHandA1 = 1 Then
-            gcmd.CommandText &= " zetaA1 =" & CSngSafty(txtZetaA1.Text) & ","
+            gcmd.CommandText &= " zetaA1 =?,"
+            gcmd.Parameters.AddWithValue("?", CSngSafty(txtZetaA1.Text))
         Else
             gcmd.CommandText &= " zetaA1 =0,"
         End If
         If mintZetaHandA2 = 1 Then
-            gcmd.CommandText &= " zetaA2 =" & CSngSafty(txtZetaA2.Text) & ","
+            gcmd.CommandText &= " zetaA2 =?,"
+            gcmd.Parameters.AddWithValue("?", CSngSafty(txtZetaA2.Text))
         Else
             gcmd.CommandText &= " zetaA2 =0,"
         End If
-        gcmd.CommandText &= " LH =" & mintLH(mintMode) & ","
-        gcmd.CommandText &= " GrilleCnt =" & mintGrilleCnt & ","
+        gcmd.CommandText &= " LH =?,"
+        gcmd.Parameters.AddWithValue("?", mintLH(mintMode))
+        gcmd.CommandText &= " GrilleCnt =?,"
+        gcmd.Parameters.AddWithValue("?", mintGrilleCnt)
         ' EffectQ is the last fragment, without a trailing comma.
-        gcmd.CommandText &= " EffectQ =" & sngQ
-        gcmd.CommandText &= " WHERE RoomID=" & ushRoomID & " AND RoomIDSub = " & ushRoomSubID & " AND KikiType = " & ushKikiType
+        gcmd.CommandText &= " EffectQ =?"
+        gcmd.Parameters.AddWithValue("?", sngQ)
+        gcmd.CommandText &= " WHERE RoomID=? AND RoomIDSub = ? AND KikiType = ?"
+        gcmd.Parameters.AddWithValue("?", ushRoomID)
+        gcmd.Parameters.AddWithValue("?", ushRoomSubID)
+        gcmd.Parameters.AddWithValue("?", ushKikiType)
 
         intRows = gcmd.ExecuteNonQuery()
         gcmd.Parameters.Clear()

@@ -49,12 +49,14 @@ Public Class frmHinPipeDuct
         gcmdMst.Parameters.Clear()
 
         '機器フラグの標準ダクト種類
-        gcmdMst.CommandText = "select * from tblKikiFlg WHERE KikiFlg_N=" & mintKikiFlg_N & " Order by KikiFlg_N"
+        gcmdMst.CommandText = "select * from tblKikiFlg WHERE KikiFlg_N=? Order by KikiFlg_N"
+        gcmdMst.Parameters.AddWithValue("?", mintKikiFlg_N)
         gdbRDMst = gcmdMst.ExecuteReader
         If gdbRDMst.Read Then
             strDuctCode = gdbRDMst("DuctCode").ToString
         End If
         gdbRDMst.Close()
+        gcmdMst.Parameters.Clear()
 
         mstrDuctSyu = ""
         ReadDuctPipeData()
@@ -93,9 +95,14 @@ Public Class frmHinPipeDuct
 
         txtDlen.Text = ""
         txtDpos.Text = ""
-        gcmd.CommandText = "SELECT * FROM tblDuctPipe WHERE RoomID=" & ushRoomID & " AND RoomIDSub = " & ushRoomSubID
-        gcmd.CommandText = gcmd.CommandText & " AND KikiType=" & ushKikiType
+        gcmd.Parameters.Clear()
+        gcmd.CommandText = "SELECT * FROM tblDuctPipe WHERE RoomID=? AND RoomIDSub = ?"
+        gcmd.CommandText = gcmd.CommandText & " AND KikiType=?"
+        gcmd.Parameters.AddWithValue("?", ushRoomID)
+        gcmd.Parameters.AddWithValue("?", ushRoomSubID)
+        gcmd.Parameters.AddWithValue("?", ushKikiType)
         gdbRD = gcmd.ExecuteReader
+        gcmd.Parameters.Clear()
         If gdbRD.Read Then
             If Trim(gdbRD("Hinban").ToString) = Trim(mstrHinban) Then
                 mstrDuctSyu = gdbRD("DuctCode").ToString
@@ -209,13 +216,19 @@ Public Class frmHinPipeDuct
         'ダクト種類のλ、ζ
         GetDuctMas(mstrDuctSyu, msngKokei, sngZetaB, sngLambda)
 
-        gcmd.CommandText = "DELETE FROM tblDuctPipe WHERE RoomID=" & ushRoomID & " AND RoomIDSub = " & ushRoomSubID
-        gcmd.CommandText = gcmd.CommandText & " AND KikiType=" & ushKikiType
+        ' The ? placeholders are positional: RoomID, RoomIDSub, KikiType.
+        gcmd.Parameters.Clear()
+        gcmd.Parameters.AddWithValue("?", ushRoomID)
+        gcmd.Parameters.AddWithValue("?", ushRoomSubID)
+        gcmd.Parameters.AddWithValue("?", ushKikiType)
+        gcmd.CommandText = "DELETE FROM tblDuctPipe WHERE RoomID=? AND RoomIDSub = ?"
+        gcmd.CommandText = gcmd.CommandText & " AND KikiType=?"
         intRows = gcmd.ExecuteNonQuery()
-        gcmd.CommandText = "INSERT INTO tblDuctPipe (RoomID,RoomIDSub,KikiType) VALUES (" & ushRoomID & "," & ushRoomSubID & "," & ushKikiType & ")"
+        gcmd.CommandText = "INSERT INTO tblDuctPipe (RoomID,RoomIDSub,KikiType) VALUES (?,?,?)"
         intRows = gcmd.ExecuteNonQuery()
 
-        ' The ? placeholders are positional: Hinban, HinbanB1 (only with a hood), Syu, DuctCode.
+        ' The ? placeholders are positional: Hinban, HinbanB1 (only with a hood), KikiFlg, Syu, DuctCode,
+        ' Mas, P1, Dlen, Dpos, LH, EffectQ, then the keys RoomID, RoomIDSub, KikiType.
         gcmd.Parameters.Clear()
         gcmd.CommandText = "UPDATE tblDuctPipe SET Hinban =?,"
         gcmd.Parameters.AddWithValue("?", Trim(lblHinban.Text))
@@ -223,20 +236,30 @@ Public Class frmHinPipeDuct
             gcmd.CommandText &= " HinbanB1 =?,"
             gcmd.Parameters.AddWithValue("?", Trim(lblFDHinban.Text))
         End If
-        gcmd.CommandText &= " KikiFlg =" & mintKikiType & ","
+        gcmd.CommandText &= " KikiFlg =?,"
+        gcmd.Parameters.AddWithValue("?", mintKikiType)
         gcmd.CommandText &= " Syu =?,"
         gcmd.Parameters.AddWithValue("?", Trim(cboSyu.Text))
         gcmd.CommandText &= " DuctCode =?,"
         gcmd.Parameters.AddWithValue("?", Trim(mstrDuctSyu))
-        gcmd.CommandText &= " Mas =" & sngLambda & ","
-        gcmd.CommandText &= " P1 =" & sngZetaB & ","
-        gcmd.CommandText &= " Dlen =" & CSngSafty(txtDlen.Text) & ","
-        gcmd.CommandText &= " Dpos =" & CIntSafty(txtDpos.Text) & ","
+        gcmd.CommandText &= " Mas =?,"
+        gcmd.Parameters.AddWithValue("?", sngLambda)
+        gcmd.CommandText &= " P1 =?,"
+        gcmd.Parameters.AddWithValue("?", sngZetaB)
+        gcmd.CommandText &= " Dlen =?,"
+        gcmd.Parameters.AddWithValue("?", CSngSafty(txtDlen.Text))
+        gcmd.CommandText &= " Dpos =?,"
+        gcmd.Parameters.AddWithValue("?", CIntSafty(txtDpos.Text))
         ' 品番情報で選んだノッチ（1 から）
-        gcmd.CommandText &= " LH =" & (CIntSafty(frmHinban.lblDuctSelectNotch.Text) - 1) & ","
+        gcmd.CommandText &= " LH =?,"
+        gcmd.Parameters.AddWithValue("?", CIntSafty(frmHinban.lblDuctSelectNotch.Text) - 1)
         gcmd.CommandText &= " Effect =1,"
-        gcmd.CommandText &= " EffectQ =" & CSngSafty(frmHinban.lblQ.Text)
-        gcmd.CommandText &= " WHERE RoomID=" & ushRoomID & " AND RoomIDSub = " & ushRoomSubID & " AND KikiType = " & ushKikiType
+        gcmd.CommandText &= " EffectQ =?"
+        gcmd.Parameters.AddWithValue("?", CSngSafty(frmHinban.lblQ.Text))
+        gcmd.CommandText &= " WHERE RoomID=? AND RoomIDSub = ? AND KikiType = ?"
+        gcmd.Parameters.AddWithValue("?", ushRoomID)
+        gcmd.Parameters.AddWithValue("?", ushRoomSubID)
+        gcmd.Parameters.AddWithValue("?", ushKikiType)
         intRows = gcmd.ExecuteNonQuery()
         gcmd.Parameters.Clear()
 

@@ -377,7 +377,9 @@ Partial Public Class frmMain
         If intKikiType = 0 Then
             cmdMulti = New OleDb.OleDbCommand
             cmdMulti.Connection = gcnDatabase
-            cmdMulti.CommandText = "SELECT * FROM tblDuctPipeMulti WHERE RoomID=" & lngRoomID & " AND RoomIDSub = " & intRoomIDSub
+            cmdMulti.CommandText = "SELECT * FROM tblDuctPipeMulti WHERE RoomID=? AND RoomIDSub = ?"
+            cmdMulti.Parameters.AddWithValue("@RoomID", lngRoomID)
+            cmdMulti.Parameters.AddWithValue("@RoomIDSub", intRoomIDSub)
             rdMulti = cmdMulti.ExecuteReader
             blnMulti = rdMulti.HasRows
             rdMulti.Close()

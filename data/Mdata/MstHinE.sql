@@ -9,7 +9,9 @@ CREATE TABLE MstHin0New (
   MainPN                 TEXT,  -- 001/frmChgHinban.vb:315
   NoEstimate             INTEGER,  -- 001/basSub03.vb:62
   OEM_Kbn                TEXT,  -- 001/basSub03.vb:107
-  Tanka1                 INTEGER  -- 001/basSub03.vb:70
+  Tanka1                 INTEGER,  -- 001/basSub03.vb:70
+  Tanka2                 INTEGER,  -- 001/basSetData.vb:193 list price of price revision 2 (GetTanka reads Tanka<n>, n = the revision id, minus 1 for the prices before it); NULL = not in that price list
+  SeisanEnd              TEXT  -- 001/basSetData.vb:447 production end date yyyy/MM/dd (getSeisanKbn: past = ended, future = ending)
 );
 
 CREATE TABLE MstHinS0New (
@@ -180,7 +182,8 @@ CREATE TABLE MstHinSPEC (
   PowerConsumption60     REAL,  -- 001/basFigure.vb:831
   SensibleHeat50         REAL,  -- 001/basFigure.vb:829
   SensibleHeat60         REAL,  -- 001/basFigure.vb:834
-  wind                   TEXT  -- 001/basFigure.vb:818
+  wind                   TEXT,  -- 001/basFigure.vb:818
+  grille                 INTEGER  -- 001/basFigure.vb:817 grille key of the power rows (GetPow_MstHinSPEC filters on it)
 );
 
 CREATE TABLE CodeIndexD (
@@ -200,7 +203,9 @@ CREATE TABLE tbl_Hontai (
   RA1_SizeP              INTEGER,  -- 001/frmHinban.4.vb:500
   RA_Max                 INTEGER,  -- 001/basFigure.vb:795
   SA1_SizeP              INTEGER,  -- 001/frmHinban.4.vb:504
-  SA_Max                 INTEGER  -- 001/frmHinban.4.vb:503
+  SA_Max                 INTEGER,  -- 001/frmHinban.4.vb:503
+  Effect_EA              REAL,  -- 001/basSetData.vb:326 effective-airflow ratio of two-stage duct units (GetEffect)
+  Effect_SA              REAL  -- 001/basSetData.vb:328
 );
 
 -- plus one INTEGER column per name stored in tblHinGroupName_ACHRate.HoodFlg (values 1..9 tested).
@@ -313,7 +318,9 @@ CREATE TABLE tblDuctHin (
 CREATE TABLE tblKikiFlg (
   DuctCode               TEXT,  -- 001/frmDuctExtension.vb:130
   flg_Estimate           INTEGER,  -- 001/basMituTotal.8.vb:168
-  KikiFlg_N              INTEGER  -- 001/basMituTotal.8.vb:162
+  KikiFlg_N              INTEGER,  -- 001/basMituTotal.8.vb:162
+  KikiType               INTEGER,  -- 001/basSetData.vb:136 old equipment type of a KikiFlg_N (GetKikiType)
+  ShapeNo                TEXT  -- 001/basSetData.vb:144 GetKikiShapeNo
 );
 
 CREATE TABLE tbl_fan_pq (
@@ -440,21 +447,6 @@ INSERT INTO tbl_Price_Revision_Date (Revision_Date, Revision_id) VALUES ('2024-0
 -- Ph04 master rows (setdata): a small invented product range for the fan selection.
 -- Part numbers and values are invented; they only have to agree with each other so that the
 -- code's own selection, judgement and price lookups compute their results from them.
-
--- Columns read by basSetData.vb that the schema above lacks (to be moved into the CREATE TABLEs):
---   MstHin0New.Tanka2     list price of price revision 2 (Tanka1: revision 1; GetTanka reads Tanka<n>, n = the
---                         revision id, minus 1 for the prices before it); NULL = not in that price list
---   MstHin0New.SeisanEnd  production end date yyyy/MM/dd (getSeisanKbn: past = ended, future = ending)
---   tblKikiFlg.KikiType   old equipment type of a KikiFlg_N (GetKikiType); tblKikiFlg.ShapeNo (GetKikiShapeNo)
---   tbl_Hontai.Effect_EA / Effect_SA  effective-airflow ratio of two-stage duct units (GetEffect)
---   MstHinSPEC.grille     grille key of the power rows (GetPow_MstHinSPEC filters on it, basFigure.vb)
-ALTER TABLE MstHin0New ADD COLUMN Tanka2 INTEGER;
-ALTER TABLE MstHin0New ADD COLUMN SeisanEnd TEXT;
-ALTER TABLE tblKikiFlg ADD COLUMN KikiType INTEGER;
-ALTER TABLE tblKikiFlg ADD COLUMN ShapeNo TEXT;
-ALTER TABLE tbl_Hontai ADD COLUMN Effect_EA REAL;
-ALTER TABLE tbl_Hontai ADD COLUMN Effect_SA REAL;
-ALTER TABLE MstHinSPEC ADD COLUMN grille INTEGER;
 
 -- Equipment classes. KikiType maps KikiFlg_N onto the old type numbers the code tests (setdata's choice):
 --   1,2,21,22,25,120 = Q-hi / 24-hour family (hood from the Q-hi settings, no local ventilation),
