@@ -433,7 +433,7 @@ Module basSetData
 
     '--------------------------------------------------------------------------------
     '   機能：生産区分を取得する
-    '   引数：intKbnNo  (戻り) 0:通常 1:生産終了予定 2:生産終了
+    '   引数：intKbnNo  (戻り) 0:通常 1:生産終了 2:生産終了予定（frmHinban.DisplaySeisan：1 は両方のチェックで、2 は「生産終了予定を除外する」で隠す）
     '   備考：MstHin0New.SeisanEnd（生産終了日 yyyy/MM/dd）が今日以前なら生産終了、
     '         先なら生産終了予定。通常品は""
     '--------------------------------------------------------------------------------
@@ -448,10 +448,10 @@ Module basSetData
         If Not IsDate(strEnd) Then Exit Function
 
         If CDate(strEnd) <= Today Then
-            intKbnNo = 2
+            intKbnNo = 1
             getSeisanKbn = "生産終了"
         Else
-            intKbnNo = 1
+            intKbnNo = 2
             getSeisanKbn = "生産終了予定"
         End If
     End Function

@@ -651,3 +651,6 @@ INSERT INTO tblHinDuctList (GroupNo, Code2, mesc, mesc_ND) VALUES (1, 'S0', 0, 0
 INSERT INTO tblHinDisplayList_ND (GroupNo, Node, RecNo, NodeName, KikiFlg_N, MainPN, HoodCtrl, SW_ONOFF, mesc) VALUES (1, 1, 41, 'バランスチャンバー', '110202', 'ZB-15M', 1, 1, 0);
 INSERT INTO tblHinDisplayList_ND (GroupNo, Node, RecNo, NodeName, KikiFlg_N, MainPN, HoodCtrl, SW_ONOFF, mesc) VALUES (1, 1, 42, '斜流ダクトファン', '110105', 'ZF-10A', 1, 1, 0);
 INSERT INTO tblHinDisplayList_ND (GroupNo, Node, RecNo, NodeName, KikiFlg_N, MainPN, HoodCtrl, SW_ONOFF, mesc) VALUES (1, 1, 43, 'Q-hi 天井埋込形', '30001', 'ZQ-10T', 1, 1, 0);
+-- HoodCtrl 1 (the Q-hi hood conditions in frmHinban) only for the kinds whose hood search maps those conditions
+-- onto tbl_Hood (KikiType 1, 12, 23, 120: frmHinban.5.vb wkSw); the others search with the general conditions.
+UPDATE tblHinDisplayList_ND SET HoodCtrl = 0 WHERE KikiFlg_N NOT IN ('30102', '120201');

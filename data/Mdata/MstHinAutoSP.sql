@@ -578,6 +578,9 @@ INSERT INTO tblHinDisplayList_ND (GroupNo, Node, RecNo, NodeName, KikiFlg_N, Mai
 INSERT INTO tblHinDisplayList_ND (GroupNo, Node, RecNo, NodeName, KikiFlg_N, MainPN, HoodCtrl, SW_ONOFF, mesc) VALUES (2, 2, 34, 'ダクト用送風機', '110102', 'ZD-15A', 1, 1, 0);
 INSERT INTO tblHinDisplayList_ND (GroupNo, Node, RecNo, NodeName, KikiFlg_N, MainPN, HoodCtrl, SW_ONOFF, mesc) VALUES (2, 2, 35, '熱交換パイプファン', '40101', 'ZP-10A', 1, 1, 0);
 INSERT INTO tblHinDisplayList_ND (GroupNo, Node, RecNo, NodeName, KikiFlg_N, MainPN, HoodCtrl, SW_ONOFF, mesc) VALUES (2, 2, 36, '天井ポット形換気扇', '100201', 'ZK-15A', 1, 1, 0);
+-- HoodCtrl 1 (the Q-hi hood conditions in frmHinban) only for the kinds whose hood search maps those conditions
+-- onto tbl_Hood (KikiType 1, 12, 23, 120: frmHinban.5.vb wkSw); the others search with the general conditions.
+UPDATE tblHinDisplayList_ND SET HoodCtrl = 0 WHERE KikiFlg_N NOT IN ('30102', '120201');
 
 -- Duct kinds offered in this group (codes of CodeIndexD DuctSyu).
 INSERT INTO tblHinDuctList (GroupNo, Code2, mesc, mesc_ND) VALUES (2, 'D0', 0, 0);

@@ -198,10 +198,10 @@ Public Class SetDataNameTests
     Public Sub ProductionStatus()
         Dim args() As Object = {"ZQ-24K", CShort(5)}
         Assert.Equal("生産終了", CallSet("getSeisanKbn", args))
-        Assert.Equal(CShort(2), args(1))
+        Assert.Equal(CShort(1), args(1))
         args = New Object() {"ZQ-12K", CShort(5)}
         Assert.Equal("生産終了予定", CallSet("getSeisanKbn", args))
-        Assert.Equal(CShort(1), args(1))
+        Assert.Equal(CShort(2), args(1))
         args = New Object() {"ZC-10A", CShort(5)}
         Assert.Equal("", CallSet("getSeisanKbn", args))
         Assert.Equal(CShort(0), args(1))
