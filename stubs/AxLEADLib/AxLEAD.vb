@@ -141,7 +141,15 @@ Namespace AxLEADLib
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             mblnInit = False
             If Not mblnSized AndAlso Parent IsNot Nothing Then
-                Size = New Size(Math.Max(1, Parent.ClientSize.Width - Left - mcintMargin), Math.Max(1, Parent.ClientSize.Height - Top - mcintMargin))
+                'その場所から親の右下まで。ただし下にある兄弟コントロール（品番ラベル等）の上で止める
+                Dim intRight As Integer = Parent.ClientSize.Width - mcintMargin
+                Dim intBottom As Integer = Parent.ClientSize.Height - mcintMargin
+                For Each ctl As Control In Parent.Controls
+                    If ctl IsNot Me AndAlso ctl.Top > Top AndAlso ctl.Left < intRight AndAlso ctl.Right > Left Then
+                        intBottom = Math.Min(intBottom, ctl.Top - mcintMargin)
+                    End If
+                Next
+                Size = New Size(Math.Max(1, intRight - Left), Math.Max(1, intBottom - Top))
             End If
         End Sub
 
