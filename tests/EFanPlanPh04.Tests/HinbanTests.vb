@@ -17,7 +17,7 @@ Public Class HinbanTests
     End Sub
 
     '-------------------------------------------------------------------------------
-    '  P5: 洗面所 (ZC-10A): another body, two units, another hood and switch, 適用; then ｷｬﾝｾﾙ leaves
+    '  P5: 洗面所 (ZC-10A): another body in black, two units, another hood and switch, 適用; then ｷｬﾝｾﾙ leaves
     '  the row; then a double-click in the 局所 grid changes the units of its row
     '-------------------------------------------------------------------------------
     <Fact>
@@ -40,6 +40,9 @@ Public Class HinbanTests
                                                       ' 本体品番変更: the bodies of the kind, ZC-10B chosen.
                                                       ClickButton(f, "cmdHontai_0")
                                                       Choose(f, "ZC-10B")
+                                                      ' 本体色変更: the colours of its CRType, black chosen (part number with its suffix).
+                                                      ClickButton(f, "cmdColor")
+                                                      Choose(f, "ﾌﾞﾗｯｸ")
                                                       DirectCast(Ctl(f, "NumDai"), NumericUpDown).Value = 2
                                                       ' ﾌｰﾄﾞ品番変更: the hoods that fit the conditions read from the current hood.
                                                       ClickButton(f, "cmdHontai_1")
@@ -84,10 +87,10 @@ Public Class HinbanTests
 
         Assert.Equal(New String() {"frmHinban", "frmHinban", "frmHinban"}, driver.Seen.ToArray())
         Assert.Equal(New String() {"ZH-10PR", "ZH-10PR-W"}, lstHood.ToArray())
-        ' Body, its name, units, airflow (2 x 60 m3/h on the constant notch), hood and its count,
+        ' Body in its colour, its name, units, airflow (2 x 60 m3/h on the constant notch), hood and its count,
         ' switch and its count.
-        Assert.Equal(New String() {"ZC-10B", Hinmei("ZC-10B"), "2", "120.00", "ZH-10PR-W", "2", "ZS-1C", "2"}, lstRow.ToArray())
-        Assert.Equal("ZC-10B|2|120.00", strAfterCancel)
+        Assert.Equal(New String() {"ZC-10B-K", Hinmei("ZC-10B-K"), "2", "120.00", "ZH-10PR-W", "2", "ZS-1C", "2"}, lstRow.ToArray())
+        Assert.Equal("ZC-10B-K|2|120.00", strAfterCancel)
         Assert.Equal("ZW-10A|2|2|2", strOther)
     End Sub
 
