@@ -717,11 +717,18 @@ Module basFanPlanning
         Return intCnt
     End Function
 
-    ' Mono reads a process's name when asked: one that ended after the listing gives ""
+    ' Mono reads a process's name when asked: one that ended after the listing gives "". Other
+    ' programs run by Mono are listed by the runtime's name, so theirs is taken from the .exe on
+    ' their command line (/proc/<id>/cmdline).
     Private Function ProcName(ByVal proc As Process) As String
         Try
-            Return proc.ProcessName
-        Catch ex As InvalidOperationException
+            ProcName = proc.ProcessName
+            If ProcName.StartsWith("mono") AndAlso System.IO.File.Exists("/proc/" & proc.Id & "/cmdline") Then
+                For Each strArg As String In System.IO.File.ReadAllText("/proc/" & proc.Id & "/cmdline").Split(Chr(0))
+                    If strArg.ToLower.EndsWith(".exe") Then Return System.IO.Path.GetFileNameWithoutExtension(strArg.Replace("\", "/"))
+                Next
+            End If
+        Catch ex As Exception
             Return ""
         End Try
     End Function
