@@ -112,8 +112,9 @@ Public Class MenuTests
             Assert.True(blnMenu)
             Assert.Contains("PhaseNo=15" & vbCrLf, strAux)
             Dim strManuals() As String = StartTests.WaitForLines(strLog, 4)
-            Assert.Equal("Manual.Pdf", Path.GetFileName(strManuals(0)))
-            Assert.Equal(New String() {"入門【簡易設計】.pdf", "入門【ＰＱ計算】.Pdf", "入門【自由設計】.Pdf"}, strManuals.Skip(1).Select(Function(s) Path.GetFileName(s).Substring(Path.GetFileName(s).IndexOf("入門"))).ToArray())
+            ' the viewers run side by side, so their lines may come in any order
+            Dim strNames = strManuals.Select(Function(s) Path.GetFileName(s)).Select(Function(s) If(s.Contains("入門"), s.Substring(s.IndexOf("入門")), s))
+            Assert.Equal(New String() {"Manual.Pdf", "入門【ＰＱ計算】.Pdf", "入門【簡易設計】.pdf", "入門【自由設計】.Pdf"}.OrderBy(Function(s) s, StringComparer.Ordinal), strNames.OrderBy(Function(s) s, StringComparer.Ordinal))
             Assert.All(strManuals, Sub(s) Assert.True(File.Exists(s), s))
         End Using
     End Sub
