@@ -40,15 +40,7 @@ Partial Public Class frmHinPQDuctMulti
         strDuctCode = ""
 
         '本体ダクト径
-        gcmdMst.Parameters.Clear()
-        gcmdMst.CommandText = "select * from MstHinS0New WHERE MainPN =?"
-        gcmdMst.Parameters.AddWithValue("?", strHinban)
-        gdbRDMst = gcmdMst.ExecuteReader
-        msngKokei = 0
-        If gdbRDMst.Read Then
-            msngKokei = CIntSafty(gdbRDMst("Kokei").ToString) / 1000
-        End If
-        gdbRDMst.Close()
+        msngKokei = GetDuctD(strHinban)
         gcmdMst.Parameters.Clear()
 
         'ダクト種類を取得

@@ -37,15 +37,7 @@ Public Class frmHinPipeDuct
         strDuctCode = ""
 
         '本体ダクト径
-        gcmdMst.Parameters.Clear()
-        gcmdMst.CommandText = "select * from MstHinS0New WHERE MainPN =?"
-        gcmdMst.Parameters.AddWithValue("?", strHinban)
-        gdbRDMst = gcmdMst.ExecuteReader
-        msngKokei = 0
-        If gdbRDMst.Read Then
-            msngKokei = CIntSafty(gdbRDMst("Kokei").ToString) / 1000
-        End If
-        gdbRDMst.Close()
+        msngKokei = GetDuctD(strHinban)
         gcmdMst.Parameters.Clear()
 
         '機器フラグの標準ダクト種類
