@@ -680,9 +680,9 @@ SkipHoodEnd:
                 Call Get_Q_HinS1New(NewMainPN, hhinban, HacMotor, HacChamber, HacJisuu, HacETeiin, teiin)
 
                 ' Picks the first notch, index 0 to 9, with a nonzero chamber value and HacETeiin
-                ' = 1, writes its airflow and notch data, then stops. HinbanCount is shared across
-                ' all rooms: once one room has a notch and the applicable Hi/Lo flag is 1, every
-                ' later room skips all notches and keeps blank airflow cells.
+                ' = 1, writes its airflow and notch data, then stops. HinbanCount counts per room,
+                ' so every room gets its notch.
+                HinbanCount = 0
                 For hacindex = 0 To 9                                               ' 20140826add for
                     If HacChamber(hacindex) <> 0 And HacETeiin(hacindex) = 1 Then
                         If mintQhiMode = 1 Then
