@@ -27,6 +27,7 @@ Public Class HinbanTests
         Dim lstRow As New List(Of String)
         Dim strAfterCancel As String = ""
         Dim strOther As String = ""
+        Dim blnSwNone As Boolean = True
 
         NewProject("P5HINBAN")
         RunUi(driver, Sub()
@@ -40,6 +41,7 @@ Public Class HinbanTests
                                                       ' 本体品番変更: the bodies of the kind, ZC-10B chosen.
                                                       ClickButton(f, "cmdHontai_0")
                                                       Choose(f, "ZC-10B")
+                                                      blnSwNone = DirectCast(Ctl(f, "chkSw"), CheckBox).Checked
                                                       ' 本体色変更: the colours of its CRType, black chosen (part number with its suffix).
                                                       ClickButton(f, "cmdColor")
                                                       Choose(f, "ﾌﾞﾗｯｸ")
@@ -48,8 +50,7 @@ Public Class HinbanTests
                                                       ClickButton(f, "cmdHontai_1")
                                                       lstHood.AddRange(Column(Grid(f, "flexKiki"), 2, 1))
                                                       Choose(f, "ZH-10PR-W")
-                                                      ' ｽｲｯﾁ品番変更 with a switch.
-                                                      DirectCast(Ctl(f, "chkSw"), CheckBox).Checked = False
+                                                      ' ｽｲｯﾁ品番変更: the switch that the body change kept (スイッチなし unticked).
                                                       ClickButton(f, "cmdHontai_2")
                                                       Choose(f, "ZS-1C")
                                                       ClickButton(f, "cmdApply")
@@ -87,6 +88,7 @@ Public Class HinbanTests
 
         Assert.Equal(New String() {"frmHinban", "frmHinban", "frmHinban"}, driver.Seen.ToArray())
         Assert.Equal(New String() {"ZH-10PR", "ZH-10PR-W"}, lstHood.ToArray())
+        Assert.False(blnSwNone)
         ' Body in its colour, its name, units, airflow (2 x 60 m3/h on the constant notch), hood and its count,
         ' switch and its count.
         Assert.Equal(New String() {"ZC-10B-K", Hinmei("ZC-10B-K"), "2", "120.00", "ZH-10PR-W", "2", "ZS-1C", "2"}, lstRow.ToArray())
