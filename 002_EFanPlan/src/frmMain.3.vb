@@ -31,6 +31,8 @@ Partial Public Class frmMain
                         Call L_WInit()
                         L_W.PhaseNo = 0
                         DisplayPage()
+                    Case 2 '終了
+                        blnUnload = True
                     Case 1 '次へ
                         If ProcessPageOutStart() = False Then Exit Sub
 

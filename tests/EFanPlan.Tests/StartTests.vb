@@ -300,7 +300,29 @@ Public Class StartTests
     End Sub
 
     '-------------------------------------------------------------------------------
-    '  L5: 戻る from the menu page; its 終了 does nothing (as written)
+    '  L5: 終了 on the menu page asks, writes the settings and quits
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub L5_QuitFromMenuPage()
+        Using lp As New Launcher()
+            Dim driver As New DialogDriver()
+
+            lp.Run(driver, Sub()
+                               Dim main As Form = lp.StartAtMenu(driver, "サンプル設計事務所", "山田")
+                               main.Location = New Drawing.Point(41, 23)
+                               driver.Answer(DialogResult.Yes)
+                               Launcher.Click(main, "cmdExit1")
+                               Application.DoEvents()
+                               Assert.False(main.Visible)
+                           End Sub)
+
+            Assert.Equal(New String() {"MessageBox:終了します。" & vbCrLf & "よろしいですか？"}, driver.Seen.ToArray())
+            Assert.Equal("41", Launcher.IniValue(Path.Combine(lp.ProgramFolder, "EFanPlan_10.ini"), "Left"))
+        End Using
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    '  L5: 戻る from the menu page
     '-------------------------------------------------------------------------------
     <Fact>
     Public Sub L5_BackFromMenuPage()
@@ -310,8 +332,6 @@ Public Class StartTests
             lp.Run(driver, Sub()
                                Dim main As Form = lp.StartAtMenu(driver, "サンプル設計事務所", "山田")
                                Assert.Equal("戻る", Launcher.Ctl(main, "cmdExit").Text)
-                               Launcher.Click(main, "cmdExit1")
-                               Assert.True(Launcher.Ctl(main, "gboxMenu").Visible)
                                Launcher.Click(main, "cmdExit")
                                Assert.Equal(mcstrTitle & " - 初期設定", main.Text)
                                Assert.True(Launcher.Ctl(main, "panSyoki").Visible)
