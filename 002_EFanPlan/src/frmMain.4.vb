@@ -582,6 +582,7 @@ Partial Public Class frmMain
         ' The stored 0 or 2 map to FormWindowState Normal and Maximized, matching what FormClosing
         ' saves.
         Me.WindowState = gIni.intWindowState
+        Me.StartPosition = FormStartPosition.Manual
         Me.Top = gIni.lngTop
         Me.Left = gIni.lngLeft
 

@@ -259,6 +259,7 @@ Public Class StartTests
                                 Dim main As Form = lp.Start(driver2)
                                 Assert.Equal(37, Launcher.Ini("lngLeft"))
                                 Assert.Equal(29, Launcher.Ini("lngTop"))
+                                Assert.Equal(New Drawing.Point(37, 29), main.Location)
                                 Assert.Equal("サンプル設計事務所", Launcher.Ctl(main, "txtSyoki_0").Text)
                                 Assert.Equal("山田", Launcher.Ctl(main, "txtSyoki_1").Text)
                                 Assert.Equal(lp.Folder("Data"), Launcher.Ini("strDataFolder"))
