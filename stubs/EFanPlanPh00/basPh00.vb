@@ -96,8 +96,8 @@ Module basPh00
 
         For Each p As Process In Process.GetProcesses()
             If p.Id <> Process.GetCurrentProcess().Id Then
-                If p.ProcessName = mcstrPh04 Then Return True
                 Try
+                    If p.ProcessName = mcstrPh04 Then Return True
                     If System.IO.File.Exists("/proc/" & p.Id & "/cmdline") Then
                         For Each strArg In System.IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Split(Chr(0))
                             If strArg <> "" AndAlso System.IO.Path.GetFullPath(strArg.Replace("\", "/")) = strExe Then Return True
