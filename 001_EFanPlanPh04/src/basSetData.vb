@@ -457,13 +457,26 @@ Module basSetData
     End Function
 
     '--------------------------------------------------------------------------------
-    '   機能：自然給気口の標準ルーバー（LVMainPN）を取得する
-    '   備考：本体品番の MstHinS0New.LVMainPN。無い時は""
+    '   機能：自然給気口の標準ルーバー品番を取得する
+    '   備考：frmHinban（SetLouverDisp）と同じ tbl_grille_V.LVMainPN（本体の MainPN の1件目）。
+    '         MstHinS0New.LVMainPN は品番の後ろに付く記号（-LW 等）で、ルーバー品番ではない。無い時は""
     '--------------------------------------------------------------------------------
     Public Function getLVHinban_INI(ByVal strHinban As String) As String
         getLVHinban_INI = ""
         If IsNoHinban(strHinban) Then Exit Function
-        getLVHinban_INI = ReadMstText("select * from MstHinS0New WHERE MainPN=? ORDER BY MainPN", GetMainPN(strHinban), "LVMainPN")
+        getLVHinban_INI = ReadMstText("select * from tbl_grille_V WHERE MainPN_GR=? Order by MainPN_GR", GetMainPN(strHinban), "LVMainPN")
+    End Function
+
+    '--------------------------------------------------------------------------------
+    '   機能：保存するルーバー品番（tblBuzai Syu=11）を取得する
+    '   備考：frmHinban（SetLouverDisp）と同じく、MstHinS4LNew のルーバーはそのまま、
+    '         それ以外（自動選定で入る MstHinS0New.LVMainPN の記号）は本体の標準ルーバー
+    '--------------------------------------------------------------------------------
+    Public Function getLVHinban_Buzai(ByVal strHinban As String, ByVal strLVHinban As String) As String
+        getLVHinban_Buzai = Trim(strLVHinban)
+        If ReadMstText("select * from MstHinS4LNew WHERE Hinban=? Order by Hinban", getLVHinban_Buzai, "Hinban") = "" Then
+            getLVHinban_Buzai = getLVHinban_INI(strHinban)
+        End If
     End Function
 
     '--------------------------------------------------------------------------------

@@ -177,7 +177,7 @@ Partial Public Class frmMain
                     '外気品番・関連品番・ルーバー
                     InsertBuzai(cmdUpd, lngRoomID, intRoomIDSub, intKikiType, 1, flexSelect(i, SelectTextMatrixIndex.gcintSelectIdx_HinbanB1), flexSelect(i, SelectTextMatrixIndex.gcintSelectIdx_HinnameB1), flexSelect(i, SelectTextMatrixIndex.gcintSelectIdx_DaisuB1), flexSelect(i, SelectTextMatrixIndex.gcintSelectIdx_TankaB1), flexSelect(i, SelectTextMatrixIndex.gcintSelectIdx_Out_Flg1))
                     InsertBuzai(cmdUpd, lngRoomID, intRoomIDSub, intKikiType, 2, flexSelect(i, SelectTextMatrixIndex.gcintSelectIdx_HinbanB2), flexSelect(i, SelectTextMatrixIndex.gcintSelectIdx_HinnameB2), flexSelect(i, SelectTextMatrixIndex.gcintSelectIdx_DaisuB2), flexSelect(i, SelectTextMatrixIndex.gcintSelectIdx_TankaB2), flexSelect(i, SelectTextMatrixIndex.gcintSelectIdx_Out_Flg2))
-                    InsertBuzai(cmdUpd, lngRoomID, intRoomIDSub, intKikiType, 11, flexSelect(i, SelectTextMatrixIndex.gcintSelectIdx_LVMainPN), Nothing, intDaisu, Nothing, 0)
+                    InsertBuzai(cmdUpd, lngRoomID, intRoomIDSub, intKikiType, 11, getLVHinban_Buzai(strHinban, CellText(flexSelect(i, SelectTextMatrixIndex.gcintSelectIdx_LVMainPN))), Nothing, intDaisu, Nothing, 0)
 
                     '見積追加部材・Ｑ－ｈｉダクト部材・グリル
                     UpdateBuzaiEstimate(lstOld, strHinban, lngRoomID, intRoomIDSub, intDaisu, intKikiType, CellText(flexSelect(i, SelectTextMatrixIndex.gcintSelectIdx_DuctSw)))
@@ -230,7 +230,7 @@ Partial Public Class frmMain
                     InsertBuzai(cmdUpd, lngRoomID, intRoomIDSub, intKikiType, 1, flexOther(i, OtherTextMatrixIndex.gcintOtherIdx_HinbanB1), flexOther(i, OtherTextMatrixIndex.gcintOtherIdx_HinNameB1), flexOther(i, OtherTextMatrixIndex.gcintOtherIdx_DaisuB1), flexOther(i, OtherTextMatrixIndex.gcintOtherIdx_TankaB1), flexOther(i, OtherTextMatrixIndex.gcintOtherIdx_Out_Flg1))
                     InsertBuzai(cmdUpd, lngRoomID, intRoomIDSub, intKikiType, 2, flexOther(i, OtherTextMatrixIndex.gcintOtherIdx_HinbanB2), flexOther(i, OtherTextMatrixIndex.gcintOtherIdx_HinnameB2), flexOther(i, OtherTextMatrixIndex.gcintOtherIdx_DaisuB2), flexOther(i, OtherTextMatrixIndex.gcintOtherIdx_TankaB2), flexOther(i, OtherTextMatrixIndex.gcintOtherIdx_Out_Flg2))
                     'ルーバーの出力フラグは読込で関連品番の列(Out_Flg2)に入る
-                    InsertBuzai(cmdUpd, lngRoomID, intRoomIDSub, intKikiType, 11, flexOther(i, OtherTextMatrixIndex.gcintOtherIdx_LVMainPN), Nothing, intDaisu, Nothing, flexOther(i, OtherTextMatrixIndex.gcintOtherIdx_Out_Flg2))
+                    InsertBuzai(cmdUpd, lngRoomID, intRoomIDSub, intKikiType, 11, getLVHinban_Buzai(strHinban, CellText(flexOther(i, OtherTextMatrixIndex.gcintOtherIdx_LVMainPN))), Nothing, intDaisu, Nothing, flexOther(i, OtherTextMatrixIndex.gcintOtherIdx_Out_Flg2))
 
                     UpdateBuzaiEstimate(lstOld, strHinban, lngRoomID, intRoomIDSub, intDaisu, intKikiType, CellText(flexOther(i, OtherTextMatrixIndex.gcintOtherIdx_DuctSw)))
                 End If

@@ -687,9 +687,11 @@ INSERT INTO MstHinS3L (SWType, SWHinban, cover_flg) VALUES ('A', 'ZS-1C', 0);
 INSERT INTO MstHinS3L (SWType, SWHinban, cover_flg) VALUES ('A', 'ZS-2', 1);
 INSERT INTO MstHinS4LNew (Hinban, LVType) VALUES ('ZL-10W', 'LV1');
 INSERT INTO MstHinS4LNew (Hinban, LVType) VALUES ('ZL-10K', 'LV1');
+-- MstHinS4: a louver part and its suffix, as MstHinS0New.LVMainPN holds it (ZN-10A & -LW = ZN-10A-LW); the suffix is no part.
 INSERT INTO MstHinS4 (LVHinban, LVMainPN) VALUES ('ZL-10W', '-LW');
 INSERT INTO MstHinS4 (LVHinban, LVMainPN) VALUES ('ZL-10K', '-LK');
--- tbl_grille_V.LVMainPN: the natural inlet's default louver, a louver part of MstHinS4LNew (frmHinban SetLouverDisp).
+-- tbl_grille_V.LVMainPN: the natural inlet's default louver, a louver part of MstHinS4LNew and MstHin0New (frmHinban
+-- SetLouverDisp; getLVHinban_INI: the louver Ph04 saves as tblBuzai Syu 11).
 INSERT INTO tbl_grille_V (Hinban_GR, MainPN_GR, LVMainPN, LVType) VALUES ('ZL-10W', 'ZN-10A', 'ZL-10W', 'LV1');
 INSERT INTO tbl_grille_V (Hinban_GR, MainPN_GR, LVMainPN, LVType) VALUES ('ZL-10K', 'ZN-10A', 'ZL-10K', 'LV1');
 

@@ -82,6 +82,24 @@ Public Class SaveTests
     End Sub
 
     '-------------------------------------------------------------------------------
+    '  P12: the natural inlets of the sample (ZN-10A-LW, never opened in frmHinban) are saved with the
+    '  louver part frmHinban shows for them, its name and price, in both grids
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P12_Save_NaturalInletLouverPart()
+        Dim strDb As String = NewProject("P12LV")
+        Dim driver As New DialogDriver()
+
+        driver.Add("frmSave", Sub(f) ClickButton(f, "OK_Button"))
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          InvokeHandler(main, "cmdSave_Click", Ctl(main, "cmdSave"), EventArgs.Empty)
+                      End Sub)
+
+        Assert.Equal("0|ZL-10W|ルーバー φ100 白|1600|5;1|ZL-10W|ルーバー φ100 白|1600|1", ReadRows(Path.Combine(mstrHome, "EFanPlan", "Data", "P12LV", "EFanPlan.mdb"), "select KikiType, HinbanB, HinName, Tanka, count(*) from tblBuzai where Syu=11 group by KikiType, HinbanB, HinName, Tanka"))
+    End Sub
+
+    '-------------------------------------------------------------------------------
     '  P12: frmSave's checks of a new number (length, forbidden characters, an existing project), then
     '  a save under the new number that goes on with it: tblKenmei row copied, work folder renamed,
     '  title updated

@@ -139,8 +139,8 @@ Public Class SetDataEquipmentTests
 
     <Fact>
     Public Sub StandardLouverOfNaturalInlet()
-        Assert.Equal("-LW", CallSet("getLVHinban_INI", "ZN-10A-LK"))
-        Assert.Equal("-LW", CallSet("getLVHinban_INI", "ZN-10A"))
+        Assert.Equal("ZL-10W", CallSet("getLVHinban_INI", "ZN-10A-LK"))
+        Assert.Equal("ZL-10W", CallSet("getLVHinban_INI", "ZN-10A"))
         Assert.Equal("", CallSet("getLVHinban_INI", "ZC-10A"))
         Assert.Equal("", CallSet("getLVHinban_INI", "#"))
     End Sub
