@@ -49,7 +49,8 @@ Public Class MenuTests
 
     '-------------------------------------------------------------------------------
     '  L10: print hands over to phase 14, whose program is absent: the menu stays. A modify
-    '  afterwards still checks the project's price revision and hands it over.
+    '  afterwards still checks the project's price revision and hands it over. The project holds a
+    '  natural inlet with its louver part, as EFanPlanPh04 saves it (its SaveTests P12).
     '-------------------------------------------------------------------------------
     <Fact>
     Public Sub L10_Print_PhaseProgramAbsent_MenuStays()
@@ -61,7 +62,10 @@ Public Class MenuTests
             Dim strMode As String = ""
             Dim blnMenu As Boolean = False
 
-            Launcher.Execute(lp.SaveProject("K020", "印刷邸", "2024/05/01", True), "INSERT INTO tblMituSitei (Revision_id) VALUES (1)")
+            Dim strDb As String = lp.SaveProject("K020", "印刷邸", "2024/05/01", True)
+            Launcher.Execute(strDb, "INSERT INTO tblMituSitei (Revision_id) VALUES (1)")
+            Launcher.Execute(strDb, "INSERT INTO tblHinban (RoomID, RoomIDSub, KikiType, Hinban, Daisu) VALUES (1, 0, 0, 'ZN-10A-LW', 1)")
+            Launcher.Execute(strDb, "INSERT INTO tblBuzai (RoomID, Syu, HinbanB, HinName, Daisu, Tanka, RoomIDSub, KikiType) VALUES (1, 11, 'ZL-10W', 'ルーバー φ100 白', 1, 1600, 0, 0)")
 
             driver.Add("frmBukken", Sub(f)
                                         strMode = Launcher.Ctl(f, "lblMode").Text
