@@ -82,6 +82,30 @@ Public Class SaveTests
     End Sub
 
     '-------------------------------------------------------------------------------
+    '  P12: plans 11 (pipe fans) and 23 (duct fans), saved, come back at the next start with the
+    '  airflows and the judgement they were saved with
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P12_Save_AirflowsAndJudgementBackAtNextStart()
+        For Each intPlan As Integer In New Integer() {11, 23}
+            Dim strDb As String = NewProject("P12Q" & intPlan)
+            Dim lstShown As New List(Of String)
+
+            Execute(strDb, "UPDATE tblPlan SET PlanNo=?", intPlan)
+            For intRun As Integer = 0 To 1
+                Dim driver As New DialogDriver()
+                driver.Add("frmSave", Sub(f) ClickButton(f, "OK_Button"))
+                RunUi(driver, Sub()
+                                  Dim main As Form = StartMain(driver)
+                                  lstShown.Add(Judgement(main))
+                                  If intRun = 0 Then InvokeHandler(main, "cmdSave_Click", Ctl(main, "cmdSave"), EventArgs.Empty)
+                              End Sub)
+            Next
+            Assert.Equal(lstShown(0), lstShown(1))
+        Next
+    End Sub
+
+    '-------------------------------------------------------------------------------
     '  P12: frmSave's checks of a new number (length, forbidden characters, an existing project), then
     '  a save under the new number that goes on with it: tblKenmei row copied, work folder renamed,
     '  title updated
@@ -337,6 +361,21 @@ Public Class SaveTests
 
     Private Shared Function CallPageOut(ByVal main As Form) As Boolean
         Return CBool(main.GetType().GetMethod("ProcessPageOutSelect", mcFlags).Invoke(main, Nothing))
+    End Function
+
+    ' The judgement panel (required and design airflow, verdict, air changes, exhaust and supply
+    ' totals) and each row's exhaust, effective and supply airflow and verdict, numbers as numbers.
+    Private Shared Function Judgement(ByVal main As Form) As String
+        Dim flex As Object = Grid(main, "flexSelect")
+        Dim lst As New List(Of String)
+
+        For Each strName As String In New String() {"lblKanki_0", "lblKanki_2", "lblKanki_1", "lblVC_0", "lblVC_1", "lblVC_2", "lblVC_3"}
+            lst.Add(Ctl(main, strName).Text)
+        Next
+        For i As Integer = 3 To flex.Rows.Count - 1
+            lst.Add(CStr(flex(i, 2)) & ":" & String.Join("/", New Integer() {16, 17, 18}.Select(Function(c) CDec(Val(CStr(flex(i, c)))).ToString("0.00"))) & Trim(CStr(flex(i, 19))))
+        Next
+        Return String.Join("|", lst)
     End Function
 
     ' What the screen shows of a row: area, height, volume, rate, required airflow, model, count,
