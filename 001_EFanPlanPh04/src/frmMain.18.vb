@@ -299,7 +299,9 @@ Partial Public Class frmMain
     End Function
 
     '-------------------------------------------------------------------------
-    '   部材1件を書く（品番が空欄の時は書かない）。品名・単価がNothingの時はマスタから
+    '   部材1件を書く（品番が空欄の時は書かない）。品名がNothingの時は品名もマスタから。
+    '   単価は起動時の読込（ReadRoomDataSen）と同じく物件の価格設定の単価、無い品番は表の単価
+    '   （屋外ﾌｰﾄﾞのみ変更・スイッチの反映は表の単価を前の部材のまま残す）
     '-------------------------------------------------------------------------
     Private Sub InsertBuzai(ByVal cmdUpd As OleDb.OleDbCommand, ByVal lngRoomID As Integer, ByVal intRoomIDSub As Short, ByVal intKikiType As Short, ByVal intSyu As Short, _
                             ByVal objHinban As Object, ByVal objName As Object, ByVal objDaisu As Object, ByVal objTanka As Object, ByVal objOutFlg As Object)
@@ -314,7 +316,8 @@ Partial Public Class frmMain
             SetHinmeiTanka(strHinbanB, lngTanka, strName)
         Else
             strName = CellText(objName)
-            lngTanka = CLngSafty(CellText(objTanka))
+            lngTanka = GetTanka(strHinbanB)
+            If lngTanka <= 0 Then lngTanka = CLngSafty(CellText(objTanka))
         End If
 
         cmdUpd.CommandText = "INSERT INTO tblBuzai (RoomID, Syu, HinbanB, HinName, Daisu, Tanka, RoomIDSub, KikiType, Out_Flg) VALUES (?,?,?,?,?,?,?,?,?)"

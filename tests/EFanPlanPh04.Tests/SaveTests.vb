@@ -106,6 +106,49 @@ Public Class SaveTests
     End Sub
 
     '-------------------------------------------------------------------------------
+    '  P12: hoods changed by 屋外ﾌｰﾄﾞのみ変更 and switch covers set by 反映 are saved with their own
+    '  prices, those the next start gives them (by the project's price revision)
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P12_Save_ChangedHoodAndSwitchWithTheirPrices()
+        Dim strDb As String = NewProject("P12PRICE")
+        Dim driver As New DialogDriver()
+        Dim lstParts As New List(Of String)
+        Dim lstPrices As New List(Of String)
+
+        driver.Add("diaKiki", Sub(f) ClickButton(f, "cmdHoodRev"))
+        driver.Add("diaHoodChg", Sub(f) ClickButton(f, "OK_Button"))
+        driver.Add("MessageBox:スイッチ一括設定", Sub(f) f.DialogResult = DialogResult.Yes)
+        driver.Add("frmSave", Sub(f) ClickButton(f, "OK_Button"))
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          Dim flex As Object = Grid(main, "flexSelect")
+                          InvokeHandler(main, "cmdKikiInit_Click", Ctl(main, "cmdKikiInit"))
+                          DirectCast(Ctl(main, "cboSWC"), ComboBox).SelectedIndex = 1
+                          InvokeHandler(main, "cmdSWFlg_Click", Ctl(main, "cmdSWFlg"))
+                          For i As Integer = 3 To flex.Rows.Count - 1
+                              lstParts.Add(Trim(CStr(flex(i, 26))) & "|" & Trim(CStr(flex(i, 30))))
+                          Next
+                          InvokeHandler(main, "cmdSave_Click", Ctl(main, "cmdSave"), EventArgs.Empty)
+                      End Sub)
+        Assert.Equal(New String() {"diaKiki", "diaHoodChg", "MessageBox:スイッチ一括設定", "frmSave"}, driver.Seen.ToArray())
+        Assert.Contains("ZH-10AD|", lstParts)
+        Assert.Contains("ZH-10PR|ZS-1C", lstParts)
+
+        ' The next start: the same parts, priced as the saved rows.
+        driver = New DialogDriver()
+        RunUi(driver, Sub()
+                          Dim flex As Object = Grid(StartMain(driver), "flexSelect")
+                          For i As Integer = 3 To flex.Rows.Count - 1
+                              Assert.Equal(lstParts(i - 3), Trim(CStr(flex(i, 26))) & "|" & Trim(CStr(flex(i, 30))))
+                              If Trim(CStr(flex(i, 26))) <> "" Then lstPrices.Add(Trim(CStr(flex(i, 26))) & "|" & CStr(flex(i, 38)))
+                              If Trim(CStr(flex(i, 30))) <> "" Then lstPrices.Add(Trim(CStr(flex(i, 30))) & "|" & CStr(flex(i, 39)))
+                          Next
+                      End Sub)
+        Assert.Equal(String.Join(";", lstPrices), ReadRows(strDb, "select HinbanB, Tanka from tblBuzai where KikiType=0 and Syu in (1, 2) order by RoomID, RoomIDSub, Syu"))
+    End Sub
+
+    '-------------------------------------------------------------------------------
     '  P12: frmSave's checks of a new number (length, forbidden characters, an existing project), then
     '  a save under the new number that goes on with it: tblKenmei row copied, work folder renamed,
     '  title updated
