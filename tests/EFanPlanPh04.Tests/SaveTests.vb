@@ -100,6 +100,73 @@ Public Class SaveTests
     End Sub
 
     '-------------------------------------------------------------------------------
+    '  P12: plans 11 (pipe fans) and 23 (duct fans), saved, come back at the next start with the
+    '  airflows and the judgement they were saved with
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P12_Save_AirflowsAndJudgementBackAtNextStart()
+        For Each intPlan As Integer In New Integer() {11, 23}
+            Dim strDb As String = NewProject("P12Q" & intPlan)
+            Dim lstShown As New List(Of String)
+
+            Execute(strDb, "UPDATE tblPlan SET PlanNo=?", intPlan)
+            For intRun As Integer = 0 To 1
+                Dim driver As New DialogDriver()
+                driver.Add("frmSave", Sub(f) ClickButton(f, "OK_Button"))
+                RunUi(driver, Sub()
+                                  Dim main As Form = StartMain(driver)
+                                  lstShown.Add(Judgement(main))
+                                  If intRun = 0 Then InvokeHandler(main, "cmdSave_Click", Ctl(main, "cmdSave"), EventArgs.Empty)
+                              End Sub)
+            Next
+            Assert.Equal(lstShown(0), lstShown(1))
+        Next
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    '  P12: hoods changed by 屋外ﾌｰﾄﾞのみ変更 and switch covers set by 反映 are saved with their own
+    '  prices, those the next start gives them (by the project's price revision)
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P12_Save_ChangedHoodAndSwitchWithTheirPrices()
+        Dim strDb As String = NewProject("P12PRICE")
+        Dim driver As New DialogDriver()
+        Dim lstParts As New List(Of String)
+        Dim lstPrices As New List(Of String)
+
+        driver.Add("diaKiki", Sub(f) ClickButton(f, "cmdHoodRev"))
+        driver.Add("diaHoodChg", Sub(f) ClickButton(f, "OK_Button"))
+        driver.Add("MessageBox:スイッチ一括設定", Sub(f) f.DialogResult = DialogResult.Yes)
+        driver.Add("frmSave", Sub(f) ClickButton(f, "OK_Button"))
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          Dim flex As Object = Grid(main, "flexSelect")
+                          InvokeHandler(main, "cmdKikiInit_Click", Ctl(main, "cmdKikiInit"))
+                          DirectCast(Ctl(main, "cboSWC"), ComboBox).SelectedIndex = 1
+                          InvokeHandler(main, "cmdSWFlg_Click", Ctl(main, "cmdSWFlg"))
+                          For i As Integer = 3 To flex.Rows.Count - 1
+                              lstParts.Add(Trim(CStr(flex(i, 26))) & "|" & Trim(CStr(flex(i, 30))))
+                          Next
+                          InvokeHandler(main, "cmdSave_Click", Ctl(main, "cmdSave"), EventArgs.Empty)
+                      End Sub)
+        Assert.Equal(New String() {"diaKiki", "diaHoodChg", "MessageBox:スイッチ一括設定", "frmSave"}, driver.Seen.ToArray())
+        Assert.Contains("ZH-10AD|", lstParts)
+        Assert.Contains("ZH-10PR|ZS-1C", lstParts)
+
+        ' The next start: the same parts, priced as the saved rows.
+        driver = New DialogDriver()
+        RunUi(driver, Sub()
+                          Dim flex As Object = Grid(StartMain(driver), "flexSelect")
+                          For i As Integer = 3 To flex.Rows.Count - 1
+                              Assert.Equal(lstParts(i - 3), Trim(CStr(flex(i, 26))) & "|" & Trim(CStr(flex(i, 30))))
+                              If Trim(CStr(flex(i, 26))) <> "" Then lstPrices.Add(Trim(CStr(flex(i, 26))) & "|" & CStr(flex(i, 38)))
+                              If Trim(CStr(flex(i, 30))) <> "" Then lstPrices.Add(Trim(CStr(flex(i, 30))) & "|" & CStr(flex(i, 39)))
+                          Next
+                      End Sub)
+        Assert.Equal(String.Join(";", lstPrices), ReadRows(strDb, "select HinbanB, Tanka from tblBuzai where KikiType=0 and Syu in (1, 2) order by RoomID, RoomIDSub, Syu"))
+    End Sub
+
+    '-------------------------------------------------------------------------------
     '  P12: frmSave's checks of a new number (length, forbidden characters, an existing project), then
     '  a save under the new number that goes on with it: tblKenmei row copied, work folder renamed,
     '  title updated
@@ -355,6 +422,21 @@ Public Class SaveTests
 
     Private Shared Function CallPageOut(ByVal main As Form) As Boolean
         Return CBool(main.GetType().GetMethod("ProcessPageOutSelect", mcFlags).Invoke(main, Nothing))
+    End Function
+
+    ' The judgement panel (required and design airflow, verdict, air changes, exhaust and supply
+    ' totals) and each row's exhaust, effective and supply airflow and verdict, numbers as numbers.
+    Private Shared Function Judgement(ByVal main As Form) As String
+        Dim flex As Object = Grid(main, "flexSelect")
+        Dim lst As New List(Of String)
+
+        For Each strName As String In New String() {"lblKanki_0", "lblKanki_2", "lblKanki_1", "lblVC_0", "lblVC_1", "lblVC_2", "lblVC_3"}
+            lst.Add(Ctl(main, strName).Text)
+        Next
+        For i As Integer = 3 To flex.Rows.Count - 1
+            lst.Add(CStr(flex(i, 2)) & ":" & String.Join("/", New Integer() {16, 17, 18}.Select(Function(c) CDec(Val(CStr(flex(i, c)))).ToString("0.00"))) & Trim(CStr(flex(i, 19))))
+        Next
+        Return String.Join("|", lst)
     End Function
 
     ' What the screen shows of a row: area, height, volume, rate, required airflow, model, count,
