@@ -500,15 +500,15 @@ Public Class StartTests
                 second = StartApp(strApp)
                 Assert.True(x.WaitMessage(), "no message")
                 x.CloseMessage()
-                ' A debug build asks on closing whether to save the project (frmCopy); its close box
-                ' cancels that, and the program ends all the same.
-                If Not second.WaitForExit(5000) Then x.CloseWindow("物件ファイル更新の確認")
+                ' It ends without asking whether to save the project (frmCopy is in the debug build only).
                 Assert.True(second.WaitForExit(30000), "the second instance did not end")
                 Assert.Equal(0, second.ExitCode)
                 Assert.False(first.HasExited)
             Finally
                 If second IsNot Nothing AndAlso Not second.HasExited Then second.Kill()
                 If Not first.HasExited Then first.Kill()
+                ' Gone with its windows before the next test looks for its program's window.
+                first.WaitForExit()
             End Try
         End Using
     End Sub
