@@ -320,7 +320,9 @@ Public Class SaveTests
         Return strExe
     End Function
 
-    Private Shared Sub RemoveLauncher(ByVal strExe As String)
+    ' Removed once it has run (or was waited for in vain): the program starts it without waiting.
+    Private Sub RemoveLauncher(ByVal strExe As String)
+        WaitForArgs()
         File.Delete(strExe)
     End Sub
 
