@@ -313,12 +313,12 @@ Partial Public Class frmMain
         If strHinbanB = "" Or strHinbanB = "#" Then Exit Sub
 
         If objName Is Nothing Then
-            SetHinmeiTanka(strHinbanB, lngTanka, strName)
+            strName = SetHinmei(strHinbanB)
         Else
             strName = CellText(objName)
-            lngTanka = GetTanka(strHinbanB)
-            If lngTanka <= 0 Then lngTanka = CLngSafty(CellText(objTanka))
         End If
+        lngTanka = GetTanka(strHinbanB)
+        If lngTanka <= 0 Then lngTanka = CLngSafty(CellText(objTanka))
 
         cmdUpd.CommandText = "INSERT INTO tblBuzai (RoomID, Syu, HinbanB, HinName, Daisu, Tanka, RoomIDSub, KikiType, Out_Flg) VALUES (?,?,?,?,?,?,?,?,?)"
         cmdUpd.Parameters.Clear()
