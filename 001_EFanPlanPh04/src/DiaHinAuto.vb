@@ -30,8 +30,10 @@ Public Class DiaHinAuto
         Dim g As Graphics = PictureBox1.CreateGraphics
         ' The bitmap matches the 32x32 PictureBox.
         Dim ico As New Bitmap(32, 32)
+        g.Dispose()
         g = Graphics.FromImage(ico)
         g.DrawIcon(SystemIcons.Question, 0, 0)
+        g.Dispose()
         PictureBox1.Image = ico
     End Sub
 End Class
