@@ -38,11 +38,13 @@ Public Class diaHoodChg
         Dim bmp As Bitmap
 
         g = PictureBox1.CreateGraphics
+        g.Dispose()
         bmp = New Bitmap(32, 32)
         g = Graphics.FromImage(bmp)
 
         ' Drawn into a bitmap so the picture box keeps the question icon across repaints.
         g.DrawIcon(SystemIcons.Question, 0, 0)
+        g.Dispose()
         PictureBox1.Image = bmp
 
     End Sub
