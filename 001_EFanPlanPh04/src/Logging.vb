@@ -56,7 +56,7 @@ Friend Class Logging
             ' header is 17 timestamp characters + "[" + 80 characters + "]" + CR LF = 101 bytes,
             ' the slot width the Seek below relies on.
             strBuffer = Format("2", "@@@@@") & VB.Space(75)
-            strWriteMessage = Format(Now, "yy/MM/dd hh:mm:ss") & "[" & strBuffer & "]"
+            strWriteMessage = Format(Now, "yy/MM/dd HH:mm:ss") & "[" & strBuffer & "]"
             PrintLine(intFileNumber, strWriteMessage)
             FileClose(intFileNumber)
         End If
@@ -100,8 +100,8 @@ Friend Class Logging
         End If
 
         '書込
-        strBuffer = strMessage
-        strWriteMessage = Format(Now, "yy/MM/dd hh:mm:ss") & "[" & strBuffer & "]"
+        strBuffer = FitBytes(strMessage, 80)
+        strWriteMessage = Format(Now, "yy/MM/dd HH:mm:ss") & "[" & strBuffer & "]"
 
         ' Slot n starts at byte 1 + (n - 1) * 101, so slot 2 starts at byte 102.
         Seek(intFileNumber, 1 + ((intOffset - 1) * 101))
@@ -119,9 +119,20 @@ Friend Class Logging
         ' The header is rewritten after the record in the same layout as a new file's header, so
         ' the next call finds the slot in the same columns.
         strBuffer = Format(Format(intOffset, ""), "@@@@@") & VB.Space(75)
-        strWriteMessage = Format(Now, "yy/MM/dd hh:mm:ss") & "[" & strBuffer & "]"
+        strWriteMessage = Format(Now, "yy/MM/dd HH:mm:ss") & "[" & strBuffer & "]"
         Seek(intFileNumber, 1)
         PrintLine(intFileNumber, strWriteMessage)
         FileClose(intFileNumber)
     End Sub
+
+    Private Function FitBytes(ByVal strText As String, ByVal intBytes As Integer) As String
+        Dim enc As System.Text.Encoding = System.Text.Encoding.Default
+        If strText Is Nothing Then strText = ""
+        Dim intLen As Integer = strText.Length
+        Do While intLen > 0 AndAlso enc.GetByteCount(strText.Substring(0, intLen)) > intBytes
+            intLen -= 1
+        Loop
+        Dim strFit As String = strText.Substring(0, intLen)
+        Return strFit & VB.Space(intBytes - enc.GetByteCount(strFit))
+    End Function
 End Class
