@@ -172,6 +172,7 @@ Class Mesc
             strRightPath = ""
             If strCommonAppData <> "" Then
                 strIniFile = strCommonAppData & "\" & "EfanPlan" & "\" & mcstrIniFileName
+                System.IO.Directory.CreateDirectory(strCommonAppData & "\" & "EfanPlan")
             End If
         End If
 
