@@ -398,12 +398,12 @@ ErrorHandler:
                     .Open()
                 Catch excpt As Exception
                     ' Only the Japanese Jet wrong-password message ends the application. Any other
-                    ' open failure is swallowed, and the connection stays closed while gcmdMst is
-                    ' still bound to it below.
+                    ' open failure is shown and raised to the caller.
+                    MsgBox(excpt.Message & ControlChars.CrLf & "  MstHinE.mdb")
                     If excpt.Message = "パスワードが正しくありません。" Then
-                        MsgBox(excpt.Message & ControlChars.CrLf & "  MstHinE.mdb")
                         End
                     End If
+                    Throw
                 End Try
             End With
             gcmdMst.Connection = gcnMstDatabase
@@ -418,9 +418,9 @@ ErrorHandler:
     '***********************************************************************
     Public Sub OpenBukkenDB()
 
-        ' Every failure in this routine is skipped, including a failed template copy or a repeated
-        ' Open. Callers see only the resulting connection state.
-        On Error Resume Next
+        ' A failed template copy or open is shown in a message. An already open connection is
+        ' reused.
+        On Error GoTo ErrorHandler
 
         '物件DBファイルが存在しない場合にはファイルをコピーする
         If My.Computer.FileSystem.FileExists(gIni.strDataFolder & "\EKenmeiDB.mdb") = False Then
@@ -430,9 +430,11 @@ ErrorHandler:
 
         gcnKenmeiCnStr = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gIni.strDataFolder & "\EKenmeiDB.mdb"
         With gcnKenmeiDatabase
-            .ConnectionString = gcnKenmeiCnStr
-            'DBオープン
-            .Open()
+            If .State = ConnectionState.Closed Then
+                .ConnectionString = gcnKenmeiCnStr
+                'DBオープン
+                .Open()
+            End If
         End With
         gcmdKen.Connection = gcnKenmeiDatabase
 
@@ -441,6 +443,15 @@ Exit_Sub:
         '後処理
 
         Exit Sub
+
+ErrorHandler:
+
+        '例外処理
+        Dim MsgBoxMsg As String
+        MsgBoxMsg = "OpenBukkenDB ERR=" & (Err.Number).ToString & vbCrLf & Err.Description
+        Call MsgBox(MsgBoxMsg, MsgBoxStyle.Exclamation, My.Application.Info.Title)
+
+        Resume Exit_Sub
 
     End Sub
     '***********************************************************************
