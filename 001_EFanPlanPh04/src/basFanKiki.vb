@@ -980,15 +980,18 @@ Module basFanKiki
                     FlexArray.Item(intRow, 55) = FlexArray2.Item(intRowCnt, 21)
 
                     '同じ部屋の分割行を削除
-                    For i = intRow + 1 To FlexArray.Rows.Count - 1
+                    i = intRow + 1
+                    While i <= FlexArray.Rows.Count - 1
                         If CIntSafty(FlexArray.Item(intRow, SelectTextMatrixIndex.gcintSelectIdx_RoomID)) = CIntSafty(FlexArray.Item(i, SelectTextMatrixIndex.gcintSelectIdx_RoomID)) Then
                             If CIntSafty(FlexArray.Item(i, SelectTextMatrixIndex.gcintSelectIdx_RoomIDSub)) > 50 Then
                                 FlexArray.Rows.Remove(i)
+                                Continue While
                             End If
                         ElseIf CIntSafty(FlexArray.Item(intRow, SelectTextMatrixIndex.gcintSelectIdx_RoomID)) <> CIntSafty(FlexArray.Item(i, SelectTextMatrixIndex.gcintSelectIdx_RoomID)) Then
-                            Exit For
+                            Exit While
                         End If
-                    Next i
+                        i = i + 1
+                    End While
 
                     '複数機器の場合は行を追加して出力
                     If intLastRow > 1 Then
@@ -1029,7 +1032,7 @@ Module basFanKiki
                         csCyan.ForeColor = Color.Cyan
                         rngCyan = FlexArray.GetCellRange(intRow, 4, intRow, 15)
                         rngCyan.Style = csCyan
-                        If intSubNo = 1 Then
+                        If CIntSafty(FlexArray.Item(intRow - 1, SelectTextMatrixIndex.gcintSelectIdx_RoomIDSub)) <= 50 Then
                             csBlue = FlexArray.Styles.Add("Blue")
                             csBlue.ForeColor = Color.Blue
                             rngBlue = FlexArray.GetCellRange(intRow - 1, 4, intRow - 1, 15)
@@ -1166,7 +1169,7 @@ proc_err:
         ' unit counts, with slot n belonging to FlexArray2 row n. C0, not slot 0, holds the best
         ' total found so far.
         Dim BestPatternCode(7) As Single    'パターンコード
-        Dim C0 As Integer
+        Dim C0 As Single
 
         Dim sngPC(10) As Single     'パターン配列
 
@@ -1432,7 +1435,11 @@ proc_err:
         'Ｑパターンデータ格納
         For a = 1 To intRowLast
             ' Row a gets BestPatternCode(a) units; the caller reads these back from MultiDai.
-            FlexArray2.Item(a, 17) = BestPatternCode(a)
+            If a <= UBound(BestPatternCode) Then
+                FlexArray2.Item(a, 17) = BestPatternCode(a)
+            Else
+                FlexArray2.Item(a, 17) = 0
+            End If
         Next a
     End Sub
 
