@@ -49,12 +49,11 @@ Module basFanPlanning
     Private Declare Function CloseHandle Lib "KERNEL32.DLL" (ByVal hObject As Integer) As Integer
     Private Const SYNCHRONIZE As Int32 = &H100000
     Private Declare Function WaitForSingleObject Lib "KERNEL32.DLL" (ByVal hHandle As Integer, ByVal dwMilliseconds As Integer) As Integer
-    Private Const INFINITE As Int32 = &HFFFF
+    Private Const INFINITE As Int32 = &HFFFFFFFF
     ''' <summary>
     ''' Waits for another process by ID. If OpenProcess fails, for example because the process has
-    ''' already exited, it returns at once without waiting. The default &amp;HFFFF is 65535
-    ''' milliseconds, so a call without a wait time returns after about 65 seconds even if the
-    ''' process is still running.
+    ''' already exited, it returns at once without waiting. A call without a wait time waits
+    ''' until the process exits.
     ''' </summary>
     Sub WaitForExitProcess(ByVal lProcessId As Int64, Optional ByVal lMilliseconds As Int64 = INFINITE)
         Dim hHandle As Int64
@@ -370,10 +369,9 @@ Module basFanPlanning
         ' until SUB02A.DAT appears.
         While myProcess.HasExited = False
             System.Threading.Thread.Sleep(1000)
-            ' This compares the whole command string, so the marker-file kill works only when
-            ' Sub02 is started without arguments. The deletions before and after the run use
-            ' param(0) and happen either way.
-            If strProgName = "EFanPlanSub02.exe" Then
+            ' This compares param(0), so the marker-file kill works with or without arguments,
+            ' like the deletions before and after the run.
+            If param(0) = "EFanPlanSub02.exe" Then
                 strFileName = gIni.strUserFolder & "\SUB02A.DAT"
                 If My.Computer.FileSystem.FileExists(strFileName) = True Then
                     Try
