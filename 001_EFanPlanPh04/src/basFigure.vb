@@ -1307,7 +1307,7 @@ Module basFigure
             GoTo GetList_Err
         End If
         Do While gdbRD.Read()
-            strFloorName = Trim(CStr(gdbRD("FloorName")))
+            strFloorName = Trim(gdbRD("FloorName").ToString)
             intBuzaiID = CIntSafty(gdbRD("BuzaiID").ToString)
             intHontID = CIntSafty(gdbRD("HontID").ToString)
             intZumenID = CIntSafty(gdbRD("ZumenID").ToString)

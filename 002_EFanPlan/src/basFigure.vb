@@ -717,8 +717,8 @@ Module basFigure
 
 		strSQL = "select * from tblBuzaiD WHERE Kigou='D' OR Kigou='V'"
 		gcmd.CommandText = strSQL
-		' While On Error Resume Next is in effect, a failing statement is passed over and the loop
-		' goes on.
+		' A failing select ends the routine. After it, while On Error Resume Next is in effect, a
+		' failing statement is passed over and the loop goes on.
 		On Error Resume Next
 		gdbRD = gcmd.ExecuteReader()
 		If gdbRD.HasRows = True Then
