@@ -164,7 +164,7 @@ Module basKikiBaseSet
                         .SwType = CIntSafty(gdbRD("SwType").ToString)
                         .SWFlg = CIntSafty(gdbRD("SwFlg").ToString)
                     End With
-                    With KikiBaseFlgNew(0)
+                    With KikiBaseFlgNew(1)
                         .HiLo = CIntSafty(gdbRD("HiLo").ToString)
                         .AirInType = CIntSafty(gdbRD("AirInType").ToString)
                         .AirInHiLo = CIntSafty(gdbRD("AirInHiLo").ToString)
