@@ -41,6 +41,8 @@ Module basKikiList
             gstrBookName = stWorkFolder & "\Doc\" & Trim(L_W.KanriNo) & "(" & stTmp2 & ").XLS"
             gstrBookNameSave = stWorkFolder & "\Doc\" & Trim(L_W.KanriNo) & "(" & stTmp2 & ").XLS"
             gstrBookName = L_W.BookName
+            stMstaFolder = gIni.strMstaFolder
+            stFile2 = "KankiMituE.xls"
             GoTo KikiList_Cont2
         End If
 
@@ -248,10 +250,14 @@ KikiList_Cont2:
                 End If
             End If
             ' After a fallback open, the filled file sits in the temporary folder, so it is copied
-            ' to the intended Doc path. A failed copy is ignored.
+            ' to the intended Doc path. A failed copy is reported.
             If (teian = 1) Then
                 On Error Resume Next
                 My.Computer.FileSystem.CopyFile(gstrBookName, gstrBookNameSave, True)
+                If Err.Number Then
+                    stTmp = "ファイルが作成できません。" & vbCrLf & "  ファイル：" & gstrBookNameSave
+                    MsgBox(stTmp, MsgBoxStyle.Critical, "機器設定一覧表")
+                End If
                 On Error GoTo 0
             End If
             Exit Sub
@@ -276,7 +282,16 @@ KikiList_Cont2:
 ErrPrintKikiList:
         stTmp = "PrintKikiList ERR=" & Format(Err.Number) & vbCrLf & ErrorToString(Err.Number)
         MsgBox(stTmp, MsgBoxStyle.Exclamation, My.Application.Info.Title)
-        xlsApp.Quit()
+        xlsSheet = Nothing
+        If Not xlsBook Is Nothing Then
+            xlsBook.Close(False)
+        End If
+        xlsBook = Nothing
+        If Not xlsApp Is Nothing Then
+            xlsApp.Quit()
+        End If
+        xlsApp = Nothing
+        frmMain.Cursor = Cursors.Default
         On Error GoTo 0
         Exit Sub
     End Sub
@@ -301,7 +316,7 @@ ErrPrintKikiList:
         End If
         xlsSheet.cells(1, 1) = Trim(L_W.VerNo)
         xlsSheet.cells(2, 1) = "常　時　換　気　機　器　設　定　一　覧　表"
-        xlsSheet.cells(3, 10) = Format(Now(), "yyyy月MM月dd日")
+        xlsSheet.cells(3, 10) = Format(Now(), "yyyy年MM月dd日")
         xlsSheet.cells(3, 1) = "管理No：" & Trim(L_W.KanriNo)
         xlsSheet.cells(4, 1) = "件　名：" & Trim(L_W.Kenmei)
         xlsSheet.cells(4, 10) = CInt(L_W.Hz) & "Hz"
@@ -363,7 +378,7 @@ KikiList_err:
         ' ErrMsg decides the outcome of an error. When it returns True, filling resumes at the
         ' next statement. Otherwise the function returns False.
         If ErrMsg(Err.Number, "KikiList_Print") Then
-            On Error GoTo 0
+            On Error GoTo KikiList_err
             Resume Next
         End If
         On Error GoTo 0
