@@ -215,7 +215,7 @@ Partial Module basMituTotal
             gdbRD.Close()
 
             '//Add to Here 2002/07/30
-            On Error GoTo 0
+            On Error GoTo L2
 
             intPackagedAC = 0
 
