@@ -170,6 +170,11 @@ ErrExit:
             Resume Next
         End If
         On Error GoTo 0
+        If Not gdbRDEst Is Nothing AndAlso Not gdbRDEst.IsClosed Then gdbRDEst.Close()
+        If Not gdbRD Is Nothing AndAlso Not gdbRD.IsClosed Then gdbRD.Close()
+        If Not gcnKenmeiDatabase Is Nothing AndAlso gcnKenmeiDatabase.State = ConnectionState.Open Then
+            gcnKenmeiDatabase.Close()
+        End If
 
     End Function
 End Module

@@ -82,6 +82,12 @@ Namespace Global.System.Data.OleDb
             End Get
         End Property
 
+        Public ReadOnly Property IsClosed() As Boolean
+            Get
+                Return mblnClosed
+            End Get
+        End Property
+
         ' A second Close does nothing; a connection of the reader's own (files attached) is closed.
         Public Sub Close()
             If mblnClosed Then
