@@ -284,6 +284,9 @@ Partial Module basMituTotal
                     objTarget(lstindex, PACKeitouIndex.GroopNo) = intGroopNo
                     objTarget(lstindex, PACKeitouIndex.BuzaiID) = 0
                     objTarget(lstindex, PACKeitouIndex.FloorID) = intFloorId
+                    ' tblHinbanK has no HontID column; its GroopNo is the HontID of the unit's
+                    ' tblHinbanD and tblBuzaiD rows (basFigure updates tblHinbanK by GroopNo=HontID).
+                    objTarget(lstindex, PACKeitouIndex.HontID) = intGroopNo
                     ' 999 stays as the Syoukei value when no matching tblPAC_Order row on the same
                     ' floor is found. Kousu likewise stays 0 without a subtotal row.
                     objTarget(lstindex, PACKeitouIndex.Syoukei) = 999
