@@ -53,7 +53,9 @@ Partial Module basPqPrintSpline
         ' A new bitmap replaces the previous image on every call. The helper routines draw onto
         ' objTarget.Image, so it must be set before they run.
         objBitmap = New Bitmap(objTarget.Width, objTarget.Height)
+        Dim objOldImage As Image = objTarget.Image
         objTarget.Image = objBitmap
+        If objOldImage IsNot Nothing Then objOldImage.Dispose()
 
         mpoGraphics = Graphics.FromImage(objTarget.Image)
         With mpoGraphics
@@ -394,12 +396,21 @@ Partial Module basPqPrintSpline
                             Else
                                 sngPitch2 = 2
                             End If
-                            LegendYpos2 = 32 + sngPitch2 * 16 * (intHCnt - 1)
+                            If intHCnt > 8 Then
+                                xi = wN
+                                LegendYpos2 = 32 + sngPitch2 * 16 * (intHCnt - 8 - 1)
+                            Else
+                                LegendYpos2 = 32 + sngPitch2 * 16 * (intHCnt - 1)
+                            End If
                         End If
 
                         objPen.Color = Color.Magenta
                         .DrawLine(objPen, New Point(xi, LegendYpos2 + 8), New Point(xi + 30, LegendYpos2 + 8))
-                        xpoint = 320
+                        If intHCnt > 8 Then
+                            xpoint = 388
+                        Else
+                            xpoint = 320
+                        End If
                         ypoint = LegendYpos2
                         If gintRoofUnit = 1 Then
                             strNoti = "風圧シャッター"
@@ -407,8 +418,8 @@ Partial Module basPqPrintSpline
                             ' The second half of the label uses the next row raised by 12 units,
                             ' so it reads as one two-line entry.
                             intHCnt += 1
-                            LegendYpos2 = 32 + sngPitch2 * 16 * (intHCnt - 1)
-                            xpoint = 320
+                            LegendYpos2 = LegendYpos2 + sngPitch2 * 16
+                            xpoint = xi + 40
                             ypoint = LegendYpos2 - 12
                             strNoti = "　　抵抗曲線"
                             .DrawString(strNoti, objFont, Brushes.Black, xpoint, ypoint)
@@ -416,8 +427,8 @@ Partial Module basPqPrintSpline
                             strNoti = "部材抵抗曲線"
                             .DrawString(strNoti, objFont, Brushes.Black, xpoint, ypoint)
                             intHCnt += 1
-                            LegendYpos2 = 32 + sngPitch2 * 16 * (intHCnt - 1)
-                            xpoint = 320
+                            LegendYpos2 = LegendYpos2 + sngPitch2 * 16
+                            xpoint = xi + 40
                             ypoint = LegendYpos2 - 12
                             strNoti = "　　(合成)"
                             .DrawString(strNoti, objFont, Brushes.Black, xpoint, ypoint)
@@ -656,6 +667,7 @@ Partial Module basPqPrintSpline
             ' Only the graphics object is released. The drawing stays in objTarget.Image.
             .Dispose()
             objPen.Dispose()
+            objPenN.Dispose()
         End With
     End Sub
 
