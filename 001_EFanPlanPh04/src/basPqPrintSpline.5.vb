@@ -134,7 +134,7 @@ Partial Module basPqPrintSpline
             ' strACHRate is inserted as a column name, not a value. sngDsize is concatenated as a
             ' number, e.g. 100 gives "Code=100".
             gcmdMst.CommandText = "select * from tblDuctHin WHERE Syu=?" & _
-                      " AND Code=" & sngDsize & " AND " & strACHRate & "=1 Order by Syu,Code"
+                      " AND Code=" & sngDsize & If(strACHRate <> "", " AND " & strACHRate & "=1", "") & " Order by Syu,Code"
             gcmdMst.Parameters.AddWithValue("@Syu", strSyu)
             gdbRDMst = gcmdMst.ExecuteReader
             gcmdMst.Parameters.Clear()
