@@ -140,14 +140,14 @@ Partial Module basPqPrintSpline
         Select Case intDrawStyle
             Case 0
                 pPen.DashStyle = Drawing.Drawing2D.DashStyle.Solid
-                pPen = New Drawing.Pen(Color.Blue)
+                pPen.Color = Color.Blue
             Case 1
                 pPen.DashStyle = Drawing.Drawing2D.DashStyle.DashDot
-                pPen = New Drawing.Pen(Color.Magenta)
+                pPen.Color = Color.Magenta
 
             Case 2
                 pPen.DashStyle = Drawing.Drawing2D.DashStyle.Dash
-                pPen = New Drawing.Pen(Color.Magenta)
+                pPen.Color = Color.Magenta
         End Select
 
         pBasePen = New Drawing.Pen(Color.Black)
@@ -207,6 +207,7 @@ Partial Module basPqPrintSpline
 
         grs.Dispose()
         pPen.Dispose()
+        pBasePen.Dispose()
 
     End Sub
 
