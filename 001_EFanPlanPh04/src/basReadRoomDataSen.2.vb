@@ -460,6 +460,8 @@ Partial Module basReadRoomDataSen
                 flexSelect.AllowMerging = Global.C1.Win.C1FlexGrid.AllowMergingEnum.Free
 
                 If hinCnt > 0 Then
+                    ' The range is empty (start above end), so no row is set to merge. Row merging would join
+                    ' equal neighbours across columns, e.g. 室名 and 用途 of a トイレ row, or two 40.00 airflows.
                     For i = c1 To c1 - hinCnt
                         flexSelect.Rows(i).AllowMerging = True
                     Next
@@ -755,7 +757,7 @@ Partial Module basReadRoomDataSen
                         '機器区分の色変更
                         If hinCnt = 1 Then
                             Dim ClrStyle2 As C1.Win.C1FlexGrid.CellStyle
-                            ClrStyle2 = flexSelect.Styles.Add("Blue")
+                            ClrStyle2 = frmMain.flexOther.Styles.Add("Blue")
                             ClrStyle2.ForeColor = Drawing.Color.Blue
                             Dim rngStyle2 As C1.Win.C1FlexGrid.CellRange
                             rngStyle2 = frmMain.flexOther.GetCellRange(c1 - 1, 5, c1 - 1, 14)
@@ -791,6 +793,8 @@ Partial Module basReadRoomDataSen
                 frmMain.flexOther.AllowMerging = Global.C1.Win.C1FlexGrid.AllowMergingEnum.Free
 
                 If hinCnt > 0 Then
+                    ' The range is empty (start above end), so no row is set to merge. Row merging would join
+                    ' equal neighbours across columns, e.g. 室名 and 用途 of a トイレ row, or two 40.00 airflows.
                     For i = c1 To c1 - hinCnt
                         frmMain.flexOther.Rows(i).AllowMerging = True
                     Next
