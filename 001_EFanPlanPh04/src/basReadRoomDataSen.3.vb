@@ -251,7 +251,7 @@ Partial Module basReadRoomDataSen
 
                 End If
                 wAve = wAve / 100
-                Area_Data(i - 1).KankiCnt0 = wVCCnt
+                Area_Data(i - 1).KankiCnt = wAve
 
                 ' The supplied rate is cut the same way, so both sides of the comparison carry two
                 ' decimals.
