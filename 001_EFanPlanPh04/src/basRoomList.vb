@@ -148,6 +148,7 @@ Module basRoomList
                 Area_Need(zCnt) = 0
                 Area_U4(zCnt) = 0
                 Area_PreValue(zCnt) = 0
+                Area_OnOff(zCnt) = 0
             Next
             gintMaxAreaNo = 1
             Area_Syunyu = 1
@@ -332,6 +333,9 @@ Module basRoomList
             frmMain.flexAreaCalc.Item(4, 10) = Area_Kyouyou(10) '共用部分
             frmMain.flexAreaCalc.Item(5, 10) = Area_Kentou(10)
             frmMain.flexAreaCalc.Item(6, 10) = Area_2(10)
+            ' Unlike the floor columns (Area_4), the total holds the shared volume without the 個別
+            ' rooms. CalcEffect divides the shared area's needed and supplied airflow, which leave
+            ' 個別 rooms out too, by this value.
             frmMain.flexAreaCalc.Item(8, 10) = Area_U3(10)
             frmMain.flexAreaCalc.Item(10, 10) = Area_Calc(10) '必要有効換気量
             '--------------------------------------------------------------
