@@ -54,16 +54,16 @@ Module basSpline
                 Exit Sub
             End If
 
-            If cnt < 2 Then
-                MsgBox("PQｸﾞﾗﾌ描画用ﾃﾞｰﾀに問題があります。" & vbLf & "処理を中止します。", MsgBoxStyle.Information)
-                Exit Sub
-            End If
-
             If sngMstP(mintPQ_CNT - 1) <> 0 Then '突風P[min]が０で無い場合、を示す
                 mintDC = -1
                 dc = mintDC
 
                 cnt = mintPQ_CNT - 1 + dc
+            End If
+
+            If cnt < 2 Then
+                MsgBox("PQｸﾞﾗﾌ描画用ﾃﾞｰﾀに問題があります。" & vbLf & "処理を中止します。", MsgBoxStyle.Information)
+                Exit Sub
             End If
 
             If dc = -1 Then
@@ -101,6 +101,8 @@ Module basSpline
             a(1, 2) = a(1, 2) / a(1, 1)
             b(1) = b(1) / a(1, 1)
 
+            ' Every row, the last one too, is eliminated once and divided by its pivot here, so
+            ' b(cnt - 1) is already u(cnt - 1), also with a single interior knot (cnt = 2).
             For i = 2 To cnt - 1
                 a(i, i) = a(i, i) - a(i - 1, i) * a(i, i - 1)
                 b(i) = b(i) - b(i - 1) * a(i, i - 1)
@@ -108,13 +110,10 @@ Module basSpline
                 b(i) = b(i) / a(i, i)
             Next
 
-            a(cnt - 1, cnt - 1) = a(cnt - 1, cnt - 1) - a(cnt - 2, cnt - 1) * a(cnt - 1, cnt - 2)
-            b(cnt - 1) = b(cnt - 1) - b(cnt - 2) * a(cnt - 1, cnt - 2)
-
             ' u holds second derivatives. u(0) = 0, and u(cnt) is never written after ReDim so it
             ' stays 0, which gives natural end conditions.
             u(0) = 0
-            u(cnt - 1) = b(cnt - 1) / a(cnt - 1, cnt - 1)
+            u(cnt - 1) = b(cnt - 1)
 
             For i = cnt - 2 To 1 Step -1
                 u(i) = b(i) - a(i, i + 1) * u(i + 1)
