@@ -257,18 +257,18 @@ Module basSplineYuatu
         ' 前進消去
         U(1, 2) = U(1, 2) / U(1, 1)
         V(1) = V(1) / U(1, 1)
+        ' Every row, the last one too, is eliminated once and divided by its pivot here, so
+        ' V(MAX_POINT - 1) is already calcU(MAX_POINT - 1), also with 3 points (MAX_POINT = 2).
         For i = 2 To MAX_POINT - 1
             U(i, i) = U(i, i) - U(i - 1, i) * U(i, i - 1)
             V(i) = V(i) - V(i - 1) * U(i, i - 1)
             U(i, i + 1) = U(i, i + 1) / U(i, i)
             V(i) = V(i) / U(i, i)
         Next i
-        U(MAX_POINT - 1, MAX_POINT - 1) = U(MAX_POINT - 1, MAX_POINT - 1) - U(MAX_POINT - 2, MAX_POINT - 1) * U(MAX_POINT - 1, MAX_POINT - 2)
-        V(MAX_POINT - 1) = V(MAX_POINT - 1) - V(MAX_POINT - 2) * U(MAX_POINT - 1, MAX_POINT - 2)
 
         ' 後退代入
         calcU(0) = 0
-        calcU(MAX_POINT - 1) = V(MAX_POINT - 1) / U(MAX_POINT - 1, MAX_POINT - 1)
+        calcU(MAX_POINT - 1) = V(MAX_POINT - 1)
         For i = MAX_POINT - 2 To 1 Step -1
             calcU(i) = V(i) - U(i, i + 1) * calcU(i + 1)
         Next i
@@ -792,14 +792,18 @@ dd:
                         Next j
                 End Select
 
-                For k = 0 To gintCalcCntB(d)
+                For k = 0 To gintPQ_CNTB(d) - 1
                     If dblQQ <= Point_Calc(k).x Then
                         k = k - 1
                         Exit For
                     End If
                 Next k
 
-                sngPr = 1 / H_Buzai1(k) * ((V_Buzai1(k + 1) / 6 * (dblQQ - Point_Calc(k).x) ^ 3) - (V_Buzai1(k) / 6 * (dblQQ - Point_Calc(k + 1).x) ^ 3)) + ((Point_Calc(k + 1).y - Point_Calc(k).y) / H_Buzai1(k) - H_Buzai1(k) / 6 * (V_Buzai1(k + 1) - V_Buzai1(k))) * dblQQ + H_Buzai1(k) / 6 * (V_Buzai1(k + 1) * Point_Calc(k).x - V_Buzai1(k) * Point_Calc(k + 1).x) - (Point_Calc(k + 1).y * Point_Calc(k).x - Point_Calc(k).y * Point_Calc(k + 1).x) / H_Buzai1(k)
+                If k >= 0 And k < gintPQ_CNTB(d) - 1 Then
+                    sngPr = 1 / H_Buzai1(k) * ((V_Buzai1(k + 1) / 6 * (dblQQ - Point_Calc(k).x) ^ 3) - (V_Buzai1(k) / 6 * (dblQQ - Point_Calc(k + 1).x) ^ 3)) + ((Point_Calc(k + 1).y - Point_Calc(k).y) / H_Buzai1(k) - H_Buzai1(k) / 6 * (V_Buzai1(k + 1) - V_Buzai1(k))) * dblQQ + H_Buzai1(k) / 6 * (V_Buzai1(k + 1) * Point_Calc(k).x - V_Buzai1(k) * Point_Calc(k + 1).x) - (Point_Calc(k + 1).y * Point_Calc(k).x - Point_Calc(k).y * Point_Calc(k + 1).x) / H_Buzai1(k)
+                Else
+                    sngPr = 0
+                End If
                 gsngCalcP1(d) = sngPr
                 dbl_CalX = dbl_CalX + sngPr
             End If
@@ -889,17 +893,21 @@ dd:
         Select Case intDrawStyle
             Case 0
                 '実線
-                objPen.DashStyle = System.Drawing.Drawing2D.DashStyle.Solid
+                objPen.Dispose()
                 objPen = New System.Drawing.Pen(System.Drawing.Color.Blue)
+                objPen.DashStyle = System.Drawing.Drawing2D.DashStyle.Solid
             Case 1
                 '一点鎖線
-                objPen.DashStyle = System.Drawing.Drawing2D.DashStyle.DashDot
+                objPen.Dispose()
                 objPen = New System.Drawing.Pen(System.Drawing.Color.Magenta)
+                objPen.DashStyle = System.Drawing.Drawing2D.DashStyle.DashDot
             Case 2
                 '破線
-                objPen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+                objPen.Dispose()
                 objPen = New System.Drawing.Pen(System.Drawing.Color.Magenta)
+                objPen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dash
         End Select
+        objPen.Width = intDrawWidth
 
         objPenPoint = New System.Drawing.Pen(System.Drawing.Color.Black)
         objPenPoint.Width = intDrawWidth
@@ -1003,6 +1011,7 @@ dd:
 
         myGraphics.Dispose()
         objPen.Dispose()
+        objPenPoint.Dispose()
     End Sub
 
 End Module
