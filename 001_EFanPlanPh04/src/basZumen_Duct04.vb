@@ -618,7 +618,7 @@ Module basZumen_Duct04
                 Case Zukei.ZukeiType.zktBezier3
                     strZukeiType = "zktBezier3"
                 Case Zukei.ZukeiType.zktSymbolDuctConn
-                    strZukeiType = "zktSymbolductConn"
+                    strZukeiType = "zktSymbolDuctConn"
                 Case Zukei.ZukeiType.zktSymbolDamper
                     strZukeiType = "zktSymbolDamper"
                 Case Zukei.ZukeiType.zktRatio
