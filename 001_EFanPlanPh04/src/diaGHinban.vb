@@ -43,10 +43,12 @@ Public Class diaGHinban
     Private Sub diaGHinban_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '情報アイコン
         Dim g As Graphics = PictureBox1.CreateGraphics
+        g.Dispose()
         ' The bitmap matches the 32x32 PictureBox so the icon fills it.
         Dim ico As New Bitmap(32, 32)
         g = Graphics.FromImage(ico)
         g.DrawIcon(SystemIcons.Information, 0, 0)
+        g.Dispose()
         PictureBox1.Image = ico
         Me.Tag = "Initialize"
     End Sub
