@@ -45,9 +45,11 @@ Public Class diaKyokuChk
 
         ' 32×32 matches PictureBox1, so the Information icon fills it.
         myBitmap = New Bitmap(32, 32)
+        myGraph.Dispose()
         myGraph = Graphics.FromImage(myBitmap)
 
         myGraph.DrawIcon(System.Drawing.SystemIcons.Information, 0, 0)
+        myGraph.Dispose()
         PictureBox1.Image = myBitmap
         Me.Tag = "Initialize"
 
