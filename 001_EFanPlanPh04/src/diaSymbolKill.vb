@@ -64,10 +64,12 @@ Public Class diaSymbolKill
         Dim objBm As New Bitmap(32, 32)
         ' Bitmapオブジェクトのグラフィック領域を作成する
 
+        objGr.Dispose()
         objGr = Graphics.FromImage(objBm)
         ' 作成したGraphicsオブジェクトにアイコンを書き込む
 
         objGr.DrawIcon(System.Drawing.SystemIcons.Question, 0, 0)
+        objGr.Dispose()
         ' 作成したBitmapをPictureBoxに表示する
         Me.PictureBox1.Image = objBm
 
