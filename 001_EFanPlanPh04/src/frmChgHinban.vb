@@ -909,10 +909,12 @@ SkipHoodEnd:
                                     ' An error while reading or resolving one record is ignored,
                                     ' so the scan goes on to the next record.
                                     On Error Resume Next
+                                    strHinban = ""
+                                    strMainPN = ""
                                     strHinban = basSetData.GetMainPN(OrgHinban)
                                     strMainPN = basSetData.GetMainPN(CStr(gdbRD("Hinban")))
 
-                                    If strHinban = strMainPN Then
+                                    If strMainPN <> "" And strHinban = strMainPN Then
                                         A_Hinban = 1
                                     End If
                                     On Error GoTo 0
