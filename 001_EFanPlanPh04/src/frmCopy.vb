@@ -70,7 +70,7 @@ Public Class frmCopy
                     Exit Sub
                 End If
             End If
-            gstrNewKanriNo = TxtKanriNo.Text
+            gstrNewKanriNo = Trim(TxtKanriNo.Text)
             DialogResult = System.Windows.Forms.DialogResult.OK
         End If
         If optSyori_2.Checked Then
