@@ -14,7 +14,7 @@ Public Class frmDuctExtension
     Dim optExtension(1) As System.Windows.Forms.RadioButton
 
     Private Sub OK_Button_Click(sender As System.Object, e As System.EventArgs) Handles OK_Button.Click
-        If txtDuctLen.Enabled = True Then
+        If txtDuctLen.Enabled = True AndAlso optExtension(1).Checked = True Then
             mdecDuctLen = basCommon.CDecSafty(txtDuctLen.Text)
             ' Rejects more than one decimal place: 2.35 * 10 = 23.5 leaves 0.5 after Mod 1 and is
             ' refused, while 2.3 * 10 = 23 leaves 0 and passes.
@@ -23,14 +23,14 @@ Public Class frmDuctExtension
                 txtDuctLen.Focus()
                 Exit Sub
             End If
-            ' A zero length is refused while the length box is enabled.
+            ' A zero length is refused while the length box is enabled and an extension is chosen.
             If mdecDuctLen = 0 Then
                 MsgBox("ダクト長さを入力してください。", MsgBoxStyle.Information, "ダクト長さ確認")
                 txtDuctLen.Focus()
                 Exit Sub
             End If
         Else
-            ' A disabled box means the type takes no length, so no stale value is kept.
+            ' A disabled box or no extension means no length is needed, so no stale value is kept.
             txtDuctLen.Text = ""
             mdecDuctLen = 0
         End If
