@@ -79,7 +79,7 @@ Partial Friend Class frmDuctMitu
 
         '枝別配置表クリア
         For i = 1 To flexNeedLen.Rows.Count - 1
-            For j = 14 To 18
+            For j = 11 To 18
                 flexNeedLen(i, j) = ""
             Next
         Next
@@ -109,9 +109,9 @@ Partial Friend Class frmDuctMitu
                 ' Rows with a count of zero or less are skipped, and only the first matching row
                 ' is updated.
                 If VB.Trim(flexNeedLen(i, 0)) = strLengthTable And intDuctData > 0 Then
-                    ' This adds count times length to the cell's whole-number value, e.g. 3 + 2 ×
+                    ' This adds count times length to the cell's current value, e.g. 3 + 2 ×
                     ' 1.5 = 6.
-                    sngDuctLen = CIntSafty(flexNeedLen(i, intLengthTable)) + intDuctData * sngDuctLen
+                    sngDuctLen = CSngSafty(flexNeedLen(i, intLengthTable)) + intDuctData * sngDuctLen
                     flexNeedLen(i, intLengthTable) = sngDuctLen
                     dblXXVokCalc = CSngSafty(flexNeedLen(i, intXXArrayPosition))
                     ' White means both values are zero, pink means the required value is larger
