@@ -146,7 +146,7 @@ Partial Friend Class frmDuctMitu
 		If lstX0.Items.Count > 0 Then
 			For i = 0 To lstX0.Items.Count - 1
 				Hinban = " "
-				Hinmei = Trim(flexDuctList(i, 2))
+				Hinmei = Trim(CStr(lstX0.Items(i)))
 				If Hinmei = "" Then
 					Hinmei = " "
 				End If
