@@ -152,6 +152,7 @@ Partial Friend Class frmDuctMitu
         Dim lngSize As Integer
         Dim sngNeedLen As Single
         Dim sngScrt As Single
+        Dim sngOne As Single
         Dim strKey As String
 
         ' -- 「3(寸法)」で編集が終わった場合
@@ -160,7 +161,7 @@ Partial Friend Class frmDuctMitu
             'Rem 桁数分の数字に補正する処理２００３／０９／１８
             intMit = CIntSafty(flexDuctList(e.Row, DuctListTextMatrixIndex.mcintList_Dai3))
 
-            sngNeedLen = CIntSafty(flexDuctList(e.Row, DuctListTextMatrixIndex.mcintList_Len))
+            sngOne = CIntSafty(flexDuctList(e.Row, DuctListTextMatrixIndex.mcintList_Len))
 
             Rem 桁数分の数字に補正する処理２００３／０９／０８
             lngSize = CLngSafty(flexDuctList(e.Row, DuctListTextMatrixIndex.mcintList_Tanka)) * intMit
@@ -220,13 +221,13 @@ Partial Friend Class frmDuctMitu
 
             End Select
 
-            ' Before this loop, sngNeedLen holds one duct's length. Each row whose key matches
+            ' Before this loop, sngOne holds one duct's length. Each row whose key matches
             ' gets the old quantity's share swapped for the new one. For example, cell 20, length
             ' 5, quantity 2 to 3 gives 20 − 10 + 15 = 25.
             For intCnt = 1 To flexNeedLen.Rows.Count - 1
                 If Trim(flexNeedLen.Item(intCnt, 0)) = strKey Then
                     '現在値設定とBeforeデータの差分から変更量を求める
-                    sngNeedLen = CIntSafty(flexNeedLen.Item(intCnt, intCntCol)) - (sngNeedLen * mintDai) + (sngNeedLen * intMit)
+                    sngNeedLen = CIntSafty(flexNeedLen.Item(intCnt, intCntCol)) - (sngOne * mintDai) + (sngOne * intMit)
 
                     flexNeedLen.Item(intCnt, intCntCol) = sngNeedLen
                     '======================================
@@ -255,6 +256,7 @@ Partial Friend Class frmDuctMitu
         Select Case e.Row
             Case 0, 1  '「空気層・折り曲げ」のBeforeEdit
                 e.Cancel = True
+                Exit Sub
         End Select
 
         If e.Row > intLEnd Then
