@@ -909,8 +909,9 @@ Friend Class frmHinPQDuct
             End If
 
             ' mintRevSw is -1 while ReadDuctPipeData fills the boxes, so loading saved values does
-            ' not recalculate once per field.
-            If mintRevSw <> -1 Then
+            ' not recalculate once per field. A saved row without a notch (LH -1) waits for a notch
+            ' button.
+            If mintRevSw <> -1 And mintLH(mintMode) <> -1 Then
                 mintTestChg = 1
                 cmdCalc_Click(cmdNoti(mintLH(mintMode)), New System.EventArgs())
                 mintTestChg = 0
@@ -1007,10 +1008,11 @@ Friend Class frmHinPQDuct
                 ' The supply side of type 13 and terminal-only devices uses the _1 columns;
                 ' everything else uses the plain ones.
                 If (mintKikiType = 13 And mintMode = 1) Or (IsTen_In(mintKikiFlg_N) = 1 And mintMode = 1) Then
-                    ' With no supply type saved, this path leaves mintRevSw at -1.
+                    ' With no supply type saved, this path sets mintRevSw to 0.
                     If Trim(gdbRD("Syu_1").ToString) = "" Then
                         txtInput(2).Text = ""
                         txtInput(3).Text = ""
+                        mintRevSw = 0
                         GoTo readend
                     End If
                     mstrDuctSyu = ""
@@ -1037,7 +1039,6 @@ Friend Class frmHinPQDuct
                     '*******************************************************
 
                     cboSyu.Text = gdbRD("Syu_1").ToString
-                    mstrDuctSyu = gdbRD("DuctCode_1").ToString
                     txtInput(0).Text = gdbRD("Mas_1")
                     txtInput(1).Text = gdbRD("P1_1")
                     txtInput(2).Text = gdbRD("Dlen_1")
@@ -1046,7 +1047,7 @@ Friend Class frmHinPQDuct
                     txtInput(4).Text = Format(CSngSafty(gdbRD("EffectQ").ToString), "0.00")
                     lblQ1.Text = Format(CSngSafty(gdbRD("EffectQ").ToString), "0.00")
 
-                    If IsDBNull(gdbRD("LH_1").ToString) = False Then
+                    If IsDBNull(gdbRD("LH_1")) = False Then
                         mintLH(mintMode) = CIntSafty(gdbRD("LH_1"))
                     Else
                         mintLH(mintMode) = -1
@@ -1087,7 +1088,7 @@ Friend Class frmHinPQDuct
                     txtInput(3).Text = gdbRD("Dpos")
                     txtInput(4).Text = Format(CSngSafty(gdbRD("EffectQ").ToString), "0.00")
                     lblQ1.Text = Format(CSngSafty(gdbRD("EffectQ").ToString), "0.00")
-                    If IsDBNull(gdbRD("LH").ToString) = False Then
+                    If IsDBNull(gdbRD("LH")) = False Then
                         mintLH(mintMode) = CIntSafty(gdbRD("LH").ToString)
                     Else
                         mintLH(mintMode) = -1
