@@ -256,6 +256,7 @@ DbErrorHandler:
         End If
 
         On Error GoTo 0
+        If gdbRD IsNot Nothing AndAlso Not gdbRD.IsClosed Then gdbRD.Close()
 
     End Sub
 
