@@ -381,9 +381,14 @@ Partial Friend Class frmHinban
         ' The count is held as a Short, so a fractional unit count is reduced to a whole number.
         sglQ = CIntSafty(lblDaisu.Text)
 
+        lblQOut.Tag = "0"
+        lblQ.Tag = "0"
+        lblQIn.Tag = "0"
+
         '品番毎に換算風量を出す
         If IsDBNull(flexHinban(flexHinban.Row, HinbanTextMatrixIndex.gcintHinbanIdx_EffectQ0)) = False Then
             'Q0(Cal前見掛風量)→QOut(Cal後給出風量)
+            lblQOut.Tag = CStr(flexHinban(flexHinban.Row, HinbanTextMatrixIndex.gcintHinbanIdx_EffectQ0))
             lblQOut.Text = Format(CSngSafty(flexHinban(flexHinban.Row, HinbanTextMatrixIndex.gcintHinbanIdx_EffectQ0)) * (sglQ), "0.00")
         Else
             lblQOut.Text = 0
@@ -397,6 +402,7 @@ Partial Friend Class frmHinban
                 ' For device flag 3 this airflow is forced to 0.
                 lblQ.Text = 0
             Else
+                lblQ.Tag = CStr(flexHinban(flexHinban.Row, HinbanTextMatrixIndex.gcintHinbanIdx_EffectQ))
                 lblQ.Text = Format(CSngSafty(flexHinban(flexHinban.Row, HinbanTextMatrixIndex.gcintHinbanIdx_EffectQ)) * (sglQ), "0.00")
             End If
         Else
@@ -405,13 +411,14 @@ Partial Friend Class frmHinban
 
         If IsDBNull(flexHinban(flexHinban.Row, HinbanTextMatrixIndex.gcintHinbanIdx_EffectQ1)) = False Then
             'QIn(Cal後入力風量)は参考用？
+            lblQIn.Tag = CStr(flexHinban(flexHinban.Row, HinbanTextMatrixIndex.gcintHinbanIdx_EffectQ1))
             lblQIn.Text = Format(CSngSafty(flexHinban(flexHinban.Row, HinbanTextMatrixIndex.gcintHinbanIdx_EffectQ1)) * (sglQ), "0.00")
         Else
             lblQIn.Text = 0
         End If
 
         'QInは必ず手入力、必要換気量を比較して寝室などの換気量が過剰の場合とする
-        If CSngSafty(lblQIn.Text) > 0 And CSngSafty(lblQOut.Text) = 0 Then lblQ.Text = 0
+        If CSngSafty(lblQIn.Text) > 0 And CSngSafty(lblQOut.Text) = 0 Then lblQ.Text = 0 : lblQ.Tag = "0"
 
         Call calNeed()
 
