@@ -109,7 +109,7 @@ Partial Friend Class frmHinban
         intSn = 0
         ReDim strNotchSel(15)
 
-        strHD = Trim(lblHinbanPN.Text)
+        If Trim(lblHinbanPN.Text) <> "" Then strHD = Trim(lblHinbanPN.Text)
         Get_Q_HinS1New(strHD, Trim(lblHinban(1).Text), sglNotchQ, sglNotch, sglNotchRasa, strNotchSel, intNotchCnt)
 
         ' Only the first 10 of the 16 notch slots are listed, and only those with a nonzero value
