@@ -125,7 +125,7 @@ Partial Friend Class frmHinban
                 End Select
                 '''<---2011.03.17 Add へ
                 If intQhi = 0 Then
-                    If mtargetKikiBaseInout(intInOut).Shape >= cboShape.Items.Count Then
+                    If mtargetKikiBaseInout(intInOut).Shape < 0 Then
                         'nop
                     Else
                         For intInc = 1 To Me.lstShapeCode.Items.Count - 1
@@ -190,7 +190,7 @@ Partial Friend Class frmHinban
                 End Select
                 '''<---2011.03.17 Add へ
                 If intQhi = 0 Then
-                    If mtargetKikiBaseInout(intInOut).Use >= cboUse.Items.Count Then
+                    If mtargetKikiBaseInout(intInOut).Use < 0 Then
                         'nop
                     Else
                         For intInc = 1 To Me.lstUseCode.Items.Count - 1
@@ -300,7 +300,7 @@ Partial Friend Class frmHinban
 
                 Me.cboShape.SelectedIndex = 1
                 '<---2011.03.17 Add へ
-                If mTarKikiBaseFlg.QhiShape >= cboShape.Items.Count Then
+                If mTarKikiBaseFlg.QhiShape < 0 Then
                     'nop
                 Else
                     For intInc = 1 To Me.lstShapeCode.Items.Count - 1
@@ -426,7 +426,7 @@ Partial Friend Class frmHinban
         While gdbRDMstHinAuto.Read
             ' Only a NodeName equal to the previous row's is skipped. A name that returns after a
             ' different one is listed again.
-            If gdbRDMstHinAuto.Item("NodeName") = strNodeNameBuf Then
+            If gdbRDMstHinAuto.Item("NodeName").ToString = strNodeNameBuf Then
                 GoTo SKIP_REC
             End If
             If IsDBNull(gdbRDMstHinAuto.Item("NodeName")) Then
@@ -443,7 +443,7 @@ Partial Friend Class frmHinban
             lstKikiFlg_N.Items.Add(intKikiFlg_N) ''''Add Index
             lstHoodCtrl.Items.Add(intHoodCtrl) ''''Add Index
             lstSW_ONOFF.Items.Add(intSW_ON_OFF) ''''Add Index
-SKIP_REC:   strNodeNameBuf = gdbRDMstHinAuto.Item("NodeName")
+SKIP_REC:   strNodeNameBuf = gdbRDMstHinAuto.Item("NodeName").ToString
         End While
         gdbRDMstHinAuto.Close()
         '================================================================================
