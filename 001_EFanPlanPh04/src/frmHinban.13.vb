@@ -56,9 +56,9 @@ Partial Friend Class frmHinban
 
         i = 0
         j = 0
-        ' The position is read from flexHinban, while all the hiding and moving below act on
-        ' flexKiki.
-        intRow = Me.flexHinban.Row      '現在位置記録
+        ' The position is read from flexKiki, the same grid that all the hiding and moving below
+        ' act on.
+        intRow = Me.flexKiki.Row      '現在位置記録
 
         '●品番一覧にデータ行がない場合
         If Me.flexKiki.Rows.Count = 1 Then
