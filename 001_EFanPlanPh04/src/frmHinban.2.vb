@@ -85,7 +85,7 @@ Partial Friend Class frmHinban
             ' Rows come ordered by Node, RecNo, so repeated NodeName values are adjacent and only
             ' the first of each run is added. For names A, A, B the picker gets A, B, but A, B, A
             ' still gives A, B, A.
-            If gdbRDMstHinAuto.Item("NodeName") = s品名 Then GoTo NextRow
+            If Not IsDBNull(gdbRDMstHinAuto.Item("NodeName")) AndAlso gdbRDMstHinAuto.Item("NodeName") = s品名 Then GoTo NextRow
             If IsDBNull(gdbRDMstHinAuto.Item("NodeName")) Then
                 s品名 = ""
             Else
@@ -107,7 +107,7 @@ Partial Friend Class frmHinban
             lstSW_ONOFF.Items.Add(intSW_ONOFF)
 ' Reached by every row, skipped or not, so the next row is compared with this row's name.
 NextRow:
-            s品名 = gdbRDMstHinAuto.Item("NodeName")
+            s品名 = gdbRDMstHinAuto.Item("NodeName").ToString
         Loop
         ' Closed here so the shared command and connection are free for the next query.
         gdbRDMstHinAuto.Close()
