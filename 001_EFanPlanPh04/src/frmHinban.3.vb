@@ -155,6 +155,7 @@ Partial Friend Class frmHinban
         ' IsQhi_Ten, IsPaipe_All_In and IsTen_In below all depend on it.
         mintKikiFlg0 = GetKikiFlg_N(Trim(lblHinban(0).Text))
         If gintHinbanSw = 0 Then
+            If frmMain.flexSelect.Row = 0 Then frmMain.flexSelect.Row = 3
             If lblDuct.Visible = True Then
                 frmMain.flexSelect(frmMain.flexSelect.Row, 42) = 1
                 frmMain.flexSelect(frmMain.flexSelect.Row, 21) = "　○"
@@ -188,6 +189,7 @@ Partial Friend Class frmHinban
                         If cmdDuctExten.Visible And CIntSafty(cmdDuctExten.Tag) = 1 Then
                             mshtTargetRow = 0
                         End If
+                        On Error GoTo 0
                     Loop
                 End If
                 gdbRD.Close()
@@ -324,19 +326,19 @@ Partial Friend Class frmHinban
                     Do While gdbRDMst.Read
                         Select Case mshtLocation
                             Case 0
-                                If gdbRDMst("T1").ToString <> 1 Then
+                                If gdbRDMst("T1").ToString <> "1" Then
                                     mPow = 1
                                     mstrMessage = Trim(lblHinban(0).Text)
                                     Exit Do
                                 End If
                             Case 1
-                                If gdbRDMst("T2").ToString <> 1 Then
+                                If gdbRDMst("T2").ToString <> "1" Then
                                     mPow = 1
                                     mstrMessage = Trim(lblHinban(0).Text)
                                     Exit Do
                                 End If
                             Case 2
-                                If gdbRDMst("T3").ToString <> 1 Then
+                                If gdbRDMst("T3").ToString <> "1" Then
                                     mPow = 1
                                     mstrMessage = Trim(lblHinban(0).Text)
                                     Exit Do
