@@ -290,9 +290,10 @@ Partial Friend Class frmHinban
         mintNowHoodCtrl = lstHoodCtrl.Items(Me.cboKikiSyu.SelectedIndex)
         mintNowKikiFlg_N = lstKikiFlg_N.Items(Me.cboKikiSyu.SelectedIndex)
         mintNowInoutFlg = basKikiFlg_N.GetInOut(mintNowKikiFlg_N)
+        If mintNowInoutFlg = 2 Then mintNowInoutFlg = 0
         '高静圧ODの場合吹出口に変更(2009/4/6)
-        If mintNowInoutFlg = 3 Then
-            mintNowInoutFlg = 0
+        If mintNowHoodCtrl <> 1 And mintNowInoutFlg = 3 Then
+            mintNowInoutFlg = 1
         End If
 
     End Sub
