@@ -41,6 +41,7 @@ Partial Friend Class frmHinban
         ReDim SetHinban(100)
         Dim IndexKiki As Short = 0
         Dim wBlankPNNum As Short = 0
+        Dim wGroupOpen As Short = 0
         Dim strHoodPN As String = ""
         Dim strMainPN As String
         Dim wHinban_H As String
@@ -332,15 +333,16 @@ Partial Friend Class frmHinban
                     " WHERE Flg_Jouji=1"
                 End If
 
-                ' Builds one bracketed OR group from the rows read above. Only index 0 opens it,
-                ' with "WHERE ( (" or "AND ( (", so the first tblHinDisplayList_ND row must carry
-                ' a MainPN or a nonzero KikiFlg_N for the brackets to balance. Example with
+                ' Builds one bracketed OR group from the rows read above. The first row that
+                ' carries a MainPN or a nonzero KikiFlg_N opens it with "WHERE ( (" or "AND ( (",
+                ' and the group is closed only if it was opened. Example with
                 ' gintHinbanSw 0 and rows MainPN A then KikiFlg_N 5: "... WHERE Flg_Jouji=1 AND (
                 ' ( MainPN='A' ) OR ( KikiFlg_N=5 ) ) ORDER BY MainPN".
                 If wBlankPNNum > 0 Then
                     For wIndex = 0 To wBlankPNNum - 1
                         If Trim(SetHinban(wIndex)) <> "" Then
-                            If wIndex = 0 Then
+                            If wGroupOpen = 0 Then
+                                wGroupOpen = 1
                                 If gintHinbanSw = 1 Then    '全体
                                     gcmdMst.CommandText = gcmdMst.CommandText & _
                                            " WHERE ( ( MainPN='" & Replace(SetHinban(wIndex), "'", "''") & "'"
@@ -356,7 +358,8 @@ Partial Friend Class frmHinban
                         Else
                             '機種による絞込み
                             If KikiFlgSet(wIndex) <> 0 Then
-                                If wIndex = 0 Then
+                                If wGroupOpen = 0 Then
+                                    wGroupOpen = 1
                                     If gintHinbanSw = 1 Then    '全体
                                         gcmdMst.CommandText = gcmdMst.CommandText & _
                                               " WHERE ( ( KikiFlg_N=" & KikiFlgSet(wIndex)
@@ -373,7 +376,7 @@ Partial Friend Class frmHinban
 
                         End If
                     Next
-                    gcmdMst.CommandText = gcmdMst.CommandText & " )"
+                    If wGroupOpen = 1 Then gcmdMst.CommandText = gcmdMst.CommandText & " )"
                 End If
                 gcmdMst.CommandText = gcmdMst.CommandText & " ORDER BY MainPN"
                 gdbRDMst = gcmdMst.ExecuteReader         '本体品番取得
