@@ -225,7 +225,7 @@ Exit_cmdLouver_Click:
 
                 ' The status column is reset to 0 before each lookup and stored only when a
                 ' production class comes back; otherwise both cells are cleared.
-                strSeisan = getSeisanKbn(strHinKouhouFilter, intOpenShimeStatus)
+                strSeisan = getSeisanKbn(Trim(flexKiki.Item(intIndex, 2)), intOpenShimeStatus)
                 If strSeisan <> "" Then
                     flexKiki.Item(intIndex, 0) = strSeisan
                     flexKiki.Item(intIndex, 11) = intOpenShimeStatus
