@@ -719,7 +719,8 @@ Partial Friend Class frmHinban
 
             ' When the body and hood equal the hinbans already in txtHinban_0 and txtHinban_1,
             ' flexHinban is not rebuilt. The jump also skips the row search, so macSelRow and
-            ' macRecNo keep their initial values.
+            ' macRecNo keep their initial values: row 0 is selected, and flexHinban_ClickEvent,
+            ' which ignores row 0, leaves the duct airflow and the chosen switch as they are.
             If lblDuct.Visible = True Then 'Qデータが消えてしまう対応 add 2021/2/9
                 If macHinbanPN_H = txtHinban_0.Text Then
                     If macHinbanHD = txtHinban_1.Text Then
@@ -1020,7 +1021,7 @@ lblGamen:
                     Else
                         flexHinban.Row = 1
                     End If
-                    flexHinban.RowSel = 1
+                    flexHinban.RowSel = flexHinban.Row
                     flexHinban.Col = 0
                     flexHinban.ColSel = flexHinban.Cols.Count - 1
                     flexHinban.Focus()
