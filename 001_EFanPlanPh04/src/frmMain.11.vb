@@ -201,6 +201,7 @@ Partial Public Class frmMain
                  2
 
                 e.Cancel = True
+                Exit Sub
         End Select
         '***********************************
 
