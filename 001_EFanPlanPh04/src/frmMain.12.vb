@@ -243,7 +243,7 @@ Partial Public Class frmMain
                     gdbRD.Close()
 
                     If blnRecord = True Then
-                        gcmd.CommandText = "Update tblDuctPipe  SET RoomIDSub=" & intRoomIDSub + 1 & " WHERE RoomID=" & intRoomID & " AND RoomIDSub=" & intKiki_No
+                        gcmd.CommandText = "Update tblDuctPipe  SET RoomIDSub=-" & intRoomIDSub + 1 & " WHERE RoomID=" & intRoomID & " AND RoomIDSub=" & intKiki_No
 
                         gcmd.ExecuteNonQuery()
                     End If
@@ -254,7 +254,7 @@ Partial Public Class frmMain
                     gdbRD.Close()
 
                     If blnRecord = True Then
-                        gcmd.CommandText = "Update tblDuctPipeMulti  SET RoomIDSub=" & intRoomIDSub + 1 & " WHERE RoomID=" & intRoomID & " AND RoomIDSub=" & intKiki_No
+                        gcmd.CommandText = "Update tblDuctPipeMulti  SET RoomIDSub=-" & intRoomIDSub + 1 & " WHERE RoomID=" & intRoomID & " AND RoomIDSub=" & intKiki_No
 
                         gcmd.ExecuteNonQuery()
                     End If
@@ -266,6 +266,15 @@ Partial Public Class frmMain
                 intRoomIDSub = intRoomIDSub + 1
             End If
         Next iii
+        ' The records were moved to the negated new numbers above, so a record already moved is
+        ' not caught again by the next row's update. Here they take their new numbers.
+        gcmd.Parameters.Clear()
+        gcmd.CommandText = "Update tblDuctPipe  SET RoomIDSub=-RoomIDSub WHERE RoomID=? AND RoomIDSub<0"
+        gcmd.Parameters.AddWithValue("RoomID", intRoomID)
+        gcmd.ExecuteNonQuery()
+        gcmd.CommandText = "Update tblDuctPipeMulti  SET RoomIDSub=-RoomIDSub WHERE RoomID=? AND RoomIDSub<0"
+        gcmd.ExecuteNonQuery()
+        gcmd.Parameters.Clear()
         flexSelect.Focus()
 
     End Sub
