@@ -251,7 +251,7 @@ Partial Public Class frmMain
 
         '最初の機器が削除された場合部屋列もフォント色を黒に戻す
         If CIntSafty(flexOther.Item(intStore - 1, basFanPlanning.OtherTextMatrixIndex.gcintOtherIdx_RoomIDSub)) = 0 Then
-            stlStyle = flexSelect.Styles.Add("Black")
+            stlStyle = flexOther.Styles.Add("Black")
             stlStyle.ForeColor = Color.Black
             stlDltRng = flexOther.GetCellRange(intStore - 1, 5, intStore - 1, 14)
             stlDltRng.Style = stlStyle
@@ -350,6 +350,8 @@ NextKiki:
 
         Call CalcEffect() '有効換気量の更新
 
+        intOtherRow = flexOther.Row
+        intOtherCol = flexOther.Col
         If intClsChk = 1 Then   'フード選択を「Ce=1とする」を選択した場合
             intRow = flexOther.Rows.Count - 1
             Do While intRow >= 1
