@@ -439,9 +439,9 @@ Partial Public Class frmMain
                                 frmHinPQDuct.mstrDuctSyu = gdbRD("DuctCode").ToString
                             End If
                         End If
-                        ' This resets error handling. Later errors in this method no longer reach
-                        ' LocalError.
-                        On Error GoTo 0
+                        ' This restores error handling, so later errors in this method reach
+                        ' LocalError again.
+                        On Error GoTo LocalError
                     End While
                     gdbRD.Close()
 
@@ -591,11 +591,11 @@ LocalError:
             Resume Next
         End If
 
-        ' ErrMsg's return value decides whether execution resumes. Otherwise the method ends here.
+        ' ErrMsg's return value decides whether execution resumes. Otherwise the method ends through LocalExit.
         If ErrMsg(Err.Number, "CalcPQPipe") Then
             On Error GoTo 0
             Resume Next
         End If
-        On Error GoTo 0
+        Resume LocalExit
     End Sub
 End Class
