@@ -82,7 +82,7 @@ Partial Public Class frmMain
 		If basFanPlanning.gdbRDMst.HasRows Then
 			If basFanPlanning.gdbRDMst.Read() Then
 				If Not IsDBNull(basFanPlanning.gdbRDMst("RA_Max")) Then intGrilleCnt = CShort(basFanPlanning.gdbRDMst("RA_Max"))
-				If Not IsDBNull(basFanPlanning.gdbRDMst("RA1_SizeP")) Then basPqPrint.mintRASizeP = CShort(basFanPlanning.gdbRDMst("RA1_SizeP"))
+				If Not IsDBNull(basFanPlanning.gdbRDMst("RA1_SizeP")) Then basPqPrint.mintRASizeP = CShort(basFanPlanning.gdbRDMst("RA1_SizeP")) Else basPqPrint.mintRASizeP = 0
 				basPqPrintSpline.SelectRASA = 0
 				' When RA1_SizeP yields 0, the SA columns supply the grille count and size, and
 				' SelectRASA becomes 1.
