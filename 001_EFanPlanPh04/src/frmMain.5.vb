@@ -124,7 +124,7 @@ Partial Public Class frmMain
         j = 0
 
         For k = 1 To flexSelect.Rows.Count - 1
-            typStyle = flexRoom.Styles.Add("Magenta")
+            typStyle = flexSelect.Styles.Add("Magenta")
             typRange = flexSelect.GetCellRange(k, 0, k, 0)
             If CIntSafty(flexSelect.Item(k, SelectTextMatrixIndex.gcintSelectIdx_ApplyKbnID)) = 2 Then
                 typStyle.ForeColor = Color.Magenta
