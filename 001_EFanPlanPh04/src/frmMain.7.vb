@@ -337,6 +337,7 @@ Partial Public Class frmMain
                 If gcnDatabase.State = ConnectionState.Open Then
                     gcnDatabase.Close()
                 End If
+                Me.Cursor = System.Windows.Forms.Cursors.Default
                 Exit Sub
             End If
 
@@ -534,7 +535,7 @@ Partial Public Class frmMain
         ' stop the rest from being released.
         On Error Resume Next '閉じているＵＩを無視する
         ' すべてのアプリケーションのウィンドウを閉じる
-        For Each f As Form In My.Application.OpenForms
+        For Each f As Form In My.Application.OpenForms.Cast(Of Form)().ToArray()
             ' This form is skipped because it is already closing.
             If f.Name <> Me.Name Then f.Close()
         Next
