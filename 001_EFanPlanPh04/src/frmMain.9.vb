@@ -168,7 +168,7 @@ READ2SET:
             End If
             mintBuzaiAddNo = intBuzaiAddNo
 
-            strHinbanSlave = gdbRDMstHinAuto("Hinban_Slave")
+            strHinbanSlave = gdbRDMstHinAuto("Hinban_Slave").ToString
 
             If strHinbanSlave <> "" Then
                 SetHinmeiTanka(strHinbanSlave, lngTanka, strName)
@@ -373,6 +373,7 @@ NextRecord2:
         ' The same grille at A1 and A2 becomes one row with a count of 2, so 3 units give 6. A2 is
         ' cleared so it is not written again.
         If strHinbanA1 = strHinbanA2 Then
+            If Trim(strHinbanA1) = "" Then Exit Sub
             intGrilKosuu = 2
             strHinbanA2 = ""
         Else
