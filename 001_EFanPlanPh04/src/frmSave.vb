@@ -56,7 +56,7 @@ Public Class frmSave
                 Exit Sub
             End If
 
-            gstrNewKanriNo = Me.TxtKanriNo.Text
+            gstrNewKanriNo = Trim(Me.TxtKanriNo.Text)
             Me.DialogResult = DialogResult.OK
             intFLG = 2
         End If
@@ -282,12 +282,18 @@ Public Class frmSave
             '　「物件Noの変更」がONの場合、以降管理ファイル（INIファイル、DBファイル、地震感知フォルダ内の名称を、
             '　　物件No　⇒　新管理No　に変更する。
             '------------------------------------------------------------------------------------------------------
+            Dim blnRenamed As Boolean = False
             If Me.chkRev.Checked = True Then
-
                 On Error Resume Next
                 ' ブレード管理フォルダ内物件フォルダの名称を 新管理Noに変更
                 My.Computer.FileSystem.RenameDirectory(gIni.strWorkFolder & "\" & L_W.KanriNo, gstrNewKanriNo)
+                blnRenamed = (Err.Number = 0)
                 On Error GoTo 0
+                If blnRenamed = False Then
+                    MsgBox("物件フォルダの名称を変更できませんでした。", MsgBoxStyle.Exclamation, My.Application.Info.Title)
+                End If
+            End If
+            If blnRenamed = True Then
 
                 '- Doc ファイル 削除有効の場合（intdocdelete=1）は新管理No格納フォルダの .Docファイルがあれば削除 
                 If gIni.DocDelete = 1 Then
@@ -356,7 +362,7 @@ Public Class frmSave
     ''' Entering the text box selects the new-number option and allows chkRev.
     ''' </summary>
     Private Sub TxtKanriNo_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles TxtKanriNo.GotFocus
-        If Me.optSyori_1.Checked = False Then
+        If Me.optSyori_1.Checked = False AndAlso Me.optSyori_1.Enabled = True Then
             Me.optSyori_1.Checked = True
             Me.chkRev.Enabled = True
         End If
