@@ -128,7 +128,7 @@ CIntSafty_Err:
         vntArray = utf16.GetBytes(strVB)
         vntArray = Encoding.Convert(utf16, ascii, vntArray)
         ReDim vntChars(ascii.GetCharCount(vntArray, _
-            0, vntArray.Length))
+            0, vntArray.Length) - 1)
         ascii.GetChars(vntArray, _
             0, vntArray.Length, vntChars, 0)
         strTmpd = New String(vntChars)
@@ -202,8 +202,8 @@ AnsiLeftB_Err:
 
         vntArray = ascii.GetBytes(strANSI)
         vntArray = Encoding.Convert(ascii, utf16, vntArray)
-        ReDim vntChars(ascii.GetCharCount(vntArray, _
-            0, vntArray.Length))
+        ReDim vntChars(utf16.GetCharCount(vntArray, _
+            0, vntArray.Length) - 1)
         utf16.GetChars(vntArray, _
             0, vntArray.Length, vntChars, 0)
         strTmp = New String(vntChars)
@@ -544,7 +544,7 @@ AnsiMidB_Err:
 
         ' The separator is skipped only when GetFilePath did not keep it: "C:\dir\a.txt" gives
         ' "a.txt" through the second branch and "C:\a.txt" through the first.
-        If Right(strPath, 1) = "\" Then
+        If Right(strPath, 1) = "\" Or strPath = "" Then
             GetFileName = Right(strFullPath, Len(strFullPath) - Len(strPath))
         Else
             GetFileName = Right(strFullPath, Len(strFullPath) - Len(strPath) - 1)
@@ -928,10 +928,8 @@ CheckExecute_Err:
         lngRc = GetWindowsDirectory(strWindowsDir, 255)
 
         If lngRc <> 0 Then
-            GetWindowsDir = StringFromBuffer(strWindowsDir)
-            Dim mstrTesuto As String = GetWindowsDir
+            Dim mstrTesuto As String = StringFromBuffer(strWindowsDir)
             AddDirSep(mstrTesuto)
-            GetWindowsDir = mstrTesuto
         End If
 
         GetWindowsDir = True
