@@ -110,7 +110,7 @@ Module basFigure
 				strNotch = gdbRDMst("a1")
 				' A leading "50Hz" is dropped, and so is any text from "(50Hz)" onward.
 				If AnsiLeftB(strNotch, 4) = "50Hz" Then strNotch = AnsiRightB(strNotch, AnsiLenB(strNotch) - 4)
-				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = AnsiLeftB(strNotch, InStr(strNotch, "(50Hz)") - 1)
+				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = Left(strNotch, InStr(strNotch, "(50Hz)") - 1)
 				cboNotch.Items.Add(strNotch)
 				intCnt = intCnt + 1
 			Else
@@ -121,7 +121,7 @@ Module basFigure
 			If Not IsDBNull(gdbRDMst("a2")) Then
 				strNotch = gdbRDMst("a2")
 				If AnsiLeftB(strNotch, 4) = "50Hz" Then strNotch = AnsiRightB(strNotch, AnsiLenB(strNotch) - 4)
-				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = AnsiLeftB(strNotch, InStr(strNotch, "(50Hz)") - 1)
+				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = Left(strNotch, InStr(strNotch, "(50Hz)") - 1)
 				cboNotch.Items.Add(strNotch)
 				intCnt = intCnt + 1
 			Else
@@ -132,7 +132,7 @@ Module basFigure
 			If Not IsDBNull(gdbRDMst("a3")) Then
 				strNotch = gdbRDMst("a3")
 				If AnsiLeftB(strNotch, 4) = "50Hz" Then strNotch = AnsiRightB(strNotch, AnsiLenB(strNotch) - 4)
-				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = AnsiLeftB(strNotch, InStr(strNotch, "(50Hz)") - 1)
+				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = Left(strNotch, InStr(strNotch, "(50Hz)") - 1)
 				cboNotch.Items.Add(strNotch)
 				intCnt = intCnt + 1
 			Else
@@ -143,7 +143,7 @@ Module basFigure
 			If Not IsDBNull(gdbRDMst("a4")) Then
 				strNotch = gdbRDMst("a4")
 				If AnsiLeftB(strNotch, 4) = "50Hz" Then strNotch = AnsiRightB(strNotch, AnsiLenB(strNotch) - 4)
-				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = AnsiLeftB(strNotch, InStr(strNotch, "(50Hz)") - 1)
+				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = Left(strNotch, InStr(strNotch, "(50Hz)") - 1)
 				cboNotch.Items.Add(strNotch)
 				intCnt = intCnt + 1
 			Else
@@ -154,7 +154,7 @@ Module basFigure
 			If Not IsDBNull(gdbRDMst("a5")) Then
 				strNotch = gdbRDMst("a5")
 				If AnsiLeftB(strNotch, 4) = "50Hz" Then strNotch = AnsiRightB(strNotch, AnsiLenB(strNotch) - 4)
-				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = AnsiLeftB(strNotch, InStr(strNotch, "(50Hz)") - 1)
+				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = Left(strNotch, InStr(strNotch, "(50Hz)") - 1)
 				cboNotch.Items.Add(strNotch)
 				intCnt = intCnt + 1
 			Else
@@ -166,7 +166,7 @@ Module basFigure
 			If Not IsDBNull(gdbRDMst("a6")) Then
 				strNotch = gdbRDMst("a6")
 				If AnsiLeftB(strNotch, 4) = "50Hz" Then strNotch = AnsiRightB(strNotch, AnsiLenB(strNotch) - 4)
-				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = AnsiLeftB(strNotch, InStr(strNotch, "(50Hz)") - 1)
+				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = Left(strNotch, InStr(strNotch, "(50Hz)") - 1)
 				cboNotch.Items.Add(strNotch)
 				intCnt = intCnt + 1
 			Else
@@ -178,7 +178,7 @@ Module basFigure
 			If Not IsDBNull(gdbRDMst("a7")) Then
 				strNotch = gdbRDMst("a7")
 				If AnsiLeftB(strNotch, 4) = "50Hz" Then strNotch = AnsiRightB(strNotch, AnsiLenB(strNotch) - 4)
-				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = AnsiLeftB(strNotch, InStr(strNotch, "(50Hz)") - 1)
+				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = Left(strNotch, InStr(strNotch, "(50Hz)") - 1)
 				cboNotch.Items.Add(strNotch)
 				intCnt = intCnt + 1
 			Else
@@ -189,7 +189,7 @@ Module basFigure
 			If Not IsDBNull(gdbRDMst("a8")) Then
 				strNotch = gdbRDMst("a8")
 				If AnsiLeftB(strNotch, 4) = "50Hz" Then strNotch = AnsiRightB(strNotch, AnsiLenB(strNotch) - 4)
-				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = AnsiLeftB(strNotch, InStr(strNotch, "(50Hz)") - 1)
+				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = Left(strNotch, InStr(strNotch, "(50Hz)") - 1)
 				cboNotch.Items.Add(strNotch)
 				intCnt = intCnt + 1
 			Else
@@ -200,7 +200,7 @@ Module basFigure
 			If Not IsDBNull(gdbRDMst("a9")) Then
 				strNotch = gdbRDMst("a9")
 				If AnsiLeftB(strNotch, 4) = "50Hz" Then strNotch = AnsiRightB(strNotch, AnsiLenB(strNotch) - 4)
-				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = AnsiLeftB(strNotch, InStr(strNotch, "(50Hz)") - 1)
+				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = Left(strNotch, InStr(strNotch, "(50Hz)") - 1)
 				cboNotch.Items.Add(strNotch)
 				intCnt = intCnt + 1
 			Else
@@ -211,7 +211,7 @@ Module basFigure
 			If Not IsDBNull(gdbRDMst("a10")) Then
 				strNotch = gdbRDMst("a10")
 				If AnsiLeftB(strNotch, 4) = "50Hz" Then strNotch = AnsiRightB(strNotch, AnsiLenB(strNotch) - 4)
-				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = AnsiLeftB(strNotch, InStr(strNotch, "(50Hz)") - 1)
+				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = Left(strNotch, InStr(strNotch, "(50Hz)") - 1)
 				cboNotch.Items.Add(strNotch)
 				intCnt = intCnt + 1
 			Else
@@ -222,7 +222,7 @@ Module basFigure
 			If Not IsDBNull(gdbRDMst("a11")) Then
 				strNotch = gdbRDMst("a11")
 				If AnsiLeftB(strNotch, 4) = "50Hz" Then strNotch = AnsiRightB(strNotch, AnsiLenB(strNotch) - 4)
-				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = AnsiLeftB(strNotch, InStr(strNotch, "(50Hz)") - 1)
+				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = Left(strNotch, InStr(strNotch, "(50Hz)") - 1)
 				cboNotch.Items.Add(strNotch)
 				intCnt = intCnt + 1
 			Else
@@ -233,7 +233,7 @@ Module basFigure
 			If Not IsDBNull(gdbRDMst("a12")) Then
 				strNotch = gdbRDMst("a12")
 				If AnsiLeftB(strNotch, 4) = "50Hz" Then strNotch = AnsiRightB(strNotch, AnsiLenB(strNotch) - 4)
-				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = AnsiLeftB(strNotch, InStr(strNotch, "(50Hz)") - 1)
+				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = Left(strNotch, InStr(strNotch, "(50Hz)") - 1)
 				cboNotch.Items.Add(strNotch)
 				intCnt = intCnt + 1
 			Else
@@ -244,7 +244,7 @@ Module basFigure
 			If Not IsDBNull(gdbRDMst("a13")) Then
 				strNotch = gdbRDMst("a13")
 				If AnsiLeftB(strNotch, 4) = "50Hz" Then strNotch = AnsiRightB(strNotch, AnsiLenB(strNotch) - 4)
-				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = AnsiLeftB(strNotch, InStr(strNotch, "(50Hz)") - 1)
+				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = Left(strNotch, InStr(strNotch, "(50Hz)") - 1)
 				cboNotch.Items.Add(strNotch)
 				intCnt = intCnt + 1
 			Else
@@ -255,7 +255,7 @@ Module basFigure
 			If Not IsDBNull(gdbRDMst("a14")) Then
 				strNotch = gdbRDMst("a14")
 				If AnsiLeftB(strNotch, 4) = "50Hz" Then strNotch = AnsiRightB(strNotch, AnsiLenB(strNotch) - 4)
-				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = AnsiLeftB(strNotch, InStr(strNotch, "(50Hz)") - 1)
+				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = Left(strNotch, InStr(strNotch, "(50Hz)") - 1)
 				cboNotch.Items.Add(strNotch)
 				intCnt = intCnt + 1
 			Else
@@ -266,7 +266,7 @@ Module basFigure
 			If Not IsDBNull(gdbRDMst("a15")) Then
 				strNotch = gdbRDMst("a15")
 				If AnsiLeftB(strNotch, 4) = "50Hz" Then strNotch = AnsiRightB(strNotch, AnsiLenB(strNotch) - 4)
-				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = AnsiLeftB(strNotch, InStr(strNotch, "(50Hz)") - 1)
+				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = Left(strNotch, InStr(strNotch, "(50Hz)") - 1)
 				cboNotch.Items.Add(strNotch)
 				intCnt = intCnt + 1
 			Else
@@ -277,7 +277,7 @@ Module basFigure
 			If Not IsDBNull(gdbRDMst("a16")) Then
 				strNotch = gdbRDMst("a16")
 				If AnsiLeftB(strNotch, 4) = "50Hz" Then strNotch = AnsiRightB(strNotch, AnsiLenB(strNotch) - 4)
-				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = AnsiLeftB(strNotch, InStr(strNotch, "(50Hz)") - 1)
+				If InStr(strNotch, "(50Hz)") > 0 Then strNotch = Left(strNotch, InStr(strNotch, "(50Hz)") - 1)
 				cboNotch.Items.Add(strNotch)
 				intCnt = intCnt + 1
 			Else
@@ -721,6 +721,7 @@ Module basFigure
 		' failing statement is passed over and the loop goes on.
 		On Error Resume Next
 		gdbRD = gcmd.ExecuteReader()
+		If Err.Number <> 0 Then Exit Sub
 		If gdbRD.HasRows = True Then
 
 			Do While gdbRD.Read
