@@ -95,14 +95,16 @@ Partial Module basNotes
             If gcnDatabase.State = ConnectionState.Open Then
                 gcnDatabase.Close()
                 If gstrTargetKenDataSource = gcnDatabase.DataSource Then
-                    On Error Resume Next
-                    System.IO.Directory.SetLastWriteTime(gstrTargetKenFolder, gdtKenFolderUpdate)
-                    On Error GoTo 0
+                    Try
+                        System.IO.Directory.SetLastWriteTime(gstrTargetKenFolder, gdtKenFolderUpdate)
+                    Catch
+                    End Try
                 End If
             End If
             Exit Sub
         End If
 
+        Try
         strTableName = "tblNots01"
 
         '読込む列数が多いため【読込列数(第１注記項目の場合65列)】
@@ -254,6 +256,8 @@ Partial Module basNotes
             gcmd.Parameters.Clear()
             If Trim(frmMain.dgView.Item(1, 0).Value) <> "" Then
                 gcmd.CommandText = "UPDATE " & strTableName & " SET " & "KanriNo" & " " & " = '" & Replace(Trim(frmMain.dgView.Item(1, 0).Value), "'", "''") & "'"
+            Else
+                gcmd.CommandText = "UPDATE " & strTableName & " SET KanriNo = KanriNo"
             End If
             ' From here on, a blank value is written as a single space, never as an empty string.
             If Trim(frmMain.dgView.Item(58, 0).Value) <> "" Then
@@ -1151,17 +1155,23 @@ Partial Module basNotes
             Loop
         End If
 
+        Finally
+        If gdbRD IsNot Nothing AndAlso Not gdbRD.IsClosed Then
+            gdbRD.Close()
+        End If
         gcnDatabase.Close()
 
         If gstrTargetKenDataSource = gcnDatabase.DataSource Then
             'ローカルドライブの場合のみ（それ以外はしない）
-            On Error Resume Next
-            ' The saved folder time is restored after all writes, and any error from
-            ' SetLastWriteTime is ignored.
-            System.IO.Directory.SetLastWriteTime(gstrTargetKenFolder, gdtKenFolderUpdate)
-            '本文処理が終わった時点でエラー解除
-            On Error GoTo 0
+            Try
+                ' The saved folder time is restored after all writes, and any error from
+                ' SetLastWriteTime is ignored.
+                System.IO.Directory.SetLastWriteTime(gstrTargetKenFolder, gdtKenFolderUpdate)
+            Catch
+                '本文処理が終わった時点でエラー解除
+            End Try
         End If
+        End Try
 
     End Sub
 
