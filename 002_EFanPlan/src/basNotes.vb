@@ -310,6 +310,8 @@ Partial Module basNotes
             If Trim(frmMain.dgView.Item(1, 0).Value) <> "" Then
                 gcmd.CommandText = "UPDATE " & strSQL_Table & " SET " _
                     & "KanriNo  = '" & Replace(Trim(frmMain.dgView.Item(1, 0).Value), "'", "''") & "'"
+            Else
+                gcmd.CommandText = "UPDATE " & strSQL_Table & " SET KanriNo = KanriNo"
             End If
 
             If Trim(frmMain.dgView.Item(58, 0).Value) <> "" Then
@@ -320,11 +322,11 @@ Partial Module basNotes
                 ' nothing is found, makes no cut. Example: "ABCD(x)" gives IndexOf 4 and becomes
                 ' "ABCD". With no usable bracket, AnsiLeftB(…, 20) is applied instead.
                 strLength = 0
-                strLength = strAite.IndexOf("(", 2)
+                strLength = If(strAite.Length > 2, strAite.IndexOf("(", 2), -1)
                 If strLength > 2 Then
                     strAite = strAite.Substring(0, strLength)
                 Else
-                    strLength = strAite.IndexOf("（", 2)
+                    strLength = If(strAite.Length > 2, strAite.IndexOf("（", 2), -1)
                     If strLength > 2 Then
                         strAite = strAite.Substring(0, strLength)
                     Else
