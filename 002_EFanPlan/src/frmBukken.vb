@@ -502,6 +502,9 @@ GoNextBukken:
 				Else
 					OpenBukkenDB()
 					If ListBukkenNew() = False Then
+						If gcnKenmeiDatabase.State = ConnectionState.Open Then
+							gcnKenmeiDatabase.Close()
+						End If
 						Exit Sub
 					End If
 
@@ -552,6 +555,9 @@ cmdData_Err:
 			result = GetBukkenNew()
 
 			If Not result Then  'データなし
+				If gcnKenmeiDatabase.State = ConnectionState.Open Then
+					gcnKenmeiDatabase.Close()
+				End If
 				Exit Sub
 			End If
 
@@ -1076,6 +1082,7 @@ GoNextKenmei:
                     If strKanri <> "" And InStr(strDir, strKanri) = 0 Then
                     Else
                         dbFlg = 0
+                        intStartPos = 0
                         gcmdKen.CommandText = "select * from tblKenmei WHERE KanriNo=?"
                         gcmdKen.Parameters.Clear()
                         gcmdKen.Parameters.AddWithValue("KanriNo", strDir)
@@ -1257,7 +1264,7 @@ GoNextKenmei:
                             End If
                         End If
                         ' The version is read from tblVer only when the cell is still empty.
-                        If Trim(flexBukken.Item(intStartPos, 5)) = "" Then
+                        If intStartPos > 0 AndAlso Trim(flexBukken.Item(intStartPos, 5)) = "" Then
                             On Error Resume Next
                             OpenKenDB(strDir, gIni.strDataFolder)
                             'VerNo設定
