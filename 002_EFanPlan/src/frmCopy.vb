@@ -52,7 +52,7 @@ Public Class frmCopy
                 TxtKanriNo.Focus()
                 Exit Sub
             End If
-            gstrNewKanriNo = TxtKanriNo.Text
+            gstrNewKanriNo = Trim(TxtKanriNo.Text)
             Me.DialogResult = DialogResult.OK
         End If
 
@@ -296,11 +296,11 @@ Public Class frmCopy
     End Sub
 
     ''' <summary>
-    ''' Focusing the text box selects the new-number option, so typing a number always goes with
+    ''' Focusing the text box selects the new-number option when it is enabled, so typing a number goes with
     ''' that choice.
     ''' </summary>
     Private Sub TxtKanriNo_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtKanriNo.GotFocus
-        If Not optSyori_1.Checked Then
+        If optSyori_1.Enabled And Not optSyori_1.Checked Then
             optSyori_1.Checked() = True
         Else
         End If
