@@ -296,7 +296,7 @@ RetryVerDat:
         Try
             ' The timeout is 500 ms, so a slow server counts as a failure rather than delaying
             ' startup.
-            My.Computer.Network.DownloadFile(strURL & strFile, strFilePath, False, 500)
+            My.Computer.Network.DownloadFile(strURL & strFile, strFilePath, "", "", False, 500, False)
 
 
         Catch ex As Exception
