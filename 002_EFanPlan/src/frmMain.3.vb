@@ -281,6 +281,8 @@ Auto_Return:                        '品番自動にて開けるかのチェッ�
                                         Exit Do
                                     Loop
                                     gdbRDMstHinAuto.Close()
+                                    If gcnMstHinAutoPESDatabase.State = ConnectionState.Open Then gcnMstHinAutoPESDatabase.Close()
+                                    If gcnMstHinAutoSPDatabase.State = ConnectionState.Open Then gcnMstHinAutoSPDatabase.Close()
                                     ' Both sides are zero-padded yyyy/MM/dd strings, so text order
                                     ' matches date order. For example, "2020/01/15" < "2020/03/01"
                                     ' marks the plan "UD" and shows the warning.
@@ -493,6 +495,14 @@ Auto_Return:                        '品番自動にて開けるかのチェッ�
             gcmd.ExecuteNonQuery()
             gcmd.CommandText = "Update tblPhase SET mcintPhaseCalcDuct = 0"
             gcmd.ExecuteNonQuery()
+        End If
+        If gcnDatabase.State = ConnectionState.Open Then
+            gcnDatabase.Close()
+            If gstrTargetKenDataSource = gcnDatabase.DataSource Then
+                On Error Resume Next
+                System.IO.Directory.SetLastWriteTime(gstrTargetKenFolder, gdtKenFolderUpdate)
+                On Error GoTo 0
+            End If
         End If
     End Sub
 
