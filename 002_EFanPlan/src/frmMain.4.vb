@@ -268,7 +268,7 @@ Partial Public Class frmMain
                 If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & strDLL) Then
                     If My.Computer.FileSystem.FileExists(gIni.strMstaFolder & strDLL) Then
                         If FileDateTime(gIni.strMstaFolder & strDLL) > FileDateTime(My.Application.Info.DirectoryPath & strDLL) Then
-                            My.Computer.FileSystem.CopyFile(gIni.strDocFolder & strDLL, My.Application.Info.DirectoryPath & strDLL, True)
+                            My.Computer.FileSystem.CopyFile(gIni.strMstaFolder & strDLL, My.Application.Info.DirectoryPath & strDLL, True)
                         End If
                     End If
                 Else
