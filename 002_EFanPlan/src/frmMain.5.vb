@@ -693,6 +693,10 @@ H0:
             End If
 
             gdbRD.Close()
+        Else
+            On Error GoTo 0
+            chkHinbanRegist = 0
+            Exit Function
         End If
         On Error GoTo 0
         intResult = 0
