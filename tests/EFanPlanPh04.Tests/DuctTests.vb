@@ -446,6 +446,54 @@ Public Class DuctTests
         Assert.Equal(9.01, results("one"), 1)
     End Sub
 
+    '-------------------------------------------------------------------------------
+    '  The fan curve between its master points: the natural cubic spline of basSpline (PQ graph
+    '  and operating point) and of basSplineYuatu (component curves). Its second derivatives u
+    '  solve h(i-1)/6·u(i-1) + (h(i-1)+h(i))/3·u(i) + h(i)/6·u(i+1) = Δ slope at each inner point,
+    '  u = 0 at both ends.
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub FanCurve_SplineThroughMasterPoints()
+        Dim driver As New DialogDriver()
+        ' ZP-10A EA notch 1, 50 Hz (tbl_fan_pq), and a curve of three points (one inner point).
+        Dim curves()() As Single = {New Single() {0, 15, 30, 40}, New Single() {60, 45, 25, 0},
+                                    New Single() {0, 20, 40}, New Single() {110, 70, 0}}
+        Dim lstU As New List(Of Double())
+
+        RunUi(driver, Sub()
+                           driver.Start()
+                           OpenMasters()
+                           For c As Integer = 0 To curves.Length - 1 Step 2
+                               Dim sngQ(50) As Single
+                               Dim sngP(50) As Single
+                               Dim n As Integer = curves(c).Length
+                               Array.Copy(curves(c), sngQ, n)
+                               Array.Copy(curves(c + 1), sngP, n)
+                               SetGlobal("basPqPrintSpline", "mintPQ_CNT", n)
+                               SetGlobal("basPqPrintSpline", "mintDC", 0)
+                               mAsm.GetType("EFanPlanPh04.basSpline", True).InvokeMember("mSpline", BindingFlags.InvokeMethod Or mcFlags, Nothing, Nothing, New Object() {sngQ, sngP})
+                               lstU.Add(DirectCast(GetGlobal("basSpline", "gdblCalcU"), Double()).Take(n - 1).Concat({0.0}).ToArray())
+                               DirectCast(GetGlobal("basSplineYuatu", "gintPQ_CNTB"), Short())(0) = CShort(n)
+                               mAsm.GetType("EFanPlanPh04.basSplineYuatu", True).InvokeMember("mSplineforYuatu", BindingFlags.InvokeMethod Or mcFlags, Nothing, Nothing, New Object() {sngQ, sngP, 0S})
+                               lstU.Add(DirectCast(GetGlobal("basSplineYuatu", "gdblCalcUB0"), Double()).Take(n - 1).Concat({0.0}).ToArray())
+                           Next
+                       End Sub)
+        Assert.Empty(driver.Seen)
+
+        For k As Integer = 0 To lstU.Count - 1
+            Dim x() As Single = curves((k \ 2) * 2)
+            Dim y() As Single = curves((k \ 2) * 2 + 1)
+            Dim u() As Double = lstU(k)
+            Assert.Equal(0.0, u(0))
+            For i As Integer = 1 To x.Length - 2
+                Dim h0 As Double = x(i) - x(i - 1)
+                Dim h1 As Double = x(i + 1) - x(i)
+                Assert.Equal((y(i + 1) - y(i)) / h1 - (y(i) - y(i - 1)) / h0,
+                             h0 / 6 * u(i - 1) + (h0 + h1) / 3 * u(i) + h1 / 6 * u(i + 1), 6)
+            Next
+        Next
+    End Sub
+
     '===============================================================================
     '  The program
     '===============================================================================
