@@ -940,6 +940,7 @@ SkipHoodEnd:
                                 Else
                                     Do Until gdbRD.Read = False
                                         On Error Resume Next
+                                        strMainPN = ""
                                         strHinban = basSetData.GetMainPN(OrgHinban)
                                         strMainPN = basSetData.GetMainPN(CStr(gdbRD("Hinban")))
                                         If strHinban = strMainPN Then
@@ -1027,7 +1028,7 @@ SkipHoodEnd:
                             Do Until gdbRD.Read = False
                                 On Error Resume Next
                                 strHinban = basSetData.GetMainPN(OrgHinban)
-                                Dim strhhinban As String
+                                Dim strhhinban As String = ""
                                 strhhinban = basSetData.GetMainPN(CStr(gdbRD("Hinban")))
 
                                 If strHinban = strhhinban Then

@@ -209,7 +209,7 @@ Partial Friend Class frmHinban
                         Do While gdbRD.Read
                             On Error Resume Next
                             mstrMainPN_2 = GetMainPN(Trim(lblHinban(0).Text))
-                            strWorkHin2PN = GetMainPN(gdbRD("Hinban"))
+                            strWorkHin2PN = GetMainPN(gdbRD("Hinban").ToString())
                             If mstrMainPN_2 = strWorkHin2PN Then
                                 mshtTargetRow = 1
                             End If
