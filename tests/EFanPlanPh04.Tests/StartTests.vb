@@ -75,6 +75,29 @@ Public Class StartTests
     End Sub
 
     '-------------------------------------------------------------------------------
+    '  P1: a plan saved with the first equipment configuration only (tblKikiBaseFlgNew_1 empty)
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P1_Start_SharedFlagsReachTheSecondConfiguration()
+        Dim strDb As String = NewProject("P1FLAGS")
+        Dim driver As New DialogDriver()
+        Dim strFlags As String = ""
+
+        ' The shared HiLo, air-inlet and switch flags are in tblKikiBaseFlg; they hold for both
+        ' configurations, also for the second one (局所換気) that has no row of its own.
+        Execute(strDb, "INSERT INTO tblKikiBaseFlg (PlanGroupNo, PlanNo, HiLo, AirInType, AirInHiLo, SwType, SwFlg) VALUES (1, 21, 1, 2, 1, 1, 1)")
+        Execute(strDb, "INSERT INTO tblKikiBaseFlgNew_0 (PlanGroupNo, PlanNo, QhiType, HiLo, AirInType, AirInHiLo, SwType, SWFlg) VALUES (1, 21, 0, 1, 2, 1, 1, 1)")
+        RunUi(driver, Sub()
+                          StartMain(driver)
+                          For Each strName As String In New String() {"HiLo", "AirInType", "AirInHiLo", "SwType", "SWFlg"}
+                              strFlags &= CStr(KikiBase(1, strName))
+                          Next
+                      End Sub)
+
+        Assert.Equal("12111", strFlags)
+    End Sub
+
+    '-------------------------------------------------------------------------------
     '  P3: selection conditions (diaKiki) for 常時/局所 with the re-selection they call for, and
     '      the hood replacement (屋外ﾌｰﾄﾞのみ変更 with diaHoodChg)
     '-------------------------------------------------------------------------------
