@@ -274,6 +274,42 @@ Public Class StartTests
     End Sub
 
     '-------------------------------------------------------------------------------
+    '  P7: equipment added above two added rows that have duct records: each row keeps its own
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P7_AddEquipment_AboveTwoAddedRowsKeepsTheirDucts()
+        Dim strDb As String = NewProject("P7DUCTS")
+        Dim driver As New DialogDriver()
+        Dim strSub As String = ""
+
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          Dim g As Object = Grid(main, "flexSelect")
+                          Dim intLD As Integer = RowOf(g, "ＬＤ")
+
+                          ' Two added rows 1 and 2 of the living room, single units with their own
+                          ' duct records (the part number tells them apart).
+                          g.Row = intLD
+                          InvokeHandler(main, "cmdAddKiki_Click", Ctl(main, "cmdAddKiki"))
+                          g.Row = intLD + 1
+                          InvokeHandler(main, "cmdAddKiki_Click", Ctl(main, "cmdAddKiki"))
+                          g(intLD + 1, 42) = 1
+                          g(intLD + 2, 42) = 1
+                          Execute(strDb, "INSERT INTO tblDuctPipe (RoomID, RoomIDSub, KikiType, Hinban) VALUES (1, 1, 0, 'A'), (1, 2, 0, 'B')")
+                          Execute(strDb, "INSERT INTO tblDuctPipeMulti (RoomID, RoomIDSub, Hinban) VALUES (1, 1, 'A'), (1, 2, 'B')")
+
+                          ' A third one on the room's own row: the two become 2 and 3.
+                          g.Row = intLD
+                          InvokeHandler(main, "cmdAddKiki_Click", Ctl(main, "cmdAddKiki"))
+                          strSub = CStr(g(intLD + 1, 41)) & "," & CStr(g(intLD + 2, 41)) & "," & CStr(g(intLD + 3, 41))
+                      End Sub)
+
+        Assert.Equal("1,2,3", strSub)
+        Assert.Equal("2|A;3|B", ReadRows(strDb, "select RoomIDSub, Hinban from tblDuctPipe where RoomID=1 order by RoomIDSub, Hinban"))
+        Assert.Equal("2|A;3|B", ReadRows(strDb, "select RoomIDSub, Hinban from tblDuctPipeMulti where RoomID=1 order by RoomIDSub, Hinban"))
+    End Sub
+
+    '-------------------------------------------------------------------------------
     '  P9: the switch combos and 反映
     '-------------------------------------------------------------------------------
     <Fact>
