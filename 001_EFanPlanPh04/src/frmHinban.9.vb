@@ -1052,10 +1052,8 @@ Partial Friend Class frmHinban
                             End If
 
                             If IsDBNull(gdbRDMst!RA1_SizeP) = True Then
+                                mintRASizeP = 0
                             Else
-                                ' mintRASizeP is not cleared first. If the column is DBNull, it
-                                ' keeps the value from earlier use, and that value decides whether
-                                ' the SA fallback runs.
                                 mintRASizeP = CShort(gdbRDMst!RA1_SizeP)
                             End If
 
