@@ -178,6 +178,8 @@ Public Class StartTests
         Dim strOther1 As String = ""
         Dim strSel2 As String = ""
         Dim strOther2 As String = ""
+        Dim strCursor As String = ""
+        Dim intRangeRow As Integer
 
         RunUi(driver, Sub()
                           Dim main As Form = StartMain(driver)
@@ -185,16 +187,21 @@ Public Class StartTests
                           Dim o As Object = Grid(main, "flexOther")
                           Dim intLD As Integer = RowOf(g, "ＬＤ")
                           Dim intRange As Integer = RowOf(o, "キッチン", 1)
+                          intRangeRow = intRange
 
                           ' Models changed by hand in both grids.
                           g(intLD, 23) = "" : g(intLD, 22) = ""
                           o(intRange, 6) = "" : o(intRange, 5) = ""
+                          ' The local grid's cursor on the kitchen row stays there.
+                          o.Row = intRange
+                          o.Col = 6
 
                           driver.Add("DiaHinAuto", Sub(f)
                                                        DirectCast(Ctl(f, "chkKyoku"), CheckBox).Checked = False
                                                        ClickButton(f, "OK_Button")
                                                    End Sub)
                           InvokeHandler(main, "cmdAuto_Click", Ctl(main, "cmdAuto"))
+                          strCursor = o.Row & "," & o.Col
                           strSel1 = Trim(CStr(g(intLD, 23)))
                           strOther1 = Trim(CStr(o(intRange, 6)))
 
@@ -210,6 +217,7 @@ Public Class StartTests
         Assert.Equal(New String() {"DiaHinAuto", "DiaHinAuto"}, driver.Seen.ToArray())
         Assert.StartsWith(RuleModel(21, "居室 常時"), strSel1)
         Assert.Equal("", strOther1)
+        Assert.Equal(intRangeRow & ",6", strCursor)
         Assert.StartsWith(RuleModel(21, "居室 常時"), strSel2)
         Assert.Equal(RuleModel(21, "台所 局所"), strOther2)
     End Sub
