@@ -140,6 +140,54 @@ Public Class HinbanTests
         Assert.Equal(New String() {"True", "False", "True"}, lstShown.ToArray())
     End Sub
 
+    '-------------------------------------------------------------------------------
+    '  The discontinued filter keeps the part chosen in the body list: the chosen row, below the row of the
+    '  notch list, stays chosen when 生産終了品を除外する is ticked, and 選択 takes that part (書斎, Q-hi)
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub DiscontinuedFilter_KeepsChosenPart()
+        Dim driver As New DialogDriver()
+        Dim strPart As String = ""
+        Dim strRows As String = ""
+        Dim strChosen As String = ""
+
+        NewProject("P5SEIROW")
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          Dim flex As Object = Grid(main, "flexSelect")
+
+                          flex.Row = RowOf(flex, "書斎")
+                          driver.Add("frmHinban", Sub(f)
+                                                      Dim kiki As Object = Grid(f, "flexKiki")
+                                                      Dim chk1 As CheckBox = DirectCast(Ctl(f, "chkSeisanFlg"), CheckBox)
+                                                      Dim intRow As Integer
+
+                                                      ClickButton(f, "cmdHontai_0")
+                                                      ' The last part of the list that the filter leaves shown (no production end).
+                                                      For intRow = kiki.Rows.Count - 1 To 1 Step -1
+                                                          If Val(CStr(kiki(intRow, 11))) = 0 Then Exit For
+                                                      Next
+                                                      strPart = Trim(CStr(kiki(intRow, 2)))
+                                                      kiki.Row = intRow
+                                                      InvokeHandler(f, "flexKiki_ClickEvent", kiki)
+                                                      chk1.Checked = True
+                                                      InvokeHandler(f, "chkSeisanFlg_Click", chk1)
+                                                      strRows = intRow & "|" & CStr(kiki.Row) & "|" & CStr(Grid(f, "flexHinban").Row)
+                                                      ClickButton(f, "cmdSelect_0")
+                                                      strChosen = Trim(Ctl(f, "lblHinbanPN").Text)
+                                                      ClickButton(f, "cmdCancel")
+                                                  End Sub)
+                          InvokeHandler(main, "cmdHinban_Click", Ctl(main, "cmdHinban_0"))
+                      End Sub)
+
+        Assert.Equal(New String() {"frmHinban"}, driver.Seen.ToArray())
+        Assert.Equal(strPart, strChosen)
+        ' Chosen row | current row after the filter | row of the notch list (another row, or the test shows nothing).
+        Dim strRow() As String = strRows.Split("|"c)
+        Assert.NotEqual(strRow(0), strRow(2))
+        Assert.Equal(strRow(0), strRow(1))
+    End Sub
+
     ' Selects the part in frmHinban's list (as a click on its row does) and presses 選択.
     Private Shared Sub Choose(ByVal f As Form, ByVal strPart As String)
         Dim kiki As Object = Grid(f, "flexKiki")
