@@ -188,6 +188,68 @@ Public Class HinbanTests
         Assert.Equal(strRow(0), strRow(1))
     End Sub
 
+    '-------------------------------------------------------------------------------
+    '  ダクト計算破棄 on a row whose duct was applied, then two units: the airflow labels double the
+    '  model's own airflow that the discard put back, not the duct's (ZD-10A, single duct F0 5 m)
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub DuctDiscard_ThenUnits_ScalesModelAirflow()
+        Dim driver As New DialogDriver()
+        Dim lstOne As New List(Of String)
+        Dim lstTwo As New List(Of String)
+        Dim strDuctQ As String = ""
+
+        ' Plan 23 (第三種 with duct fans), as in the duct tests.
+        Execute(NewProject("P5DUCTD"), "UPDATE tblPlan SET PlanNo=23, PlanName='ｾﾝｻｰ24システム', PlanNameEdit='ｾﾝｻｰ24システム'")
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          Dim flex As Object = Grid(main, "flexSelect")
+                          Dim intRow As Integer = 3
+
+                          Do While Trim(CStr(flex(intRow, 23))) <> "ZD-10A"
+                              intRow += 1
+                          Loop
+                          flex.Row = intRow
+                          ' A single duct, applied to the row.
+                          driver.Add("frmHinban", Sub(f)
+                                                      driver.Add("frmHinPQDuct", Sub(d)
+                                                                                     Dim lst As ListBox = DirectCast(Ctl(d, "lstSyurui"), ListBox)
+                                                                                     Dim btn As Button = DirectCast(Ctl(d, "cmdCalc_0"), Button)
+
+                                                                                     DirectCast(Ctl(d, "cboSyu"), ComboBox).SelectedIndex = lst.Items.IndexOf("F0")
+                                                                                     Ctl(d, "txtInput_2").Text = "5"
+                                                                                     Ctl(d, "txtInput_3").Text = "2"
+                                                                                     If Not btn.Focus() Then SetMember(d, "mintNoti_On", 1S)
+                                                                                     btn.PerformClick()
+                                                                                     ClickButton(d, "cmdApply")
+                                                                                 End Sub)
+                                                      ClickButton(f, "cmdDuctCalc")
+                                                      ClickButton(f, "cmdApply")
+                                                  End Sub)
+                          InvokeHandler(main, "cmdHinban_Click", Ctl(main, "cmdHinban_0"))
+
+                          ' Opened again on the duct row: discard the duct, then two units.
+                          driver.Add("frmHinban", Sub(f)
+                                                      strDuctQ = Ctl(f, "lblQOut").Text & "|" & Ctl(f, "lblQ").Text
+                                                      ClickButton(f, "cmdDuctDel")
+                                                      For Each strName As String In New String() {"lblQOut", "lblQ", "lblQIn"}
+                                                          lstOne.Add(Ctl(f, strName).Text)
+                                                      Next
+                                                      DirectCast(Ctl(f, "NumDai"), NumericUpDown).Value = 2
+                                                      For Each strName As String In New String() {"lblQOut", "lblQ", "lblQIn"}
+                                                          lstTwo.Add(Ctl(f, strName).Text)
+                                                      Next
+                                                      ClickButton(f, "cmdCancel")
+                                                  End Sub)
+                          InvokeHandler(main, "cmdHinban_Click", Ctl(main, "cmdHinban_0"))
+                      End Sub)
+
+        Assert.Equal(New String() {"frmHinban", "frmHinPQDuct", "frmHinban"}, driver.Seen.ToArray())
+        ' The discard shows the model's airflow again (another value than the duct's operating point).
+        Assert.NotEqual(strDuctQ, lstOne(0) & "|" & lstOne(1))
+        Assert.Equal(lstOne.ConvertAll(Function(x) Format(CSng(x) * 2, "0.00")).ToArray(), lstTwo.ToArray())
+    End Sub
+
     ' Selects the part in frmHinban's list (as a click on its row does) and presses 選択.
     Private Shared Sub Choose(ByVal f As Form, ByVal strPart As String)
         Dim kiki As Object = Grid(f, "flexKiki")
