@@ -161,7 +161,7 @@ Partial Friend Class frmDuctMitu
             'Rem 桁数分の数字に補正する処理２００３／０９／１８
             intMit = CIntSafty(flexDuctList(e.Row, DuctListTextMatrixIndex.mcintList_Dai3))
 
-            sngOne = CIntSafty(flexDuctList(e.Row, DuctListTextMatrixIndex.mcintList_Len))
+            sngOne = CSngSafty(flexDuctList(e.Row, DuctListTextMatrixIndex.mcintList_Len))
 
             Rem 桁数分の数字に補正する処理２００３／０９／０８
             lngSize = CLngSafty(flexDuctList(e.Row, DuctListTextMatrixIndex.mcintList_Tanka)) * intMit
@@ -227,7 +227,7 @@ Partial Friend Class frmDuctMitu
             For intCnt = 1 To flexNeedLen.Rows.Count - 1
                 If Trim(flexNeedLen.Item(intCnt, 0)) = strKey Then
                     '現在値設定とBeforeデータの差分から変更量を求める
-                    sngNeedLen = CIntSafty(flexNeedLen.Item(intCnt, intCntCol)) - (sngOne * mintDai) + (sngOne * intMit)
+                    sngNeedLen = CSngSafty(flexNeedLen.Item(intCnt, intCntCol)) - (sngOne * mintDai) + (sngOne * intMit)
 
                     flexNeedLen.Item(intCnt, intCntCol) = sngNeedLen
                     '======================================
