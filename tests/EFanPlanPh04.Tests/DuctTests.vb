@@ -359,6 +359,41 @@ Public Class DuctTests
     End Sub
 
     '-------------------------------------------------------------------------------
+    '  Duct extension: a duct kind with a length chosen, then "no extension" again: OK takes it
+    '  without a length
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub DuctExtension_NoExtensionTakesNoLength()
+        Dim strDb As String = NewProject("DUCTEXT0")
+        Dim driver As New DialogDriver()
+        Dim blnClosed As Boolean
+
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          SetModel(main, SelectRow(main, "ZD-10A"), "ZK-15A", 100201, 13)
+
+                          driver.Add("frmHinban", Sub(f)
+                                                      driver.Add("frmDuctExtension", Sub(d)
+                                                                                         DirectCast(Ctl(d, "optExtension_1"), RadioButton).PerformClick()
+                                                                                         SelectDuct(d, "cboSyu", "D0")
+                                                                                         Assert.True(Ctl(d, "txtDuctLen").Enabled)
+                                                                                         DirectCast(Ctl(d, "optExtension_0"), RadioButton).PerformClick()
+                                                                                         ClickButton(d, "OK_Button")
+                                                                                         blnClosed = (d.DialogResult = DialogResult.OK)
+                                                                                         If Not blnClosed Then d.DialogResult = DialogResult.Cancel
+                                                                                     End Sub)
+                                                      ClickButton(f, "cmdDuctExten")
+                                                      ClickButton(f, "cmdCancel")
+                                                  End Sub)
+                          InvokeHandler(main, "cmdHinban_Click", Ctl(main, "cmdHinban_0"))
+                      End Sub)
+
+        Assert.Equal(New String() {"frmHinban", "frmDuctExtension"}, driver.Seen.ToArray())
+        Assert.True(blnClosed)
+        Assert.Equal("0", ReadRows(strDb, "select count(*) from tblDuctPipe"))
+    End Sub
+
+    '-------------------------------------------------------------------------------
     '  The pressure formula: Pr = [λ·L/D + ζB·n]·Pv·(Q/Qs)² + ζ·Pv·(Q/Qs)², Pv = ½ρ(Qs/3600/(πD²/4))²
     '-------------------------------------------------------------------------------
     <Fact>
