@@ -133,6 +133,54 @@ Public Class DuctTests
     End Sub
 
     '-------------------------------------------------------------------------------
+    '  P6: a saved single duct without a notch (LH empty, as rows from before the notch was kept):
+    '  no result and no apply until a notch is pressed; editing a box meanwhile is taken
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P6_SingleDuct_SavedWithoutNotch()
+        Dim strDb As String = NewProject("P6NOLH")
+        Dim driver As New DialogDriver()
+        Dim blnApplyOnOpen As Boolean = True
+        Dim blnApplyAfterNotch As Boolean
+
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          SelectRow(main, "ZD-10A")
+
+                          driver.Add("frmHinban", Sub(f)
+                                                      driver.Add("frmHinPQDuct", Sub(d)
+                                                                                     SelectDuct(d, "cboSyu", "F0")
+                                                                                     Ctl(d, "txtInput_2").Text = "5"
+                                                                                     Ctl(d, "txtInput_3").Text = "2"
+                                                                                     PressNotch(d, 0)
+                                                                                     ClickButton(d, "cmdApply")
+                                                                                 End Sub)
+                                                      ClickButton(f, "cmdDuctCalc")
+                                                      ClickButton(f, "cmdApply")
+                                                  End Sub)
+                          InvokeHandler(main, "cmdHinban_Click", Ctl(main, "cmdHinban_0"))
+                          Execute(strDb, "update tblDuctPipe set LH = NULL")
+
+                          driver.Add("frmHinban", Sub(f)
+                                                      driver.Add("frmHinPQDuct", Sub(d)
+                                                                                     blnApplyOnOpen = Ctl(d, "cmdApply").Enabled
+                                                                                     Ctl(d, "txtInput_2").Text = "6"
+                                                                                     PressNotch(d, 1)
+                                                                                     blnApplyAfterNotch = Ctl(d, "cmdApply").Enabled
+                                                                                     ClickButton(d, "cmdCancel")
+                                                                                 End Sub)
+                                                      ClickButton(f, "cmdDuctCalc")
+                                                      ClickButton(f, "cmdCancel")
+                                                  End Sub)
+                          InvokeHandler(main, "cmdHinban_Click", Ctl(main, "cmdHinban_0"))
+                      End Sub)
+
+        Assert.Equal(New String() {"frmHinban", "frmHinPQDuct", "frmHinban", "frmHinPQDuct"}, driver.Seen.ToArray())
+        Assert.False(blnApplyOnOpen)
+        Assert.True(blnApplyAfterNotch)
+    End Sub
+
+    '-------------------------------------------------------------------------------
     '  P1/P6: a saved single duct is recalculated at start after a change of frequency (Hz_chg),
     '  without the dialog and without a duct-kind message
     '-------------------------------------------------------------------------------
