@@ -118,7 +118,7 @@ Module basFigure
                     strNotchNo = AnsiRightB(strNotchNo, AnsiLenB(strNotchNo) - 4)
                 End If
                 If InStr(strNotchNo, "(50Hz)") > 0 Then
-                    strNotchNo = AnsiLeftB(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
+                    strNotchNo = Left(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
                 End If
                 cboNotch.Items.Add(strNotchNo)
                 i = i + 1
@@ -132,7 +132,7 @@ Module basFigure
                 End If
 
                 If InStr(strNotchNo, "(50Hz)") > 0 Then
-                    strNotchNo = AnsiLeftB(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
+                    strNotchNo = Left(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
                 End If
                 cboNotch.Items.Add(strNotchNo)
                 i = i + 1
@@ -146,7 +146,7 @@ Module basFigure
                 End If
 
                 If InStr(strNotchNo, "(50Hz)") > 0 Then
-                    strNotchNo = AnsiLeftB(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
+                    strNotchNo = Left(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
                 End If
                 cboNotch.Items.Add(strNotchNo)
                 i = i + 1
@@ -160,7 +160,7 @@ Module basFigure
                 End If
 
                 If InStr(strNotchNo, "(50Hz)") > 0 Then
-                    strNotchNo = AnsiLeftB(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
+                    strNotchNo = Left(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
                 End If
                 cboNotch.Items.Add(strNotchNo)
                 i = i + 1
@@ -174,7 +174,7 @@ Module basFigure
                 End If
 
                 If InStr(strNotchNo, "(50Hz)") > 0 Then
-                    strNotchNo = AnsiLeftB(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
+                    strNotchNo = Left(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
                 End If
                 cboNotch.Items.Add(strNotchNo)
                 i = i + 1
@@ -188,7 +188,7 @@ Module basFigure
                 End If
 
                 If InStr(strNotchNo, "(50Hz)") > 0 Then
-                    strNotchNo = AnsiLeftB(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
+                    strNotchNo = Left(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
                 End If
                 cboNotch.Items.Add(strNotchNo)
                 i = i + 1
@@ -202,7 +202,7 @@ Module basFigure
                 End If
 
                 If InStr(strNotchNo, "(50Hz)") > 0 Then
-                    strNotchNo = AnsiLeftB(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
+                    strNotchNo = Left(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
                 End If
                 cboNotch.Items.Add(strNotchNo)
                 i = i + 1
@@ -216,7 +216,7 @@ Module basFigure
                 End If
 
                 If InStr(strNotchNo, "(50Hz)") > 0 Then
-                    strNotchNo = AnsiLeftB(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
+                    strNotchNo = Left(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
                 End If
                 cboNotch.Items.Add(strNotchNo)
                 i = i + 1
@@ -230,7 +230,7 @@ Module basFigure
                 End If
 
                 If InStr(strNotchNo, "(50Hz)") > 0 Then
-                    strNotchNo = AnsiLeftB(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
+                    strNotchNo = Left(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
                 End If
                 cboNotch.Items.Add(strNotchNo)
                 i = i + 1
@@ -244,7 +244,7 @@ Module basFigure
                 End If
 
                 If InStr(strNotchNo, "(50Hz)") > 0 Then
-                    strNotchNo = AnsiLeftB(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
+                    strNotchNo = Left(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
                 End If
                 cboNotch.Items.Add(strNotchNo)
                 i = i + 1
@@ -258,7 +258,7 @@ Module basFigure
                 End If
 
                 If InStr(strNotchNo, "(50Hz)") > 0 Then
-                    strNotchNo = AnsiLeftB(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
+                    strNotchNo = Left(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
                 End If
                 cboNotch.Items.Add(strNotchNo)
                 i = i + 1
@@ -272,7 +272,7 @@ Module basFigure
                 End If
 
                 If InStr(strNotchNo, "(50Hz)") > 0 Then
-                    strNotchNo = AnsiLeftB(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
+                    strNotchNo = Left(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
                 End If
                 cboNotch.Items.Add(strNotchNo)
                 i = i + 1
@@ -286,7 +286,7 @@ Module basFigure
                 End If
 
                 If InStr(strNotchNo, "(50Hz)") > 0 Then
-                    strNotchNo = AnsiLeftB(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
+                    strNotchNo = Left(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
                 End If
                 cboNotch.Items.Add(strNotchNo)
                 i = i + 1
@@ -300,7 +300,7 @@ Module basFigure
                 End If
 
                 If InStr(strNotchNo, "(50Hz)") > 0 Then
-                    strNotchNo = AnsiLeftB(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
+                    strNotchNo = Left(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
                 End If
                 cboNotch.Items.Add(strNotchNo)
                 i = i + 1
@@ -314,7 +314,7 @@ Module basFigure
                 End If
 
                 If InStr(strNotchNo, "(50Hz)") > 0 Then
-                    strNotchNo = AnsiLeftB(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
+                    strNotchNo = Left(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
                 End If
                 cboNotch.Items.Add(strNotchNo)
                 i = i + 1
@@ -328,7 +328,7 @@ Module basFigure
                 End If
 
                 If InStr(strNotchNo, "(50Hz)") > 0 Then
-                    strNotchNo = AnsiLeftB(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
+                    strNotchNo = Left(strNotchNo, InStr(strNotchNo, "(50Hz)") - 1)
                 End If
                 cboNotch.Items.Add(strNotchNo)
                 i = i + 1
