@@ -617,7 +617,7 @@ ErrorHandler:
         strPath = GetFilePath(strFullPath)
         ' Only root paths keep the trailing "\" from GetFilePath, so the separator is skipped only
         ' otherwise. For example, "C:\Data\a.mdb" takes 13 - 7 - 1 = 5 characters, "a.mdb".
-        If Microsoft.VisualBasic.Right(strPath, 1) = "\" Then
+        If Microsoft.VisualBasic.Right(strPath, 1) = "\" Or strPath = "" Then
             GetFileName = Microsoft.VisualBasic.Right(strFullPath, Len(strFullPath) - Len(strPath))
         Else
             GetFileName = Microsoft.VisualBasic.Right(strFullPath, Len(strFullPath) - Len(strPath) - 1)
