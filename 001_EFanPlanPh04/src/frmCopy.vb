@@ -301,10 +301,10 @@ Public Class frmCopy
     End Sub
 
     ''' <summary>
-    ''' Typing a new number selects the matching option automatically.
+    ''' Typing a new number selects the matching option automatically when that option is enabled.
     ''' </summary>
     Private Sub TxtKanriNo_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtKanriNo.GotFocus
-        If optSyori_1.Checked = False Then
+        If optSyori_1.Enabled And optSyori_1.Checked = False Then
             optSyori_1.Checked = True
         End If
     End Sub
