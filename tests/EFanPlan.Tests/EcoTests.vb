@@ -102,6 +102,37 @@ Public Class EcoTests
     End Sub
 
     '-------------------------------------------------------------------------------
+    '  L12: a Notes file with an empty first field and a one-character person name
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub L12_Eco_ImportNotesEmptyNumberShortPerson()
+        Using lp As New Launcher()
+            Dim driver As New DialogDriver()
+            Dim strLog As String = lp.PhaseProgram("EFanPlanPh00.exe")
+
+            OrderFiles(lp, New Dictionary(Of Integer, String) From {{1, ""}, {58, "林"}})
+            driver.Add("frmBukkenNew", Sub(f)
+                                           Dim grid As Object = Launcher.Ctl(f, "flexNotes")
+                                           Launcher.Ctl(f, "txtKanriNo").Text = "ECO0001"
+                                           Launcher.Click(f, "cmdNots")
+                                           For i As Integer = 1 To grid.Rows.Count - 1
+                                               If CStr(grid.Item(i, 1)) = "Notes" Then grid.Row = i
+                                           Next
+                                           Launcher.Click(f, "cmdOK")
+                                       End Sub)
+            lp.Run(driver, Sub()
+                               Dim main As Form = lp.StartAtMenu(driver, "サンプル設計事務所", "山田")
+                               Launcher.Click(main, "cmdSyori_0")
+                               Launcher.WaitForFile(strLog)
+                           End Sub)
+
+            Dim strDb As String = Path.Combine(lp.Folder("Work"), "ECO0001", "EFanPlan.mdb")
+            Assert.Equal("ECO0001|林|サンプル邸新築工事|0|1", Launcher.ReadRows(strDb, "select KanriNo, Person, Kenmei, PowerSourceCode, VentilationCountCode from tblBukken"))
+            Assert.Contains("KanriNo=ECO0001" & vbCrLf, Launcher.ReadLog(strLog))
+        End Using
+    End Sub
+
+    '-------------------------------------------------------------------------------
     '  L12: 一般ﾓｰﾄﾞに戻す: the SP master and Mesc.ctl go, the button hides
     '-------------------------------------------------------------------------------
     <Fact>
@@ -133,9 +164,9 @@ Public Class EcoTests
 
     '===============================================================================
 
-    ' Eco mode 119 with the order files of ECO0001 (Notes and Salesforce) and another number's file.
-    ' Returns the folder.
-    Private Shared Function OrderFiles(ByVal lp As Launcher) As String
+    ' Eco mode 119 with the order files of ECO0001 (Notes and Salesforce) and another number's file;
+    ' dicNotes replaces fields of the first record in the Notes file of ECO0001. Returns the folder.
+    Private Shared Function OrderFiles(ByVal lp As Launcher, Optional ByVal dicNotes As Dictionary(Of Integer, String) = Nothing) As String
         Dim strEcoIn As String = Path.Combine(lp.Root, "EcoIn")
         Dim r0 As New Dictionary(Of Integer, String) From {{1, "ECO0001"}, {2, "株式会社サンプル工務店"}, {3, "設計部"}, {4, "佐藤一郎"}, {5, "03-1111-2222"},
             {6, "03-1111-3333"}, {8, "東京都千代田区1-1"}, {10, "田中様"}, {29, "サンプル邸新築工事"}, {31, "50Hz"}, {35, "10.5"}, {36, "60.25"}, {37, "40"},
@@ -147,7 +178,13 @@ Public Class EcoTests
         Dim empty As New Dictionary(Of Integer, String)
 
         Directory.CreateDirectory(strEcoIn)
-        File.WriteAllText(Path.Combine(strEcoIn, "kenki_ECO0001.csv"), OrderText(r0, r1, r2, empty, r4, empty, empty, r7), Encoding.GetEncoding(932))
+        Dim r0Notes As New Dictionary(Of Integer, String)(r0)
+        If dicNotes IsNot Nothing Then
+            For Each kv As KeyValuePair(Of Integer, String) In dicNotes
+                r0Notes(kv.Key) = kv.Value
+            Next
+        End If
+        File.WriteAllText(Path.Combine(strEcoIn, "kenki_ECO0001.csv"), OrderText(r0Notes, r1, r2, empty, r4, empty, empty, r7), Encoding.GetEncoding(932))
         r0(2) = "SF株式会社サンプル"
         r0(29) = "セールスフォース邸"
         File.WriteAllText(Path.Combine(strEcoIn, "kenki2_ECO0001.csv"), OrderText(r0, r1, r2, empty, r4, empty, empty, r7), New UTF8Encoding(False))
