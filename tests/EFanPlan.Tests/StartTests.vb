@@ -49,6 +49,32 @@ Public Class StartTests
     End Sub
 
     '-------------------------------------------------------------------------------
+    '  L1: a plain start takes a newer DXF2Vup.dll from the master folder
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub L1_Start_UpdatesDllFromMasterFolder()
+        Using lp As New Launcher()
+            Dim driver As New DialogDriver()
+            Dim strOwn As String = Path.Combine(lp.ProgramFolder, "DXF2Vup.dll")
+            Dim strMaster As String = Path.Combine(lp.MdataFolder, "DXF2Vup.dll")
+
+            Try
+                File.WriteAllText(strOwn, "old")
+                File.SetLastWriteTime(strOwn, Now.AddDays(-2))
+                File.WriteAllText(strMaster, "new")
+                File.SetLastWriteTime(strMaster, Now.AddDays(-1))
+
+                lp.Run(driver, Sub() lp.Start(driver))
+
+                Assert.Equal("new", File.ReadAllText(strOwn))
+            Finally
+                File.Delete(strOwn)
+                File.Delete(strMaster)
+            End Try
+        End Using
+    End Sub
+
+    '-------------------------------------------------------------------------------
     '  L1: the web links hand their URL to the desktop's opener
     '-------------------------------------------------------------------------------
     <Fact>
