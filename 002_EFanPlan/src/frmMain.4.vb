@@ -498,7 +498,7 @@ Partial Public Class frmMain
         On Error Resume Next
 
         Dim f As Form
-        For Each f In My.Application.OpenForms
+        For Each f In My.Application.OpenForms.Cast(Of Form)().ToArray()
             If f.Name <> Me.Name Then
                 f.Close()
             End If
