@@ -95,9 +95,10 @@ Friend Class Link
             Dim localAppFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
             Dim work2 As String = ""
             ' If the local data folder cannot be resolved, the file stays next to the executable.
-            ' This method does not create the EfanPlan folder.
+            ' The EfanPlan folder is created, as the write cannot make a missing folder.
             If localAppFolder <> "" Then
                 ini_dir = localAppFolder + "\EfanPlan\" + mcstrIniFileName
+                System.IO.Directory.CreateDirectory(localAppFolder + "\EfanPlan")
             End If
         End If
 

@@ -273,6 +273,7 @@ Friend Class Link
             Dim Filename As String = ""
             If MyDoc <> "" Then
                 stsIniFile = MyDoc + "\EfanPlan\" & mcstrIniFileName
+                System.IO.Directory.CreateDirectory(MyDoc + "\EfanPlan")
             End If
         End If
 

@@ -130,6 +130,7 @@ Friend Class Mesc
             Dim Filename As String = ""
             If MyDoc <> "" Then
                 stsIniFile = MyDoc + "\EfanPlan\" & mcstrIniFileName
+                System.IO.Directory.CreateDirectory(MyDoc + "\EfanPlan")
             End If
         End If
         WritePrivateProfileString("EcoSettings", "EcoIn", strEcoIn, stsIniFile)
