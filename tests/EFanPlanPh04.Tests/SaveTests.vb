@@ -212,6 +212,63 @@ Public Class SaveTests
     End Sub
 
     '-------------------------------------------------------------------------------
+    '  P12: a new number typed with spaces around it is saved and gone on with under the number itself:
+    '  the folders, the project row and the [Link] number all match
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P12_SaveAs_NewNumberWithSpacesAroundIt()
+        NewProject("P12SPOLD")
+        Dim driver As New DialogDriver()
+        Dim strData As String = Path.Combine(mstrHome, "EFanPlan", "Data")
+
+        driver.Add("frmSave", Sub(f)
+                                  DirectCast(Ctl(f, "optSyori_1"), RadioButton).Checked = True
+                                  DirectCast(Ctl(f, "TxtKanriNo"), TextBox).Text = " P12SP "
+                                  DirectCast(Ctl(f, "chkRev"), CheckBox).Checked = True
+                                  ClickButton(f, "OK_Button")
+                              End Sub)
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          InvokeHandler(main, "cmdSave_Click", Ctl(main, "cmdSave"), EventArgs.Empty)
+                      End Sub)
+
+        Assert.Equal("P12SP", ReadRows(Path.Combine(strData, "P12SP", "EFanPlan.mdb"), "select KanriNo from tblBukken"))
+        Assert.Equal(mcKenmei, ReadRows(Path.Combine(strData, "EKenmeiDB.mdb"), "select Kenmei from tblKenmei where KanriNo='P12SP'"))
+        Assert.Equal("P12SP", ReadRows(Path.Combine(mstrHome, "EFanPlan", "Work", "P12SP", "EFanPlan.mdb"), "select KanriNo from tblBukken"))
+        Assert.Equal("P12SP", CStr(Link("KanriNo")))
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    '  P12: with JobNo 1 (saving under a new number not offered), clicking into the new-number box
+    '  leaves the disabled option unchosen, and OK saves under the current number
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P12_Save_NewNumberBoxWhenNewNumberNotOffered()
+        NewProject("P12JOB1")
+        Dim driver As New DialogDriver()
+        Dim strData As String = Path.Combine(mstrHome, "EFanPlan", "Data")
+        Dim strChosen As String = ""
+
+        SetMember(GetGlobal("basFanPlanning", "L_W"), "JobNo", 1)
+        driver.Add("frmSave", Sub(f)
+                                  DirectCast(Ctl(f, "optSyori_0"), RadioButton).Checked = True
+                                  InvokeHandler(f, "TxtKanriNo_GotFocus", Ctl(f, "TxtKanriNo"), EventArgs.Empty)
+                                  DirectCast(Ctl(f, "TxtKanriNo"), TextBox).Text = "P12JOB1NEW"
+                                  strChosen = CStr(DirectCast(Ctl(f, "optSyori_1"), RadioButton).Checked) & "|" & CStr(Ctl(f, "chkRev").Enabled)
+                                  ClickButton(f, "OK_Button")
+                              End Sub)
+        RunUi(driver, Sub()
+                          Dim main As Form = StartMain(driver)
+                          InvokeHandler(main, "cmdSave_Click", Ctl(main, "cmdSave"), EventArgs.Empty)
+                      End Sub)
+
+        Assert.Equal("False|False", strChosen)
+        Assert.False(Directory.Exists(Path.Combine(strData, "P12JOB1NEW")))
+        Assert.Equal("P12JOB1", ReadRows(Path.Combine(strData, "P12JOB1", "EFanPlan.mdb"), "select KanriNo from tblBukken"))
+        Assert.Equal("P12JOB1", CStr(Link("KanriNo")))
+    End Sub
+
+    '-------------------------------------------------------------------------------
     '  P13: 次へ, 戻る and a tool-strip jump write the screen back (rooms, models, tblBukken, duct
     '  records of models no longer there) and hand over; the programs of those phases (Ph06, Ph03) are
     '  absent, so the screen stays open and goes on working
