@@ -12,17 +12,17 @@ CREATE TABLE tblBukken (
   Area3F                 REAL,  -- 002/basNotes.2.vb:330
   AreaB1F                REAL,  -- 002/basNotes.2.vb:330
   Busyo                  TEXT,  -- 002/basNotes.vb:765
-  DuctRASA               INTEGER,  -- 001/frmMain.5.vb:278
+  DuctRASA               INTEGER,  -- 001/frmMain.PageInSelect.vb:278
   EditDate               TEXT,  -- 002/frmBukken.vb:89
   Fax                    TEXT,  -- 002/basNotes.vb:765
   FireAreaCode           INTEGER,  -- 002/basNotes.vb:390
   HiLoCode               INTEGER,  -- 002/basNotes.2.vb:330
-  Judge_Sw               INTEGER,  -- 001/frmMain.6.vb:169
-  Judge_SwQ              INTEGER,  -- 001/frmMain.6.vb:169
+  Judge_Sw               INTEGER,  -- 001/frmMain.PageOutSelect.vb:169
+  Judge_SwQ              INTEGER,  -- 001/frmMain.PageOutSelect.vb:169
   Kenmei                 TEXT,  -- 002/basNotes.vb:390
   KenzaiCode             INTEGER,  -- 002/basNotes.2.vb:330
-  KenzaiNote             TEXT,  -- 001/frmMain.6.vb:159
-  LocationCodeNew        INTEGER,  -- 001/basMituTotal.4.vb:39
+  KenzaiNote             TEXT,  -- 001/frmMain.PageOutSelect.vb:159
+  LocationCodeNew        INTEGER,  -- 001/basMituTotal.SangyouBuzai.vb:39
   MituClient             TEXT,  -- 002/basNotes.vb:765
   Person                 TEXT,  -- 002/basNotes.vb:390
   PowerSourceCode        INTEGER,  -- 002/basNotes.2.vb:330
@@ -30,7 +30,7 @@ CREATE TABLE tblBukken (
   Siten                  TEXT,  -- 002/basNotes.vb:765
   Tantou                 TEXT,  -- 002/basNotes.vb:765
   Tel                    TEXT,  -- 002/basNotes.vb:765
-  VentChk                TEXT,  -- 001/basReadRoomDataSen.5.vb:48
+  VentChk                TEXT,  -- 001/basReadRoomDataSen.NeedQ.vb:48
   VentilationCountCode   INTEGER,  -- 002/basNotes.2.vb:330
   Yuubin                 TEXT  -- 002/basNotes.vb:765
 );
@@ -48,30 +48,30 @@ CREATE TABLE tblVer (
 );
 
 CREATE TABLE tblPlan (
-  PlanGroupNo            INTEGER,  -- 001/frmMain.10.vb:89
-  PlanName               TEXT,  -- 001/frmMain.10.vb:89
-  PlanNameEdit           TEXT,  -- 001/frmMain.10.vb:89
-  PlanNo                 INTEGER  -- 001/frmMain.10.vb:74
+  PlanGroupNo            INTEGER,  -- 001/frmMain.FlexOther.vb:89
+  PlanName               TEXT,  -- 001/frmMain.FlexOther.vb:89
+  PlanNameEdit           TEXT,  -- 001/frmMain.FlexOther.vb:89
+  PlanNo                 INTEGER  -- 001/frmMain.FlexOther.vb:74
 );
 
 CREATE TABLE tblPhase (
   mcintPhaseCalcDuct     INTEGER,  -- 002/frmMain.3.vb:422
   mcintPhaseCalcDuctSpec INTEGER,  -- 002/frmMain.3.vb:420
-  mcintPhaseEdit1        INTEGER,  -- 001/frmMain.10.vb:120
-  mcintPhaseEdit2        INTEGER,  -- 001/frmMain.10.vb:197
+  mcintPhaseEdit1        INTEGER,  -- 001/frmMain.FlexOther.vb:120
+  mcintPhaseEdit2        INTEGER,  -- 001/frmMain.FlexOther.vb:197
   mcintPhasePlanning     INTEGER,  -- 002/frmMain.3.vb:418
-  mcintPhasePrint        INTEGER,  -- 001/frmMain.10.vb:201
-  mcintPhaseSelect       INTEGER  -- 001/frmMain.10.vb:184
+  mcintPhasePrint        INTEGER,  -- 001/frmMain.FlexOther.vb:201
+  mcintPhaseSelect       INTEGER  -- 001/frmMain.FlexOther.vb:184
 );
 
 CREATE TABLE tblMituSitei (
-  etcFYVB                INTEGER,  -- 001/frmDuctMitu.5.vb:645
+  etcFYVB                INTEGER,  -- 001/frmDuctMitu.OK.vb:645
   PlanGroupNo            INTEGER,  -- 001/frmRevisionSet.vb:145
   Revision_id            INTEGER,  -- 001/frmRevisionSet.vb:145
   Revision_Ini           INTEGER,  -- 001/frmRevisionSet.vb:136
-  Tugite_FYVB            INTEGER,  -- 001/frmDuctMitu.4.vb:25
-  Tugite_HoodSw          INTEGER,  -- 001/frmDuctMitu.5.vb:645
-  Tugite_Zai             INTEGER  -- 001/frmDuctMitu.5.vb:645
+  Tugite_FYVB            INTEGER,  -- 001/frmDuctMitu.CopyCancel.vb:25
+  Tugite_HoodSw          INTEGER,  -- 001/frmDuctMitu.OK.vb:645
+  Tugite_Zai             INTEGER  -- 001/frmDuctMitu.OK.vb:645
 );
 
 CREATE TABLE tblKikiBaseFlg (
@@ -165,34 +165,34 @@ CREATE TABLE tblKikiBaseFlgNew_1 (
 );
 
 CREATE TABLE tblRoom (
-  ApplyKbn               INTEGER,  -- 001/basReadRoomDataSen.2.vb:78
-  AreaNo                 INTEGER,  -- 001/basReadRoomDataSen.2.vb:123
-  CalcType               INTEGER,  -- 001/basReadRoomDataSen.2.vb:56
-  ColorCode              INTEGER,  -- 001/basReadRoomDataSen.2.vb:56
+  ApplyKbn               INTEGER,  -- 001/basReadRoomDataSen.Read.vb:78
+  AreaNo                 INTEGER,  -- 001/basReadRoomDataSen.Read.vb:123
+  CalcType               INTEGER,  -- 001/basReadRoomDataSen.Read.vb:56
+  ColorCode              INTEGER,  -- 001/basReadRoomDataSen.Read.vb:56
   FloorID                INTEGER,  -- 001/basFigure.vb:1343
   FloorNew               TEXT,  -- 001/basFigure.vb:1344
-  KikiType_0             INTEGER,  -- 001/basMituTotal.2.vb:260
-  KikiType_1             INTEGER,  -- 001/basMituTotal.2.vb:260
-  MatArea                REAL,  -- 001/basReadRoomDataSen.2.vb:56
-  RoomArea               REAL,  -- 001/basReadRoomDataSen.2.vb:56
-  RoomAreaInputJou       REAL,  -- 001/basReadRoomDataSen.2.vb:56
-  RoomAreaInputM2        REAL,  -- 001/basReadRoomDataSen.2.vb:56
-  RoomBlockID            INTEGER,  -- 001/basReadRoomDataSen.2.vb:590
-  RoomCapacity           REAL,  -- 001/basReadRoomDataSen.2.vb:56
-  RoomHeight             REAL,  -- 001/basReadRoomDataSen.2.vb:56
-  RoomID                 INTEGER,  -- 001/basMituTotal.2.vb:261
-  RoomName               TEXT,  -- 001/basReadRoomDataSen.2.vb:56
-  RoomType               TEXT,  -- 001/basReadRoomDataSen.2.vb:56
-  RoomTypeID             INTEGER,  -- 001/basReadRoomDataSen.2.vb:107
+  KikiType_0             INTEGER,  -- 001/basMituTotal.HyousiData.vb:260
+  KikiType_1             INTEGER,  -- 001/basMituTotal.HyousiData.vb:260
+  MatArea                REAL,  -- 001/basReadRoomDataSen.Read.vb:56
+  RoomArea               REAL,  -- 001/basReadRoomDataSen.Read.vb:56
+  RoomAreaInputJou       REAL,  -- 001/basReadRoomDataSen.Read.vb:56
+  RoomAreaInputM2        REAL,  -- 001/basReadRoomDataSen.Read.vb:56
+  RoomBlockID            INTEGER,  -- 001/basReadRoomDataSen.Read.vb:590
+  RoomCapacity           REAL,  -- 001/basReadRoomDataSen.Read.vb:56
+  RoomHeight             REAL,  -- 001/basReadRoomDataSen.Read.vb:56
+  RoomID                 INTEGER,  -- 001/basMituTotal.HyousiData.vb:261
+  RoomName               TEXT,  -- 001/basReadRoomDataSen.Read.vb:56
+  RoomType               TEXT,  -- 001/basReadRoomDataSen.Read.vb:56
+  RoomTypeID             INTEGER,  -- 001/basReadRoomDataSen.Read.vb:107
   SeqNumber              INTEGER,  -- 001/basFigure.vb:1340
-  Ventilation            REAL,  -- 001/basReadRoomDataSen.2.vb:56
+  Ventilation            REAL,  -- 001/basReadRoomDataSen.Read.vb:56
   ZumenID                INTEGER  -- 001/basFigure.vb:1340
 );
 
 -- One row per drawing; the columns after ZumenID are those of ZumenTextMatrixIndex (001/basFanPlanning.vb), read by name.
 CREATE TABLE tblZumen (
   ZumenID                INTEGER,  -- 002/frmMain.3.vb:393 HasRows of "select * from tblZumen"
-  SeqNumber              INTEGER,  -- 001/frmMain.17.vb:41 order by SeqNumber
+  SeqNumber              INTEGER,  -- 001/frmMain.ReadRoomData.vb:41 order by SeqNumber
   FileName               TEXT,
   ScaleFactor            REAL,
   SelectLeft             INTEGER,
@@ -210,86 +210,86 @@ CREATE TABLE tblDevD (
 );
 
 CREATE TABLE tblHinban (
-  BikouNote              TEXT,  -- 001/basReadRoomDataSen.2.vb:446
-  CalcP                  REAL,  -- 001/basReadRoomDataSen.2.vb:358
-  CalcQ                  REAL,  -- 001/basReadRoomDataSen.2.vb:356
-  CalcSyu                INTEGER,  -- 001/basReadRoomDataSen.2.vb:372
-  Daisu                  INTEGER,  -- 001/basMituTotal.2.vb:453
-  DuctSw2                INTEGER,  -- 001/basReadRoomDataSen.2.vb:306
-  EffectQ                REAL,  -- 001/basReadRoomDataSen.2.vb:288
-  EffectQ0               REAL,  -- 001/basReadRoomDataSen.2.vb:287
-  EffectQ1               REAL,  -- 001/basReadRoomDataSen.2.vb:289
-  HinAutoFlg             INTEGER,  -- 001/basReadRoomDataSen.2.vb:447
-  Hinban                 TEXT,  -- 001/basMituTotal.2.vb:306
-  HinName                TEXT,  -- 001/basReadRoomDataSen.2.vb:352
-  KikiFlg                INTEGER,  -- 001/basReadRoomDataSen.2.vb:298
-  KikiType               INTEGER,  -- 001/basMituTotal.2.vb:287
-  NeedP                  REAL,  -- 001/basReadRoomDataSen.2.vb:294
-  NeedQ                  REAL,  -- 001/basReadRoomDataSen.2.vb:280
-  NotchType              INTEGER,  -- 001/basReadRoomDataSen.2.vb:451
-  Power                  REAL,  -- 001/basReadRoomDataSen.2.vb:359
-  RoomID                 INTEGER,  -- 001/basMituTotal.2.vb:189
-  RoomIDSub              INTEGER,  -- 001/basMituTotal.2.vb:189
-  RoomType               TEXT,  -- 001/basReadRoomDataSen.2.vb:396
-  SelectNotch            INTEGER,  -- 001/basReadRoomDataSen.2.vb:450
-  Tanka                  INTEGER,  -- 001/basMituTotal.2.vb:457
-  ZumenID                INTEGER  -- 001/basReadRoomDataSen.2.vb:395
+  BikouNote              TEXT,  -- 001/basReadRoomDataSen.Read.vb:446
+  CalcP                  REAL,  -- 001/basReadRoomDataSen.Read.vb:358
+  CalcQ                  REAL,  -- 001/basReadRoomDataSen.Read.vb:356
+  CalcSyu                INTEGER,  -- 001/basReadRoomDataSen.Read.vb:372
+  Daisu                  INTEGER,  -- 001/basMituTotal.HyousiData.vb:453
+  DuctSw2                INTEGER,  -- 001/basReadRoomDataSen.Read.vb:306
+  EffectQ                REAL,  -- 001/basReadRoomDataSen.Read.vb:288
+  EffectQ0               REAL,  -- 001/basReadRoomDataSen.Read.vb:287
+  EffectQ1               REAL,  -- 001/basReadRoomDataSen.Read.vb:289
+  HinAutoFlg             INTEGER,  -- 001/basReadRoomDataSen.Read.vb:447
+  Hinban                 TEXT,  -- 001/basMituTotal.HyousiData.vb:306
+  HinName                TEXT,  -- 001/basReadRoomDataSen.Read.vb:352
+  KikiFlg                INTEGER,  -- 001/basReadRoomDataSen.Read.vb:298
+  KikiType               INTEGER,  -- 001/basMituTotal.HyousiData.vb:287
+  NeedP                  REAL,  -- 001/basReadRoomDataSen.Read.vb:294
+  NeedQ                  REAL,  -- 001/basReadRoomDataSen.Read.vb:280
+  NotchType              INTEGER,  -- 001/basReadRoomDataSen.Read.vb:451
+  Power                  REAL,  -- 001/basReadRoomDataSen.Read.vb:359
+  RoomID                 INTEGER,  -- 001/basMituTotal.HyousiData.vb:189
+  RoomIDSub              INTEGER,  -- 001/basMituTotal.HyousiData.vb:189
+  RoomType               TEXT,  -- 001/basReadRoomDataSen.Read.vb:396
+  SelectNotch            INTEGER,  -- 001/basReadRoomDataSen.Read.vb:450
+  Tanka                  INTEGER,  -- 001/basMituTotal.HyousiData.vb:457
+  ZumenID                INTEGER  -- 001/basReadRoomDataSen.Read.vb:395
 );
 
 CREATE TABLE tblHinbanK (
   FloorID                INTEGER,  -- 001/basFigure.vb:1361
   FloorNew               TEXT,  -- 001/basFigure.vb:1361
   GroopNo                INTEGER,  -- 001/basFigure.vb:1361
-  Hinban                 TEXT,  -- 001/basMituTotal.2.vb:857
-  KikiName               TEXT,  -- 001/basMituTotal.8.vb:282
-  KikiType               INTEGER,  -- 001/basMituTotal.8.vb:260
-  LHflg                  INTEGER,  -- 001/basMituTotal.2.vb:776
-  PlanName               TEXT,  -- 001/basMituTotal.2.vb:873
-  PlanNo                 INTEGER  -- 001/basMituTotal.2.vb:872
+  Hinban                 TEXT,  -- 001/basMituTotal.HyousiData.vb:857
+  KikiName               TEXT,  -- 001/basMituTotal.Flags.vb:282
+  KikiType               INTEGER,  -- 001/basMituTotal.Flags.vb:260
+  LHflg                  INTEGER,  -- 001/basMituTotal.HyousiData.vb:776
+  PlanName               TEXT,  -- 001/basMituTotal.HyousiData.vb:873
+  PlanNo                 INTEGER  -- 001/basMituTotal.HyousiData.vb:872
 );
 
 CREATE TABLE tblHinbanD (
   BuzaiID                INTEGER,  -- 001/basKikiFlg_N.vb:1459
-  Hinban                 TEXT,  -- 001/frmDuctMitu.5.vb:273
+  Hinban                 TEXT,  -- 001/frmDuctMitu.OK.vb:273
   HontID                 INTEGER,  -- 001/basKikiFlg_N.vb:1459
-  KeitouNo               TEXT,  -- 001/basMituTotal.8.vb:310
+  KeitouNo               TEXT,  -- 001/basMituTotal.Flags.vb:310
   Rotation               TEXT  -- 001/basKikiFlg_N.vb:1465
 );
 
 -- positional INSERT with 9 values: order is fixed.
 CREATE TABLE tblBuzai (
-  RoomID                 INTEGER,  -- 001/frmMain.9.vb:195 "insert into tblBuzai values(" 9 positional values: keep this order
-  Syu                    INTEGER,  -- 001/basMituTotal.8.vb:17
-  HinbanB                TEXT,  -- 001/basMituTotal.2.vb:519
-  HinName                TEXT,  -- 001/basReadRoomDataSen.2.vb:518
-  Daisu                  INTEGER,  -- 001/basMituTotal.2.vb:555
-  Tanka                  INTEGER,  -- 001/basMituTotal.2.vb:539
-  RoomIDSub              INTEGER,  -- 001/basMituTotal.2.vb:506
-  KikiType               INTEGER,  -- 001/basReadRoomDataSen.2.vb:498
-  Out_Flg                INTEGER  -- 001/basMituTotal.2.vb:529
+  RoomID                 INTEGER,  -- 001/frmMain.UpdateEstimate.vb:195 "insert into tblBuzai values(" 9 positional values: keep this order
+  Syu                    INTEGER,  -- 001/basMituTotal.Flags.vb:17
+  HinbanB                TEXT,  -- 001/basMituTotal.HyousiData.vb:519
+  HinName                TEXT,  -- 001/basReadRoomDataSen.Read.vb:518
+  Daisu                  INTEGER,  -- 001/basMituTotal.HyousiData.vb:555
+  Tanka                  INTEGER,  -- 001/basMituTotal.HyousiData.vb:539
+  RoomIDSub              INTEGER,  -- 001/basMituTotal.HyousiData.vb:506
+  KikiType               INTEGER,  -- 001/basReadRoomDataSen.Read.vb:498
+  Out_Flg                INTEGER  -- 001/basMituTotal.HyousiData.vb:529
 );
 
 CREATE TABLE tblBuzaiK (
-  Daisu                  INTEGER,  -- 001/basMituTotal.2.vb:600
-  Dlen                   REAL,  -- 001/basMituTotal.4.vb:135
-  DlenNeed               REAL,  -- 001/basMituTotal.4.vb:135
-  HinbanB                TEXT,  -- 001/basMituTotal.2.vb:593
-  HinName                TEXT,  -- 001/basMituTotal.4.vb:135
-  Out_Flg                INTEGER,  -- 001/basMituTotal.2.vb:588
-  RoomID                 INTEGER,  -- 001/basMituTotal.2.vb:353
-  Syu                    INTEGER,  -- 001/basMituTotal.2.vb:584
-  Tanka                  INTEGER  -- 001/basMituTotal.2.vb:591
+  Daisu                  INTEGER,  -- 001/basMituTotal.HyousiData.vb:600
+  Dlen                   REAL,  -- 001/basMituTotal.SangyouBuzai.vb:135
+  DlenNeed               REAL,  -- 001/basMituTotal.SangyouBuzai.vb:135
+  HinbanB                TEXT,  -- 001/basMituTotal.HyousiData.vb:593
+  HinName                TEXT,  -- 001/basMituTotal.SangyouBuzai.vb:135
+  Out_Flg                INTEGER,  -- 001/basMituTotal.HyousiData.vb:588
+  RoomID                 INTEGER,  -- 001/basMituTotal.HyousiData.vb:353
+  Syu                    INTEGER,  -- 001/basMituTotal.HyousiData.vb:584
+  Tanka                  INTEGER  -- 001/basMituTotal.HyousiData.vb:591
 );
 
 CREATE TABLE tblBuzaiD (
   BuzaiID                INTEGER,  -- 001/basFigure.vb:1311
-  Dsyu                   TEXT,  -- 001/frmDuctMitu.5.vb:306
+  Dsyu                   TEXT,  -- 001/frmDuctMitu.OK.vb:306
   FloorID                INTEGER,  -- 001/basFigure.vb:1314
   FloorName              TEXT,  -- 001/basFigure.vb:1310
   Hinban                 TEXT,  -- 001/basKikiFlg_N.vb:1306
   HontID                 INTEGER,  -- 001/basFigure.vb:1312
   Kigou                  TEXT,  -- 001/basFigure.vb:1304
-  RoomName               TEXT,  -- 001/basMituTotal.8.vb:326
+  RoomName               TEXT,  -- 001/basMituTotal.Flags.vb:326
   ZumenID                INTEGER  -- 001/basFigure.vb:1313
 );
 
@@ -306,10 +306,10 @@ CREATE TABLE tblConnD (
 );
 
 CREATE TABLE tblPointD (
-  AiteBuzaiID            INTEGER,  -- 001/frmDuctMitu.5.vb:290
-  AiteKigou              TEXT,  -- 001/frmDuctMitu.5.vb:286
-  BuzaiID                INTEGER,  -- 001/frmDuctMitu.5.vb:286
-  SR                     TEXT  -- 001/frmDuctMitu.5.vb:286
+  AiteBuzaiID            INTEGER,  -- 001/frmDuctMitu.OK.vb:290
+  AiteKigou              TEXT,  -- 001/frmDuctMitu.OK.vb:286
+  BuzaiID                INTEGER,  -- 001/frmDuctMitu.OK.vb:286
+  SR                     TEXT  -- 001/frmDuctMitu.OK.vb:286
 );
 
 CREATE TABLE tblDuctPipe (
@@ -317,7 +317,7 @@ CREATE TABLE tblDuctPipe (
   Dlen_1                 REAL,  -- 001/frmHinPQDuct.vb:1043
   Dpos                   INTEGER,  -- 001/frmHinPQDuct.vb:1087
   Dpos_1                 INTEGER,  -- 001/frmHinPQDuct.vb:1044
-  DuctCode               TEXT,  -- 001/basReadRoomDataSen.2.vb:894
+  DuctCode               TEXT,  -- 001/basReadRoomDataSen.Read.vb:894
   DuctCode_1             TEXT,  -- 001/frmHinPQDuct.vb:1018
   Effect                 REAL,  -- 001/frmHinPQDuct.vb:1323
   Effect_1               REAL,  -- 001/frmHinPQDuct.vb:1323
@@ -327,7 +327,7 @@ CREATE TABLE tblDuctPipe (
   Hinban                 TEXT,  -- 001/frmChgHinban.vb:913
   HinbanB1               TEXT,  -- 001/frmHinPQDuct.vb:1323
   KikiFlg                INTEGER,  -- 001/frmDuctExtension.vb:369
-  KikiType               INTEGER,  -- 001/basReadRoomDataSen.2.vb:884
+  KikiType               INTEGER,  -- 001/basReadRoomDataSen.Read.vb:884
   LH                     INTEGER,  -- 001/frmHinPQDuct.vb:1090
   LH_1                   INTEGER,  -- 001/frmHinPQDuct.vb:1049
   Mas                    REAL,  -- 001/frmHinPQDuct.vb:1084
@@ -335,8 +335,8 @@ CREATE TABLE tblDuctPipe (
   P1                     REAL,  -- 001/frmHinPQDuct.vb:1085
   P1_1                   REAL,  -- 001/frmHinPQDuct.vb:1042
   Q0                     REAL,  -- 001/frmHinPQDuct.vb:1323
-  RoomID                 INTEGER,  -- 001/basReadRoomDataSen.2.vb:884
-  RoomIDSub              INTEGER,  -- 001/basReadRoomDataSen.2.vb:884
+  RoomID                 INTEGER,  -- 001/basReadRoomDataSen.Read.vb:884
+  RoomIDSub              INTEGER,  -- 001/basReadRoomDataSen.Read.vb:884
   Syu                    TEXT,  -- 001/frmDuctExtension.vb:369
   Syu_1                  TEXT,  -- 001/frmHinPQDuct.vb:1011
   zetaB1                 REAL,  -- 001/frmHinPQDuct.vb:1097
@@ -344,38 +344,38 @@ CREATE TABLE tblDuctPipe (
 );
 
 CREATE TABLE tblDuctPipeMulti (
-  Dlen_0                 REAL,  -- 001/frmHinPQDuctMulti.3.vb:104
-  Dlen_1                 REAL,  -- 001/frmHinPQDuctMulti.3.vb:145
-  Dlen_2                 REAL,  -- 001/frmHinPQDuctMulti.3.vb:177
-  Dpos_0                 INTEGER,  -- 001/frmHinPQDuctMulti.3.vb:105
-  Dpos_1                 INTEGER,  -- 001/frmHinPQDuctMulti.3.vb:146
-  Dpos_2                 INTEGER,  -- 001/frmHinPQDuctMulti.3.vb:178
-  DuctCode_0             TEXT,  -- 001/frmHinPQDuctMulti.3.vb:120
-  DuctCode_1             TEXT,  -- 001/frmHinPQDuctMulti.3.vb:156
-  DuctCode_2             TEXT,  -- 001/frmHinPQDuctMulti.3.vb:182
-  EffectQ                REAL,  -- 001/frmHinPQDuctMulti.3.vb:201
-  GrilleCnt              INTEGER,  -- 001/frmHinPQDuctMulti.3.vb:211
+  Dlen_0                 REAL,  -- 001/frmHinPQDuctMulti.ReadData.vb:104
+  Dlen_1                 REAL,  -- 001/frmHinPQDuctMulti.ReadData.vb:145
+  Dlen_2                 REAL,  -- 001/frmHinPQDuctMulti.ReadData.vb:177
+  Dpos_0                 INTEGER,  -- 001/frmHinPQDuctMulti.ReadData.vb:105
+  Dpos_1                 INTEGER,  -- 001/frmHinPQDuctMulti.ReadData.vb:146
+  Dpos_2                 INTEGER,  -- 001/frmHinPQDuctMulti.ReadData.vb:178
+  DuctCode_0             TEXT,  -- 001/frmHinPQDuctMulti.ReadData.vb:120
+  DuctCode_1             TEXT,  -- 001/frmHinPQDuctMulti.ReadData.vb:156
+  DuctCode_2             TEXT,  -- 001/frmHinPQDuctMulti.ReadData.vb:182
+  EffectQ                REAL,  -- 001/frmHinPQDuctMulti.ReadData.vb:201
+  GrilleCnt              INTEGER,  -- 001/frmHinPQDuctMulti.ReadData.vb:211
   Hinban                 TEXT,  -- 001/frmChgHinban.vb:942
-  HinbanA1               TEXT,  -- 001/frmHinPQDuctMulti.3.vb:101
-  HinbanA2               TEXT,  -- 001/frmHinPQDuctMulti.3.vb:142
-  KikiType               INTEGER,  -- 001/frmHinPQDuctMulti.3.vb:46
-  LH                     INTEGER,  -- 001/frmHinPQDuctMulti.3.vb:204
-  Mas_0                  REAL,  -- 001/frmHinPQDuctMulti.3.vb:102
-  Mas_1                  REAL,  -- 001/frmHinPQDuctMulti.3.vb:143
-  Mas_2                  REAL,  -- 001/frmHinPQDuctMulti.3.vb:175
-  P1_0                   REAL,  -- 001/frmHinPQDuctMulti.3.vb:103
-  P1_1                   REAL,  -- 001/frmHinPQDuctMulti.3.vb:144
-  P1_2                   REAL,  -- 001/frmHinPQDuctMulti.3.vb:176
+  HinbanA1               TEXT,  -- 001/frmHinPQDuctMulti.ReadData.vb:101
+  HinbanA2               TEXT,  -- 001/frmHinPQDuctMulti.ReadData.vb:142
+  KikiType               INTEGER,  -- 001/frmHinPQDuctMulti.ReadData.vb:46
+  LH                     INTEGER,  -- 001/frmHinPQDuctMulti.ReadData.vb:204
+  Mas_0                  REAL,  -- 001/frmHinPQDuctMulti.ReadData.vb:102
+  Mas_1                  REAL,  -- 001/frmHinPQDuctMulti.ReadData.vb:143
+  Mas_2                  REAL,  -- 001/frmHinPQDuctMulti.ReadData.vb:175
+  P1_0                   REAL,  -- 001/frmHinPQDuctMulti.ReadData.vb:103
+  P1_1                   REAL,  -- 001/frmHinPQDuctMulti.ReadData.vb:144
+  P1_2                   REAL,  -- 001/frmHinPQDuctMulti.ReadData.vb:176
   RoomID                 INTEGER,  -- 001/frmChgHinban.vb:934
   RoomIDSub              INTEGER,  -- 001/frmChgHinban.vb:934
-  RoomName_0             TEXT,  -- 001/frmHinPQDuctMulti.3.vb:228
-  RoomName_1             TEXT,  -- 001/frmHinPQDuctMulti.3.vb:229
-  Syu_0                  TEXT,  -- 001/frmHinPQDuctMulti.3.vb:125
-  Syu_1                  TEXT,  -- 001/frmHinPQDuctMulti.3.vb:160
-  Syu_2                  TEXT,  -- 001/frmHinPQDuctMulti.3.vb:185
-  zetaA1                 REAL,  -- 001/frmHinPQDuctMulti.3.vb:112
-  zetaA2                 REAL,  -- 001/frmHinPQDuctMulti.3.vb:150
-  zetaB1                 REAL  -- 001/frmHinPQDuctMulti.3.vb:97
+  RoomName_0             TEXT,  -- 001/frmHinPQDuctMulti.ReadData.vb:228
+  RoomName_1             TEXT,  -- 001/frmHinPQDuctMulti.ReadData.vb:229
+  Syu_0                  TEXT,  -- 001/frmHinPQDuctMulti.ReadData.vb:125
+  Syu_1                  TEXT,  -- 001/frmHinPQDuctMulti.ReadData.vb:160
+  Syu_2                  TEXT,  -- 001/frmHinPQDuctMulti.ReadData.vb:185
+  zetaA1                 REAL,  -- 001/frmHinPQDuctMulti.ReadData.vb:112
+  zetaA2                 REAL,  -- 001/frmHinPQDuctMulti.ReadData.vb:150
+  zetaB1                 REAL  -- 001/frmHinPQDuctMulti.ReadData.vb:97
 );
 
 -- positional INSERT with 27 values: order is fixed.
@@ -410,57 +410,57 @@ CREATE TABLE tblZukei (
 );
 
 CREATE TABLE tblZukeiD (
-  Strings                TEXT,  -- 001/basMituTotal.8.vb:126
-  ZukeiType              TEXT,  -- 001/basMituTotal.8.vb:121
-  ZumenType              INTEGER  -- 001/basMituTotal.8.vb:121
+  Strings                TEXT,  -- 001/basMituTotal.Flags.vb:126
+  ZukeiType              TEXT,  -- 001/basMituTotal.Flags.vb:121
+  ZumenType              INTEGER  -- 001/basMituTotal.Flags.vb:121
 );
 
 CREATE TABLE tblZukeiKigou (
-  ZumenID                INTEGER  -- 001/frmMain.10.vb:176 only "DELETE FROM tblZukeiKigou"; columns unknown
+  ZumenID                INTEGER  -- 001/frmMain.FlexOther.vb:176 only "DELETE FROM tblZukeiKigou"; columns unknown
 );
 
 CREATE TABLE tblEstimateNew (
-  BaseName               TEXT,  -- 001/basMituTotal.2.vb:625
-  Daisu                  INTEGER,  -- 001/basMituTotal.2.vb:678
-  Floor                  TEXT,  -- 001/basMituTotal.2.vb:740
-  Groop                  INTEGER,  -- 001/basMituTotal.8.vb:54
-  Hinban                 TEXT,  -- 001/basMituTotal.2.vb:629
-  Kingaku                INTEGER,  -- 001/basMituTotal.2.vb:683
-  PAC_Flg                INTEGER,  -- 001/basMituTotal.2.vb:1248
-  SeqNumber              INTEGER,  -- 001/basMituTotal.2.vb:208
-  Syu                    INTEGER,  -- 001/basMituTotal.2.vb:631
-  Tanka                  INTEGER  -- 001/basMituTotal.2.vb:668
+  BaseName               TEXT,  -- 001/basMituTotal.HyousiData.vb:625
+  Daisu                  INTEGER,  -- 001/basMituTotal.HyousiData.vb:678
+  Floor                  TEXT,  -- 001/basMituTotal.HyousiData.vb:740
+  Groop                  INTEGER,  -- 001/basMituTotal.Flags.vb:54
+  Hinban                 TEXT,  -- 001/basMituTotal.HyousiData.vb:629
+  Kingaku                INTEGER,  -- 001/basMituTotal.HyousiData.vb:683
+  PAC_Flg                INTEGER,  -- 001/basMituTotal.HyousiData.vb:1248
+  SeqNumber              INTEGER,  -- 001/basMituTotal.HyousiData.vb:208
+  Syu                    INTEGER,  -- 001/basMituTotal.HyousiData.vb:631
+  Tanka                  INTEGER  -- 001/basMituTotal.HyousiData.vb:668
 );
 
 CREATE TABLE tblPAC_Order (
-  BuzaiID                INTEGER,  -- 001/basMituTotal.8.vb:352
-  FloorID                INTEGER,  -- 001/basMituTotal.8.vb:355
-  HontID                 INTEGER,  -- 001/basMituTotal.8.vb:352
-  Order_No               INTEGER  -- 001/basMituTotal.8.vb:357
+  BuzaiID                INTEGER,  -- 001/basMituTotal.Flags.vb:352
+  FloorID                INTEGER,  -- 001/basMituTotal.Flags.vb:355
+  HontID                 INTEGER,  -- 001/basMituTotal.Flags.vb:352
+  Order_No               INTEGER  -- 001/basMituTotal.Flags.vb:357
 );
 
 CREATE TABLE tbl_FORM (
-  Kaisya_Code            TEXT,  -- 001/basMituTotal.2.vb:82
-  Nouki_Sw               INTEGER,  -- 001/basMituTotal.2.vb:81
-  Select_Pat_No          INTEGER  -- 001/basMituTotal.2.vb:80
+  Kaisya_Code            TEXT,  -- 001/basMituTotal.HyousiData.vb:82
+  Nouki_Sw               INTEGER,  -- 001/basMituTotal.HyousiData.vb:81
+  Select_Pat_No          INTEGER  -- 001/basMituTotal.HyousiData.vb:80
 );
 
 CREATE TABLE tbl_Head (
-  BASHO_0                TEXT,  -- 001/basMituTotal.2.vb:109
-  BASHO_1                TEXT,  -- 001/basMituTotal.2.vb:110
-  JOKEN_0                TEXT,  -- 001/basMituTotal.2.vb:114
-  JOKEN_1                TEXT,  -- 001/basMituTotal.2.vb:115
-  KIGEN                  INTEGER,  -- 001/basMituTotal.2.vb:113
-  UNCHIN_0               TEXT,  -- 001/basMituTotal.2.vb:111
-  UNCHIN_1               TEXT  -- 001/basMituTotal.2.vb:112
+  BASHO_0                TEXT,  -- 001/basMituTotal.HyousiData.vb:109
+  BASHO_1                TEXT,  -- 001/basMituTotal.HyousiData.vb:110
+  JOKEN_0                TEXT,  -- 001/basMituTotal.HyousiData.vb:114
+  JOKEN_1                TEXT,  -- 001/basMituTotal.HyousiData.vb:115
+  KIGEN                  INTEGER,  -- 001/basMituTotal.HyousiData.vb:113
+  UNCHIN_0               TEXT,  -- 001/basMituTotal.HyousiData.vb:111
+  UNCHIN_1               TEXT  -- 001/basMituTotal.HyousiData.vb:112
 );
 
 CREATE TABLE tbl_Bikou (
-  Bikou                  TEXT,  -- 001/basMituTotal.2.vb:149
-  ColorCodeName          TEXT,  -- 001/basMituTotal.2.vb:150
-  Font_Style             INTEGER,  -- 001/basMituTotal.2.vb:151
-  Pat_No                 INTEGER,  -- 001/basMituTotal.2.vb:136
-  RecNo                  INTEGER  -- 001/basMituTotal.2.vb:136
+  Bikou                  TEXT,  -- 001/basMituTotal.HyousiData.vb:149
+  ColorCodeName          TEXT,  -- 001/basMituTotal.HyousiData.vb:150
+  Font_Style             INTEGER,  -- 001/basMituTotal.HyousiData.vb:151
+  Pat_No                 INTEGER,  -- 001/basMituTotal.HyousiData.vb:136
+  RecNo                  INTEGER  -- 001/basMituTotal.HyousiData.vb:136
 );
 
 -- Notes CSV staging: column j receives CSV field j-1 by position (names unknown in code; the original comment calls them Field01..). Needs >= 77 columns.

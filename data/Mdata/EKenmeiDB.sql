@@ -11,6 +11,6 @@ CREATE TABLE tblKenmei (
   Plan                   TEXT,  -- 002/frmBukken.vb:245
   PlanNo                 INTEGER,  -- 002/frmBukken.vb:246
   Ver                    TEXT,  -- 002/frmBukken.vb:242
-  Estimate               INTEGER  -- 001/basMituTotal.2.vb:1339
+  Estimate               INTEGER  -- 001/basMituTotal.HyousiData.vb:1339
 );
 

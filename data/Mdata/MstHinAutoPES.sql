@@ -9,34 +9,34 @@ CREATE TABLE tblDispVer (
 );
 
 CREATE TABLE tblHinGroupName_ACHRate (
-  ACHRate                REAL,  -- 001/basReadRoomDataSen.3.vb:222
-  DuctFlg                TEXT,  -- 001/basPqPrintSpline.5.vb:53
-  GroupName              TEXT,  -- 001/frmMain.5.vb:310
+  ACHRate                REAL,  -- 001/basReadRoomDataSen.CalcEffect.vb:222
+  DuctFlg                TEXT,  -- 001/basPqPrintSpline.ChkDuctHin.vb:53
+  GroupName              TEXT,  -- 001/frmMain.PageInSelect.vb:310
   GroupNo                INTEGER,  -- 001/basFanKiki.vb:1462
   HoodFlg                TEXT,  -- 001/basFanKiki.vb:1471
   Important              TEXT,  -- 002/frmMain.3.vb:278
-  KenzaiNote             TEXT,  -- 001/frmMain.6.vb:146
-  KW_KWC                 INTEGER,  -- 001/frmMain.5.vb:336
-  Other_Hood             INTEGER,  -- 001/frmMain.5.vb:335
-  RecNo                  INTEGER,  -- 001/basMituTotal.7.vb:173
+  KenzaiNote             TEXT,  -- 001/frmMain.PageOutSelect.vb:146
+  KW_KWC                 INTEGER,  -- 001/frmMain.PageInSelect.vb:336
+  Other_Hood             INTEGER,  -- 001/frmMain.PageInSelect.vb:335
+  RecNo                  INTEGER,  -- 001/basMituTotal.SetTugite.vb:173
   Revision_flg           INTEGER,  -- 001/frmRevisionSet.vb:217
   Revision_id            INTEGER,  -- 001/frmRevisionSet.vb:219
   Revision_ini           INTEGER,  -- 001/frmRevisionSet.vb:218
-  SetFlg                 INTEGER,  -- 001/basReadRoomDataSen.3.vb:217
-  TugiteFlg              TEXT,  -- 001/basMituTotal.7.vb:177
+  SetFlg                 INTEGER,  -- 001/basReadRoomDataSen.CalcEffect.vb:217
+  TugiteFlg              TEXT,  -- 001/basMituTotal.SetTugite.vb:177
   UpdateDate             DATETIME  -- 002/frmMain.3.vb:276
 );
 
 CREATE TABLE tblHinDisplayList_ND (
   GroupNo                INTEGER,  -- 001/basKikiFlg_N.vb:1738
   HoodCtrl               INTEGER,  -- 001/basKikiFlg_N.vb:1744
-  KikiFlg_N              TEXT,  -- 001/frmHinban.12.vb:437
-  MainPN                 TEXT,  -- 001/frmHinban.5.vb:209
-  mesc                   INTEGER,  -- 001/frmHinban.12.vb:414 WHERE ... AND mesc<>1
-  Node                   INTEGER,  -- 001/frmHinban.12.vb:425
-  NodeName               TEXT,  -- 001/frmHinban.12.vb:429
-  RecNo                  INTEGER,  -- 001/frmHinban.12.vb:425
-  SW_ONOFF               INTEGER  -- 001/frmHinban.12.vb:440
+  KikiFlg_N              TEXT,  -- 001/frmHinban.HoodCombo.vb:437
+  MainPN                 TEXT,  -- 001/frmHinban.HontaiClick.vb:209
+  mesc                   INTEGER,  -- 001/frmHinban.HoodCombo.vb:414 WHERE ... AND mesc<>1
+  Node                   INTEGER,  -- 001/frmHinban.HoodCombo.vb:425
+  NodeName               TEXT,  -- 001/frmHinban.HoodCombo.vb:429
+  RecNo                  INTEGER,  -- 001/frmHinban.HoodCombo.vb:425
+  SW_ONOFF               INTEGER  -- 001/frmHinban.HoodCombo.vb:440
 );
 
 CREATE TABLE tblHinDuctList (
@@ -46,11 +46,11 @@ CREATE TABLE tblHinDuctList (
   mesc_ND                INTEGER  -- 001/basFigure.vb:1141
 );
 
--- Read positionally (001 basReadRoomDataSen.4.vb:90-118): exactly 18 columns; names of pos 0,1,3,4 are assumptions (only GroupNo, ButtonNo, RecNo are named in SQL).
+-- Read positionally (001 basReadRoomDataSen.AutoHinban.vb:90-118): exactly 18 columns; names of pos 0,1,3,4 are assumptions (only GroupNo, ButtonNo, RecNo are named in SQL).
 CREATE TABLE tblHinAuto (
-  GroupNo                INTEGER,  -- pos0 (assumed) WHERE GroupNo= 001/basReadRoomDataSen.4.vb:77
+  GroupNo                INTEGER,  -- pos0 (assumed) WHERE GroupNo= 001/basReadRoomDataSen.AutoHinban.vb:77
   ButtonNo               INTEGER,  -- pos1 (assumed) WHERE ButtonNo=
-  RoomNo                 INTEGER,  -- pos2 室ナンバー Wk_DataNo 001/basReadRoomDataSen.4.vb:163
+  RoomNo                 INTEGER,  -- pos2 室ナンバー Wk_DataNo 001/basReadRoomDataSen.AutoHinban.vb:163
   RecNo                  INTEGER,  -- pos3 (assumed) ORDER BY RecNo
   Memo                   TEXT,  -- pos4 not read (assumed)
   AreaNo                 INTEGER,  -- pos5 系統 Wk_AreaNo :167
@@ -69,24 +69,24 @@ CREATE TABLE tblHinAuto (
 );
 
 CREATE TABLE tblHinAutoControl (
-  ButtonNo_1             INTEGER,  -- 001/frmMain.10.vb:252
-  ButtonNo_2             INTEGER,  -- 001/frmMain.10.vb:252
-  GroupNo                INTEGER,  -- 001/frmMain.10.vb:252
-  RA_Flg                 INTEGER,  -- 001/frmMain.10.vb:261
-  SA_Flg                 INTEGER  -- 001/frmMain.10.vb:256
+  ButtonNo_1             INTEGER,  -- 001/frmMain.FlexOther.vb:252
+  ButtonNo_2             INTEGER,  -- 001/frmMain.FlexOther.vb:252
+  GroupNo                INTEGER,  -- 001/frmMain.FlexOther.vb:252
+  RA_Flg                 INTEGER,  -- 001/frmMain.FlexOther.vb:261
+  SA_Flg                 INTEGER  -- 001/frmMain.FlexOther.vb:256
 );
 
 CREATE TABLE tblHinAddEstimate (
-  Area                   INTEGER,  -- 001/basMituTotal.4.vb:93
-  ButtonNo               INTEGER,  -- 001/frmMain.9.vb:128
-  Daisu                  INTEGER,  -- 001/basMituTotal.4.vb:128
-  FD                     INTEGER,  -- 001/frmMain.9.vb:116
-  GroupNo                INTEGER,  -- 001/basMituTotal.4.vb:60
-  Hinban_Slave           TEXT,  -- 001/basMituTotal.4.vb:70
-  IPflg                  INTEGER,  -- 001/basMituTotal.4.vb:60
-  JointName              TEXT,  -- 001/frmMain.9.vb:113
-  JointNameCNT           TEXT,  -- 001/frmMain.9.vb:114
-  MainPN                 TEXT  -- 001/basMituTotal.4.vb:60
+  Area                   INTEGER,  -- 001/basMituTotal.SangyouBuzai.vb:93
+  ButtonNo               INTEGER,  -- 001/frmMain.UpdateEstimate.vb:128
+  Daisu                  INTEGER,  -- 001/basMituTotal.SangyouBuzai.vb:128
+  FD                     INTEGER,  -- 001/frmMain.UpdateEstimate.vb:116
+  GroupNo                INTEGER,  -- 001/basMituTotal.SangyouBuzai.vb:60
+  Hinban_Slave           TEXT,  -- 001/basMituTotal.SangyouBuzai.vb:70
+  IPflg                  INTEGER,  -- 001/basMituTotal.SangyouBuzai.vb:60
+  JointName              TEXT,  -- 001/frmMain.UpdateEstimate.vb:113
+  JointNameCNT           TEXT,  -- 001/frmMain.UpdateEstimate.vb:114
+  MainPN                 TEXT  -- 001/basMituTotal.SangyouBuzai.vb:60
 );
 
 CREATE TABLE tblHinHood (
@@ -652,5 +652,5 @@ INSERT INTO tblHinDisplayList_ND (GroupNo, Node, RecNo, NodeName, KikiFlg_N, Mai
 INSERT INTO tblHinDisplayList_ND (GroupNo, Node, RecNo, NodeName, KikiFlg_N, MainPN, HoodCtrl, SW_ONOFF, mesc) VALUES (1, 1, 42, '斜流ダクトファン', '110105', 'ZF-10A', 1, 0, 0);
 INSERT INTO tblHinDisplayList_ND (GroupNo, Node, RecNo, NodeName, KikiFlg_N, MainPN, HoodCtrl, SW_ONOFF, mesc) VALUES (1, 1, 43, 'Q-hi 天井埋込形', '30001', 'ZQ-10T', 1, 0, 0);
 -- HoodCtrl 1 (the Q-hi hood conditions in frmHinban) only for the kinds whose hood search maps those conditions
--- onto tbl_Hood (KikiType 1, 12, 23, 120: frmHinban.5.vb wkSw); the others search with the general conditions.
+-- onto tbl_Hood (KikiType 1, 12, 23, 120: frmHinban.HontaiClick.vb wkSw); the others search with the general conditions.
 UPDATE tblHinDisplayList_ND SET HoodCtrl = 0 WHERE KikiFlg_N NOT IN ('30102', '120201');

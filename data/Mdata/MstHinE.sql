@@ -17,12 +17,12 @@ CREATE TABLE MstHin0New (
 CREATE TABLE MstHinS0New (
   CRName                 TEXT,  -- 001/basFanKiki.vb:319
   CRType                 TEXT,  -- 001/basFanKiki.vb:301
-  Flg_Jouji              INTEGER,  -- 001/frmHinban.10.vb:320
-  GHinban                TEXT,  -- 001/frmMain.9.vb:360
-  GHinban_INI            TEXT,  -- 001/frmMain.9.vb:470
-  GNum                   INTEGER,  -- 001/frmMain.9.vb:361
-  grille                 INTEGER,  -- 001/frmMain.9.vb:471
-  HDHinban               TEXT,  -- 001/frmHinban.7.vb:261
+  Flg_Jouji              INTEGER,  -- 001/frmHinban.FlexHinban.vb:320
+  GHinban                TEXT,  -- 001/frmMain.UpdateEstimate.vb:360
+  GHinban_INI            TEXT,  -- 001/frmMain.UpdateEstimate.vb:470
+  GNum                   INTEGER,  -- 001/frmMain.UpdateEstimate.vb:361
+  grille                 INTEGER,  -- 001/frmMain.UpdateEstimate.vb:471
+  HDHinban               TEXT,  -- 001/frmHinban.SelectClick.vb:261
   HDNum                  INTEGER,  -- 001/basFanKiki.vb:303
   HDType                 TEXT,  -- 001/basFanKiki.vb:302
   KikiFlg_1              INTEGER,  -- 001/basFanKiki.vb:238 WHERE KikiFlg_1=6 AND KikiFlg_2=3 (set fan)
@@ -33,15 +33,15 @@ CREATE TABLE MstHinS0New (
   LVType                 TEXT,  -- 001/basFigure.vb:583
   MainPN                 TEXT,  -- 001/basFanKiki.vb:263
   PName1                 TEXT,  -- 001/basFanKiki.vb:298
-  PName2                 TEXT,  -- 001/frmHinban.5.vb:400
-  PName3                 TEXT,  -- 001/frmHinban.5.vb:400
+  PName2                 TEXT,  -- 001/frmHinban.HontaiClick.vb:400
+  PName3                 TEXT,  -- 001/frmHinban.HontaiClick.vb:400
   SWCHinban              TEXT,  -- 001/basFanKiki.vb:307
   SWHinban               TEXT,  -- 001/basFanKiki.vb:309
   SWNum                  INTEGER,  -- 001/frmChgHinban.vb:389
-  SWType                 TEXT,  -- 001/diaKiki.8.vb:154
-  T1                     INTEGER,  -- 001/frmHinban.3.vb:327
-  T2                     INTEGER,  -- 001/frmHinban.3.vb:333
-  T3                     INTEGER,  -- 001/frmHinban.3.vb:339
+  SWType                 TEXT,  -- 001/diaKiki.SwRev.vb:154
+  T1                     INTEGER,  -- 001/frmHinban.ApplyData.vb:327
+  T2                     INTEGER,  -- 001/frmHinban.ApplyData.vb:333
+  T3                     INTEGER,  -- 001/frmHinban.ApplyData.vb:339
   wind                   TEXT  -- 001/frmChgHinban.vb:393
 );
 
@@ -153,9 +153,9 @@ CREATE TABLE MstHinS2L (
 );
 
 CREATE TABLE MstHinS3L (
-  cover_flg              INTEGER,  -- 001/diaKiki.8.vb:180
-  SWHinban               TEXT,  -- 001/diaKiki.8.vb:167
-  SWType                 TEXT  -- 001/diaKiki.8.vb:167
+  cover_flg              INTEGER,  -- 001/diaKiki.SwRev.vb:180
+  SWHinban               TEXT,  -- 001/diaKiki.SwRev.vb:167
+  SWType                 TEXT  -- 001/diaKiki.SwRev.vb:167
 );
 
 CREATE TABLE MstHinS4 (
@@ -170,9 +170,9 @@ CREATE TABLE MstHinS4LNew (
 
 CREATE TABLE MstHinS7 (
   CRMainPN               TEXT,  -- 001/basFanKiki.vb:356
-  CRName                 TEXT,  -- 001/frmHinban.11.vb:246
+  CRName                 TEXT,  -- 001/frmHinban.ColorDuctSyu.vb:246
   CRType                 TEXT,  -- 001/basFanKiki.vb:350
-  RecNo                  INTEGER  -- 001/frmHinban.11.vb:326
+  RecNo                  INTEGER  -- 001/frmHinban.ColorDuctSyu.vb:326
 );
 
 CREATE TABLE MstHinSPEC (
@@ -195,22 +195,22 @@ CREATE TABLE CodeIndexD (
 );
 
 CREATE TABLE tbl_Hontai (
-  dc                     INTEGER,  -- 001/basPqPrintSpline.6.vb:327
+  dc                     INTEGER,  -- 001/basPqPrintSpline.Teikou.vb:327
   grille                 INTEGER,  -- 001/basFigure.vb:790
   MainPN                 TEXT,  -- 001/basFigure.vb:788
   notch                  INTEGER,  -- 001/basFigure.vb:876
   notchtype              INTEGER,  -- 001/basFigure.vb:879
-  RA1_SizeP              INTEGER,  -- 001/frmHinban.4.vb:500
+  RA1_SizeP              INTEGER,  -- 001/frmHinban.KikiSyuDuctCalc.vb:500
   RA_Max                 INTEGER,  -- 001/basFigure.vb:795
-  SA1_SizeP              INTEGER,  -- 001/frmHinban.4.vb:504
-  SA_Max                 INTEGER,  -- 001/frmHinban.4.vb:503
+  SA1_SizeP              INTEGER,  -- 001/frmHinban.KikiSyuDuctCalc.vb:504
+  SA_Max                 INTEGER,  -- 001/frmHinban.KikiSyuDuctCalc.vb:503
   Effect_EA              REAL,  -- 001/basSetData.vb:326 effective-airflow ratio of two-stage duct units (GetEffect)
   Effect_SA              REAL  -- 001/basSetData.vb:328
 );
 
 -- plus one INTEGER column per name stored in tblHinGroupName_ACHRate.HoodFlg (values 1..9 tested).
 CREATE TABLE tbl_Hood (
-  Comment                TEXT,  -- 001/frmHinban.5.vb:768
+  Comment                TEXT,  -- 001/frmHinban.HontaiClick.vb:768
   duct                   INTEGER,  -- 001/basFanKiki.vb:1562
   Fuzoku_FD              INTEGER,  -- 001/basFanKiki.vb:1575
   Fuzoku_Garari          INTEGER,  -- 001/basFanKiki.vb:1562
@@ -218,7 +218,7 @@ CREATE TABLE tbl_Hood (
   Hinban_H               TEXT,  -- 001/basFanKiki.vb:1562
   Iro                    TEXT,  -- 001/basFanKiki.vb:1562
   Keijyou                INTEGER,  -- 001/basFanKiki.vb:1562
-  KikiFlg_N              INTEGER,  -- 001/frmHinban.5.vb:633
+  KikiFlg_N              INTEGER,  -- 001/frmHinban.HontaiClick.vb:633
   VB                     INTEGER,  -- 001/basFanKiki.vb:1594
   Youto                  INTEGER,  -- 001/basFanKiki.vb:1562
   Zaisitu                INTEGER,  -- 001/basFanKiki.vb:1562
@@ -290,41 +290,41 @@ CREATE TABLE tbl_NotchKyokusho (
 
 CREATE TABLE tbl_grille_V (
   Hinban_GR              TEXT,  -- 001/basFigure.vb:1261
-  LVMainPN               TEXT,  -- 001/frmHinban.12.vb:586
-  LVType                 TEXT,  -- 001/frmHinban.12.vb:585
-  MainPN_GR              TEXT,  -- 001/frmHinban.12.vb:582
+  LVMainPN               TEXT,  -- 001/frmHinban.HoodCombo.vb:586
+  LVType                 TEXT,  -- 001/frmHinban.HoodCombo.vb:585
+  MainPN_GR              TEXT,  -- 001/frmHinban.HoodCombo.vb:582
   RingPlate              TEXT  -- 001/basFigure.vb:1263
 );
 
 CREATE TABLE tbl_duct (
-  duct                   INTEGER,  -- 001/basMituTotal.8.vb:210
-  lambda                 REAL,  -- 001/basPqPrintSpline.4.vb:146
-  PriceCheck             INTEGER,  -- 001/basMituTotal.8.vb:211
-  Syu                    TEXT,  -- 001/basMituTotal.8.vb:204
-  zeta1                  REAL,  -- 001/basPqPrintSpline.4.vb:155
-  zeta2                  REAL,  -- 001/basPqPrintSpline.4.vb:157
-  zeta3                  REAL  -- 001/basPqPrintSpline.4.vb:152
+  duct                   INTEGER,  -- 001/basMituTotal.Flags.vb:210
+  lambda                 REAL,  -- 001/basPqPrintSpline.DuctMas.vb:146
+  PriceCheck             INTEGER,  -- 001/basMituTotal.Flags.vb:211
+  Syu                    TEXT,  -- 001/basMituTotal.Flags.vb:204
+  zeta1                  REAL,  -- 001/basPqPrintSpline.DuctMas.vb:155
+  zeta2                  REAL,  -- 001/basPqPrintSpline.DuctMas.vb:157
+  zeta3                  REAL  -- 001/basPqPrintSpline.DuctMas.vb:152
 );
 
 -- plus one INTEGER column per name stored in tblHinGroupName_ACHRate.DuctFlg (=1 tested).
 CREATE TABLE tblDuctHin (
-  Code                   REAL,  -- 001/basPqPrintSpline.5.vb:139
-  Hinban                 TEXT,  -- 001/basPqPrintSpline.5.vb:144
-  Syu                    TEXT,  -- 001/basPqPrintSpline.5.vb:139
-  GroupFlg1              INTEGER,  -- column NAME is data: tblHinGroupName_ACHRate.DuctFlg spliced as "AND <DuctFlg>=1" 001/basPqPrintSpline.5.vb:139
+  Code                   REAL,  -- 001/basPqPrintSpline.ChkDuctHin.vb:139
+  Hinban                 TEXT,  -- 001/basPqPrintSpline.ChkDuctHin.vb:144
+  Syu                    TEXT,  -- 001/basPqPrintSpline.ChkDuctHin.vb:139
+  GroupFlg1              INTEGER,  -- column NAME is data: tblHinGroupName_ACHRate.DuctFlg spliced as "AND <DuctFlg>=1" 001/basPqPrintSpline.ChkDuctHin.vb:139
   GroupFlg2              INTEGER  -- column named by tblHinGroupName_ACHRate of plan group 2 (MstHinAutoSP)
 );
 
 CREATE TABLE tblKikiFlg (
   DuctCode               TEXT,  -- 001/frmDuctExtension.vb:130
-  flg_Estimate           INTEGER,  -- 001/basMituTotal.8.vb:168
-  KikiFlg_N              INTEGER,  -- 001/basMituTotal.8.vb:162
+  flg_Estimate           INTEGER,  -- 001/basMituTotal.Flags.vb:168
+  KikiFlg_N              INTEGER,  -- 001/basMituTotal.Flags.vb:162
   KikiType               INTEGER,  -- 001/basSetData.vb:136 old equipment type of a KikiFlg_N (GetKikiType)
   ShapeNo                TEXT  -- 001/basSetData.vb:144 GetKikiShapeNo
 );
 
 CREATE TABLE tbl_fan_pq (
-  PN                     TEXT,  -- 001/frmHinban.4.vb:520 existence (HasRows); 001/basPqPrint.vb:135 WHERE PN=? AND Hz=
+  PN                     TEXT,  -- 001/frmHinban.KikiSyuDuctCalc.vb:520 existence (HasRows); 001/basPqPrint.vb:135 WHERE PN=? AND Hz=
   Hz                     INTEGER,  -- 001/basPqPrint.vb:135 50 or 60
   SAEA                   TEXT,  -- 001/basPqPrint.vb:140 'SA' or 'EA'
   Noti                   INTEGER,  -- 001/basPqPrint.vb:161 notch, Order by Noti
@@ -381,56 +381,56 @@ CREATE TABLE tbl_fan_pq_M (
 
 -- plus one INTEGER column per name stored in tblHinGroupName_ACHRate.TugiteFlg (=1 tested).
 CREATE TABLE tbl_Tugite (
-  duct                   INTEGER,  -- 001/basMituTotal.7.vb:266
-  DuctCode_D             INTEGER,  -- 001/basMituTotal.7.vb:266
-  FYVB                   INTEGER,  -- 001/basMituTotal.7.vb:266
-  NonDuctCode            INTEGER,  -- 001/basMituTotal.7.vb:696
-  PN_Tugite              TEXT,  -- 001/basMituTotal.7.vb:266
-  Zaisitu                INTEGER,  -- 001/basMituTotal.7.vb:696
-  GroupFlg1              INTEGER,  -- column NAME is data: tblHinGroupName_ACHRate.TugiteFlg spliced as "AND <TugiteFlg>=1" 001/basMituTotal.7.vb:266
+  duct                   INTEGER,  -- 001/basMituTotal.SetTugite.vb:266
+  DuctCode_D             INTEGER,  -- 001/basMituTotal.SetTugite.vb:266
+  FYVB                   INTEGER,  -- 001/basMituTotal.SetTugite.vb:266
+  NonDuctCode            INTEGER,  -- 001/basMituTotal.SetTugite.vb:696
+  PN_Tugite              TEXT,  -- 001/basMituTotal.SetTugite.vb:266
+  Zaisitu                INTEGER,  -- 001/basMituTotal.SetTugite.vb:696
+  GroupFlg1              INTEGER,  -- column NAME is data: tblHinGroupName_ACHRate.TugiteFlg spliced as "AND <TugiteFlg>=1" 001/basMituTotal.SetTugite.vb:266
   GroupFlg2              INTEGER  -- column named by tblHinGroupName_ACHRate of plan group 2 (MstHinAutoSP)
 );
 
 CREATE TABLE tbl_Tugite_PAC (
-  duct                   INTEGER,  -- 001/basMituTotal.7.vb:1031
-  PN_Tugite              TEXT  -- 001/basMituTotal.7.vb:1031
+  duct                   INTEGER,  -- 001/basMituTotal.SetTugite.vb:1031
+  PN_Tugite              TEXT  -- 001/basMituTotal.SetTugite.vb:1031
 );
 
 CREATE TABLE tbl_Kousei_20 (
-  Daisu                  INTEGER,  -- 001/basMituTotal.10.vb:397 (same layout as tbl_Kousei_30)
-  Flg                    INTEGER,  -- 001/basMituTotal.10.vb:372 (same layout as tbl_Kousei_30)
-  Hinban                 TEXT,  -- 001/basMituTotal.10.vb:362 (same layout as tbl_Kousei_30)
-  kousei                 TEXT  -- 001/basMituTotal.10.vb:362 (same layout as tbl_Kousei_30)
+  Daisu                  INTEGER,  -- 001/basMituTotal.TypesPac.vb:397 (same layout as tbl_Kousei_30)
+  Flg                    INTEGER,  -- 001/basMituTotal.TypesPac.vb:372 (same layout as tbl_Kousei_30)
+  Hinban                 TEXT,  -- 001/basMituTotal.TypesPac.vb:362 (same layout as tbl_Kousei_30)
+  kousei                 TEXT  -- 001/basMituTotal.TypesPac.vb:362 (same layout as tbl_Kousei_30)
 );
 
 CREATE TABLE tbl_Kousei_30 (
-  Daisu                  INTEGER,  -- 001/basMituTotal.10.vb:397
-  Flg                    INTEGER,  -- 001/basMituTotal.10.vb:372
-  Hinban                 TEXT,  -- 001/basMituTotal.10.vb:362
-  kousei                 TEXT  -- 001/basMituTotal.10.vb:362
+  Daisu                  INTEGER,  -- 001/basMituTotal.TypesPac.vb:397
+  Flg                    INTEGER,  -- 001/basMituTotal.TypesPac.vb:372
+  Hinban                 TEXT,  -- 001/basMituTotal.TypesPac.vb:362
+  kousei                 TEXT  -- 001/basMituTotal.TypesPac.vb:362
 );
 
 CREATE TABLE tbl_Buzai_20 (
-  Bu_Flg                 INTEGER,  -- 001/basMituTotal.10.vb:217 (same layout as tbl_Buzai_30)
-  Bu_Hinban              TEXT,  -- 001/basMituTotal.10.vb:217 (same layout as tbl_Buzai_30)
-  Bu_Num                 INTEGER,  -- 001/basMituTotal.10.vb:239 (same layout as tbl_Buzai_30)
-  Hinban                 TEXT,  -- 001/basMituTotal.10.vb:217 (same layout as tbl_Buzai_30)
-  SyuCode                TEXT,  -- 001/basMituTotal.10.vb:217 (same layout as tbl_Buzai_30)
-  SyuCode2               TEXT  -- 001/basMituTotal.10.vb:217 (same layout as tbl_Buzai_30)
+  Bu_Flg                 INTEGER,  -- 001/basMituTotal.TypesPac.vb:217 (same layout as tbl_Buzai_30)
+  Bu_Hinban              TEXT,  -- 001/basMituTotal.TypesPac.vb:217 (same layout as tbl_Buzai_30)
+  Bu_Num                 INTEGER,  -- 001/basMituTotal.TypesPac.vb:239 (same layout as tbl_Buzai_30)
+  Hinban                 TEXT,  -- 001/basMituTotal.TypesPac.vb:217 (same layout as tbl_Buzai_30)
+  SyuCode                TEXT,  -- 001/basMituTotal.TypesPac.vb:217 (same layout as tbl_Buzai_30)
+  SyuCode2               TEXT  -- 001/basMituTotal.TypesPac.vb:217 (same layout as tbl_Buzai_30)
 );
 
 CREATE TABLE tbl_Buzai_30 (
-  Bu_Flg                 INTEGER,  -- 001/basMituTotal.10.vb:217
-  Bu_Hinban              TEXT,  -- 001/basMituTotal.10.vb:217
-  Bu_Num                 INTEGER,  -- 001/basMituTotal.10.vb:239
-  Hinban                 TEXT,  -- 001/basMituTotal.10.vb:217
-  SyuCode                TEXT,  -- 001/basMituTotal.10.vb:217
-  SyuCode2               TEXT  -- 001/basMituTotal.10.vb:217
+  Bu_Flg                 INTEGER,  -- 001/basMituTotal.TypesPac.vb:217
+  Bu_Hinban              TEXT,  -- 001/basMituTotal.TypesPac.vb:217
+  Bu_Num                 INTEGER,  -- 001/basMituTotal.TypesPac.vb:239
+  Hinban                 TEXT,  -- 001/basMituTotal.TypesPac.vb:217
+  SyuCode                TEXT,  -- 001/basMituTotal.TypesPac.vb:217
+  SyuCode2               TEXT  -- 001/basMituTotal.TypesPac.vb:217
 );
 
 CREATE TABLE tbl_PAC_Order_Subtotal (
-  KikiFlg_N              INTEGER,  -- 001/basMituTotal.8.vb:336
-  Order_No               INTEGER  -- 001/basMituTotal.8.vb:339
+  KikiFlg_N              INTEGER,  -- 001/basMituTotal.Flags.vb:336
+  Order_No               INTEGER  -- 001/basMituTotal.Flags.vb:339
 );
 
 CREATE TABLE tbl_Price_Revision_Date (
