@@ -7,31 +7,31 @@ CREATE TABLE tblBukken (
   RecNo                  INTEGER,  -- 001/frmCopy.vb:102
   KanriNo                TEXT,  -- 001/frmCopy.vb:107
   Address                TEXT,  -- 002/basNotes.vb:765
-  Area1F                 REAL,  -- 002/basNotes.2.vb:330
-  Area2F                 REAL,  -- 002/basNotes.2.vb:330
-  Area3F                 REAL,  -- 002/basNotes.2.vb:330
-  AreaB1F                REAL,  -- 002/basNotes.2.vb:330
+  Area1F                 REAL,  -- 002/basNotes.Pre151214.vb:330
+  Area2F                 REAL,  -- 002/basNotes.Pre151214.vb:330
+  Area3F                 REAL,  -- 002/basNotes.Pre151214.vb:330
+  AreaB1F                REAL,  -- 002/basNotes.Pre151214.vb:330
   Busyo                  TEXT,  -- 002/basNotes.vb:765
   DuctRASA               INTEGER,  -- 001/frmMain.PageInSelect.vb:278
   EditDate               TEXT,  -- 002/frmBukken.vb:89
   Fax                    TEXT,  -- 002/basNotes.vb:765
   FireAreaCode           INTEGER,  -- 002/basNotes.vb:390
-  HiLoCode               INTEGER,  -- 002/basNotes.2.vb:330
+  HiLoCode               INTEGER,  -- 002/basNotes.Pre151214.vb:330
   Judge_Sw               INTEGER,  -- 001/frmMain.PageOutSelect.vb:169
   Judge_SwQ              INTEGER,  -- 001/frmMain.PageOutSelect.vb:169
   Kenmei                 TEXT,  -- 002/basNotes.vb:390
-  KenzaiCode             INTEGER,  -- 002/basNotes.2.vb:330
+  KenzaiCode             INTEGER,  -- 002/basNotes.Pre151214.vb:330
   KenzaiNote             TEXT,  -- 001/frmMain.PageOutSelect.vb:159
   LocationCodeNew        INTEGER,  -- 001/basMituTotal.SangyouBuzai.vb:39
   MituClient             TEXT,  -- 002/basNotes.vb:765
   Person                 TEXT,  -- 002/basNotes.vb:390
-  PowerSourceCode        INTEGER,  -- 002/basNotes.2.vb:330
+  PowerSourceCode        INTEGER,  -- 002/basNotes.Pre151214.vb:330
   Sesyu                  TEXT,  -- 002/basNotes.vb:390
   Siten                  TEXT,  -- 002/basNotes.vb:765
   Tantou                 TEXT,  -- 002/basNotes.vb:765
   Tel                    TEXT,  -- 002/basNotes.vb:765
   VentChk                TEXT,  -- 001/basReadRoomDataSen.NeedQ.vb:48
-  VentilationCountCode   INTEGER,  -- 002/basNotes.2.vb:330
+  VentilationCountCode   INTEGER,  -- 002/basNotes.Pre151214.vb:330
   Yuubin                 TEXT  -- 002/basNotes.vb:765
 );
 
@@ -55,11 +55,11 @@ CREATE TABLE tblPlan (
 );
 
 CREATE TABLE tblPhase (
-  mcintPhaseCalcDuct     INTEGER,  -- 002/frmMain.3.vb:422
-  mcintPhaseCalcDuctSpec INTEGER,  -- 002/frmMain.3.vb:420
+  mcintPhaseCalcDuct     INTEGER,  -- 002/frmMain.ChangePhase.vb:422
+  mcintPhaseCalcDuctSpec INTEGER,  -- 002/frmMain.ChangePhase.vb:420
   mcintPhaseEdit1        INTEGER,  -- 001/frmMain.FlexOther.vb:120
   mcintPhaseEdit2        INTEGER,  -- 001/frmMain.FlexOther.vb:197
-  mcintPhasePlanning     INTEGER,  -- 002/frmMain.3.vb:418
+  mcintPhasePlanning     INTEGER,  -- 002/frmMain.ChangePhase.vb:418
   mcintPhasePrint        INTEGER,  -- 001/frmMain.FlexOther.vb:201
   mcintPhaseSelect       INTEGER  -- 001/frmMain.FlexOther.vb:184
 );
@@ -191,7 +191,7 @@ CREATE TABLE tblRoom (
 
 -- One row per drawing; the columns after ZumenID are those of ZumenTextMatrixIndex (001/basFanPlanning.vb), read by name.
 CREATE TABLE tblZumen (
-  ZumenID                INTEGER,  -- 002/frmMain.3.vb:393 HasRows of "select * from tblZumen"
+  ZumenID                INTEGER,  -- 002/frmMain.ChangePhase.vb:393 HasRows of "select * from tblZumen"
   SeqNumber              INTEGER,  -- 001/frmMain.ReadRoomData.vb:41 order by SeqNumber
   FileName               TEXT,
   ScaleFactor            REAL,
@@ -206,7 +206,7 @@ CREATE TABLE tblZumen (
 );
 
 CREATE TABLE tblDevD (
-  ZumenID                INTEGER  -- 002/frmMain.3.vb:432 only HasRows is used; real columns unknown
+  ZumenID                INTEGER  -- 002/frmMain.ChangePhase.vb:432 only HasRows is used; real columns unknown
 );
 
 CREATE TABLE tblHinban (
@@ -742,7 +742,7 @@ CREATE TABLE tblNots03 (
 -- New-format import writes columns 1..5 (Field01, Dummy_1, Dummy_2, WebHouse_N1, WebHouse_N2) by position; ALTER adds the last 4 when missing.
 CREATE TABLE tblNots08 (
   RecNo                  INTEGER,  -- 002/basNotes.vb:1022
-  Field01                TEXT,  -- 002/basNotes.2.vb:1128 (old format writes only column 1)
+  Field01                TEXT,  -- 002/basNotes.Pre151214.vb:1128 (old format writes only column 1)
   Dummy_1                TEXT,  -- 002/basFieldUpdate_Notes.vb:8 ALTER ADD String
   Dummy_2                TEXT,  -- 002/basFieldUpdate_Notes.vb:9 ALTER ADD String
   WebHouse_N1            TEXT,  -- 002/basNotes.vb:1087 (ALTER ADD at :10)

@@ -6,10 +6,10 @@
 -- The master holds only the first 10 columns: the launcher's migration copies this table into an old user copy
 -- (select * into ... from [;database=Msta\KaisyaDB.mdb].tblKaisyaNew) and inserts 10 positional values per old row,
 -- and on every start adds KankiName_0..2, PlanName_0 and PQName_0 (ALTER ... String) to the user copy when missing
--- (002/frmMain.5.vb ChkDBTableKaisya, ChkDBTableKaisya_kanki, ChkDBTableKaisya_PQ).
+-- (002/frmMain.TableChecks.vb ChkDBTableKaisya, ChkDBTableKaisya_kanki, ChkDBTableKaisya_PQ).
 CREATE TABLE tblKaisyaNew (
-  Code                   TEXT,  -- 002/frmMain.5.vb:531 WHERE Code=?; first of 10 positional values at :215
-  Name_0                 TEXT,  -- 002/frmMain.5.vb:215 positional "insert into tblKaisyaNew values(?,...10)"
+  Code                   TEXT,  -- 002/frmMain.TableChecks.vb:531 WHERE Code=?; first of 10 positional values at :215
+  Name_0                 TEXT,  -- 002/frmMain.TableChecks.vb:215 positional "insert into tblKaisyaNew values(?,...10)"
   Name_1                 TEXT,
   Name_2                 TEXT,
   Name_3                 TEXT,
@@ -22,16 +22,16 @@ CREATE TABLE tblKaisyaNew (
 
 -- The company table of earlier versions' user copies, read once by the migration; empty here.
 CREATE TABLE tblKaisya (
-  Code                   TEXT,  -- 002/frmMain.5.vb:196
-  Name_0                 TEXT,  -- 002/frmMain.5.vb:204
-  Name_1                 TEXT,  -- 002/frmMain.5.vb:205
-  Name_2                 TEXT,  -- 002/frmMain.5.vb:206
-  Name_3                 TEXT,  -- 002/frmMain.5.vb:207
-  Name_4                 TEXT,  -- 002/frmMain.5.vb:208
-  Name_5                 TEXT,  -- 002/frmMain.5.vb:209
-  Name_6                 TEXT,  -- 002/frmMain.5.vb:210
-  Name_7                 TEXT,  -- 002/frmMain.5.vb:211
-  Name_8                 TEXT  -- 002/frmMain.5.vb:212
+  Code                   TEXT,  -- 002/frmMain.TableChecks.vb:196
+  Name_0                 TEXT,  -- 002/frmMain.TableChecks.vb:204
+  Name_1                 TEXT,  -- 002/frmMain.TableChecks.vb:205
+  Name_2                 TEXT,  -- 002/frmMain.TableChecks.vb:206
+  Name_3                 TEXT,  -- 002/frmMain.TableChecks.vb:207
+  Name_4                 TEXT,  -- 002/frmMain.TableChecks.vb:208
+  Name_5                 TEXT,  -- 002/frmMain.TableChecks.vb:209
+  Name_6                 TEXT,  -- 002/frmMain.TableChecks.vb:210
+  Name_7                 TEXT,  -- 002/frmMain.TableChecks.vb:211
+  Name_8                 TEXT  -- 002/frmMain.TableChecks.vb:212
 );
 
 

@@ -1,4 +1,4 @@
--- MethodDB.mdb: the rounding rules of the room list; copied to User\MethodDB.mdb when missing (002/frmMain.4.vb:299),
+-- MethodDB.mdb: the rounding rules of the room list; copied to User\MethodDB.mdb when missing (002/frmMain.FormEvents.vb:299),
 -- read by Ph04's SetMathMethod (001/basRoomList.vb) from the user's copy, else from this master.
 -- Built by data/Data.targets with the sqlite3 CLI into bin/Mdata/MethodDB.mdb. Declared types follow Jet.
 

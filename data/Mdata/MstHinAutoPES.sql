@@ -5,7 +5,7 @@
 
 CREATE TABLE tblDispVer (
   Ver                    TEXT,  -- 002/frmEULA.vb:53
-  yymmdd                 TEXT  -- 002/frmMain.2.vb:366
+  yymmdd                 TEXT  -- 002/frmMain.StartPage.vb:366
 );
 
 CREATE TABLE tblHinGroupName_ACHRate (
@@ -14,7 +14,7 @@ CREATE TABLE tblHinGroupName_ACHRate (
   GroupName              TEXT,  -- 001/frmMain.PageInSelect.vb:310
   GroupNo                INTEGER,  -- 001/basFanKiki.vb:1462
   HoodFlg                TEXT,  -- 001/basFanKiki.vb:1471
-  Important              TEXT,  -- 002/frmMain.3.vb:278
+  Important              TEXT,  -- 002/frmMain.ChangePhase.vb:278
   KenzaiNote             TEXT,  -- 001/frmMain.PageOutSelect.vb:146
   KW_KWC                 INTEGER,  -- 001/frmMain.PageInSelect.vb:336
   Other_Hood             INTEGER,  -- 001/frmMain.PageInSelect.vb:335
@@ -24,7 +24,7 @@ CREATE TABLE tblHinGroupName_ACHRate (
   Revision_ini           INTEGER,  -- 001/frmRevisionSet.vb:218
   SetFlg                 INTEGER,  -- 001/basReadRoomDataSen.CalcEffect.vb:217
   TugiteFlg              TEXT,  -- 001/basMituTotal.SetTugite.vb:177
-  UpdateDate             DATETIME  -- 002/frmMain.3.vb:276
+  UpdateDate             DATETIME  -- 002/frmMain.ChangePhase.vb:276
 );
 
 CREATE TABLE tblHinDisplayList_ND (

@@ -439,7 +439,7 @@ CREATE TABLE tbl_Price_Revision_Date (
 );
 
 -- Price revisions: tblHinGroupName_ACHRate.Revision_id (MstHinAutoPES/SP) names the current one; a project's
--- tblMituSitei.Revision_id must be found here, or the launcher refuses the project (002 frmMain.6.vb chkRevision_id).
+-- tblMituSitei.Revision_id must be found here, or the launcher refuses the project (002 frmMain.Revision.vb chkRevision_id).
 INSERT INTO tbl_Price_Revision_Date (Revision_Date, Revision_id) VALUES ('2023-04-01 00:00:00', 1);
 INSERT INTO tbl_Price_Revision_Date (Revision_Date, Revision_id) VALUES ('2024-04-01 00:00:00', 2);
 

@@ -4,13 +4,13 @@
 -- Schema: the columns the code of both parts uses; keep the column order of the tables read or inserted by position.
 
 CREATE TABLE tblCost (
-  ConsTax                INTEGER,  -- 002/frmMain.4.vb:354
-  RunCost                REAL,  -- 002/frmMain.4.vb:353
-  TaxDispFlg             INTEGER  -- 002/frmMain.4.vb:355
+  ConsTax                INTEGER,  -- 002/frmMain.FormEvents.vb:354
+  RunCost                REAL,  -- 002/frmMain.FormEvents.vb:353
+  TaxDispFlg             INTEGER  -- 002/frmMain.FormEvents.vb:355
 );
 
 CREATE TABLE tblColorName (
-  ColorName              TEXT  -- 002/frmMain.4.vb:394 copied by SELECT INTO from master; no column is read in present code
+  ColorName              TEXT  -- 002/frmMain.FormEvents.vb:394 copied by SELECT INTO from master; no column is read in present code
 );
 
 -- The launcher reads the first tblCost row (RunCost yen/kWh, ConsTax %, TaxDispFlg); tblColorName is copied to the user's copy when it lacks it.
