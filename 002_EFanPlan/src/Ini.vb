@@ -402,7 +402,7 @@ Friend Class Ini
         ' ********************************
         ' * ウインドウパラメータの書込み *
         ' ********************************
-        Call WritePrivateProfileString("Settings", "WindowState", CStr(CInt(intWindowState)), strIniFileName)
+        Call WritePrivateProfileString("Settings", "WindowState", CStr(intWindowState), strIniFileName)
         Call WritePrivateProfileString("Settings", "Left", CStr(lngLeft), strIniFileName)
         Call WritePrivateProfileString("Settings", "Top", CStr(lngTop), strIniFileName)
         Call WritePrivateProfileString("Settings", "Width", CStr(lngWidth), strIniFileName)
@@ -415,8 +415,8 @@ Friend Class Ini
         Call WritePrivateProfileString("Settings", "DataFolder", CStr(strDataFolder), strIniFileName)
         ' Mesc, Customer and Eigyou are read at load but never written here, so their entries in
         ' the file stay as they were.
-        Call WritePrivateProfileString("Settings", "ScaleType", CStr(CInt(intScaleType)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "AreaCalcType", CStr(CInt(intAreaCalcType)), strIniFileName)
+        Call WritePrivateProfileString("Settings", "ScaleType", CStr(intScaleType), strIniFileName)
+        Call WritePrivateProfileString("Settings", "AreaCalcType", CStr(intAreaCalcType), strIniFileName)
         Call WritePrivateProfileString("Settings", "MstaFolder", CStr(strMstaFolder), strIniFileName)
         Call WritePrivateProfileString("Settings", "UserFolder", CStr(strUserFolder), strIniFileName)
         Call WritePrivateProfileString("Settings", "PictFolder", CStr(strPictFolder), strIniFileName)
@@ -429,44 +429,44 @@ Friend Class Ini
         ' 地域時の設定
         Call WritePrivateProfileString("Settings", "AreaName", CStr(strAreaName), strIniFileName)
 
-        Call WritePrivateProfileString("Settings", "KenList", CStr(CInt(intKenList)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "TaxFlg", CStr(CInt(intTaxFlg)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "TaxDispFlg", CStr(CInt(intTaxDispFlg)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "KankiCalc", CStr(CInt(intKankiCalc)), strIniFileName)
+        Call WritePrivateProfileString("Settings", "KenList", CStr(intKenList), strIniFileName)
+        Call WritePrivateProfileString("Settings", "TaxFlg", CStr(intTaxFlg), strIniFileName)
+        Call WritePrivateProfileString("Settings", "TaxDispFlg", CStr(intTaxDispFlg), strIniFileName)
+        Call WritePrivateProfileString("Settings", "KankiCalc", CStr(intKankiCalc), strIniFileName)
         Call WritePrivateProfileString("Settings", "ImageFolder", CStr(strImageFolder), strIniFileName)
         Call WritePrivateProfileString("Settings", "DataCopyFolder", CStr(strDataCopyFolder), strIniFileName)
 
         Call WritePrivateProfileString("Settings", "PicPQFolder", CStr(strPicPQFolder), strIniFileName)
-        Call WritePrivateProfileString("Settings", "DuctLineCurv", CStr(CInt(intDuctLineCurv)), strIniFileName)
+        Call WritePrivateProfileString("Settings", "DuctLineCurv", CStr(intDuctLineCurv), strIniFileName)
         Call WritePrivateProfileString("Settings", "DuctSyurui", CStr(strDuctSyurui), strIniFileName)
-        Call WritePrivateProfileString("Settings", "DuctCheckSkip", CStr(CInt(intDuctCheckSkip)), strIniFileName)
+        Call WritePrivateProfileString("Settings", "DuctCheckSkip", CStr(intDuctCheckSkip), strIniFileName)
 
-        Call WritePrivateProfileString("Settings", "SplitterDistance", CStr(CInt(intSplitterDistance)), strIniFileName)
+        Call WritePrivateProfileString("Settings", "SplitterDistance", CStr(intSplitterDistance), strIniFileName)
         Call WritePrivateProfileString("Settings", "PictWebFolder", CStr(strPictWebFolder), strIniFileName)
 
-        Call WritePrivateProfileString("Settings", "TASKMode", CStr(CInt(intTASKMode)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "KigouTest", CStr(CInt(intKigouTest)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "RunCost", CStr(CSng(sngRunCost)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "ConsTax", CStr(CInt(intTax)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "SymbolKigouDisp", CStr(CInt(intSymbolKigou)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "Q_MaxMin", CStr(CInt(intQ_MaxMin)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "AutoSaveInterval", CStr(CInt(intAutoSaveInterval)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "DuctColorMode1", CStr(CInt(intDuctColorMode1)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "DuctColorMode2", CStr(CInt(intDuctColorMode2)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "ExcelVerCheck", CStr(CInt(intExcelVerCheck)), strIniFileName)
+        Call WritePrivateProfileString("Settings", "TASKMode", CStr(intTASKMode), strIniFileName)
+        Call WritePrivateProfileString("Settings", "KigouTest", CStr(intKigouTest), strIniFileName)
+        Call WritePrivateProfileString("Settings", "RunCost", CStr(sngRunCost), strIniFileName)
+        Call WritePrivateProfileString("Settings", "ConsTax", CStr(intTax), strIniFileName)
+        Call WritePrivateProfileString("Settings", "SymbolKigouDisp", CStr(intSymbolKigou), strIniFileName)
+        Call WritePrivateProfileString("Settings", "Q_MaxMin", CStr(intQ_MaxMin), strIniFileName)
+        Call WritePrivateProfileString("Settings", "AutoSaveInterval", CStr(intAutoSaveInterval), strIniFileName)
+        Call WritePrivateProfileString("Settings", "DuctColorMode1", CStr(intDuctColorMode1), strIniFileName)
+        Call WritePrivateProfileString("Settings", "DuctColorMode2", CStr(intDuctColorMode2), strIniFileName)
+        Call WritePrivateProfileString("Settings", "ExcelVerCheck", CStr(intExcelVerCheck), strIniFileName)
         Call WritePrivateProfileString("Settings", "EULA", CStr(strEULA), strIniFileName)
-        Call WritePrivateProfileString("Settings", "SankouOut", CStr(CInt(intSankouOut)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "DocDelete", CStr(CInt(DocDelete)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "ExcelSheetProtects", CStr(CInt(ExcelSheetProtects)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "PlanTitle", CStr(CInt(intPlanTitle)), strIniFileName)
+        Call WritePrivateProfileString("Settings", "SankouOut", CStr(intSankouOut), strIniFileName)
+        Call WritePrivateProfileString("Settings", "DocDelete", CStr(DocDelete), strIniFileName)
+        Call WritePrivateProfileString("Settings", "ExcelSheetProtects", CStr(ExcelSheetProtects), strIniFileName)
+        Call WritePrivateProfileString("Settings", "PlanTitle", CStr(intPlanTitle), strIniFileName)
 
-        Call WritePrivateProfileString("Settings", "Mitu_Set", CStr(CInt(intMitu_Set)), strIniFileName)
+        Call WritePrivateProfileString("Settings", "Mitu_Set", CStr(intMitu_Set), strIniFileName)
 
-        Call WritePrivateProfileString("Settings", "WinState_01", CStr(CInt(WinState_01)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "WinState_04", CStr(CInt(WinState_04)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "WinState_06", CStr(CInt(WinState_06)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "WinState_09", CStr(CInt(WinState_09)), strIniFileName)
-        Call WritePrivateProfileString("Settings", "WinState_10", CStr(CInt(WinState_10)), strIniFileName)
+        Call WritePrivateProfileString("Settings", "WinState_01", CStr(WinState_01), strIniFileName)
+        Call WritePrivateProfileString("Settings", "WinState_04", CStr(WinState_04), strIniFileName)
+        Call WritePrivateProfileString("Settings", "WinState_06", CStr(WinState_06), strIniFileName)
+        Call WritePrivateProfileString("Settings", "WinState_09", CStr(WinState_09), strIniFileName)
+        Call WritePrivateProfileString("Settings", "WinState_10", CStr(WinState_10), strIniFileName)
         ' When the INI file sits beside the executable, a copy is also placed in
         ' LocalApplicationData\EfanPlan, overwriting any earlier copy there.
         If strPathBin.IndexOf("\Program Files") > 0 Then
