@@ -55,12 +55,12 @@ Partial Module basReadRoomDataSen
 		gdbRD.Close()
 		
 		'必要容量設定
-		decFanQ_Old = frmMain.flexSelect.Item(intRow, 11)
+		decFanQ_Old = frmMain.flexSelect.Item(intRow, SelectTextMatrixIndex.gcintSelectIdx_VentCnt)
 		
 		' Only mode 1 (positive pressure) lowers the rate as the area grows.
 		If intVentChk = 1 Then
 			'与圧の場合は必要通風量を使って再計算する
-			decChoFullRoomArea = frmMain.flexSelect.Item(intRow, 8)
+			decChoFullRoomArea = frmMain.flexSelect.Item(intRow, SelectTextMatrixIndex.gcintSelectIdx_RoomHeight)
 			' Only rates of exactly 0.3, 0.5 or 0.7 match; any other rate leaves decFanQ_Now at 0,
 			' so columns 44 and 14 are then written as 0.
 			Select Case decFanQ_Old
@@ -122,7 +122,7 @@ Partial Module basReadRoomDataSen
 		
 		' Column 11 is never overwritten, so calling this again always starts from the original
 		' rate.
-		frmMain.flexSelect.Item(intRow, 44) = decFanQ_Now 
+		frmMain.flexSelect.Item(intRow, SelectTextMatrixIndex.gcintSelectIdx_VentCntAfter) = decFanQ_Now 
 		
 		' 結果文字列変換
 		Dim decCalcRoomArea As Decimal = CDecSafty(frmMain.flexSelect.Item(intRow, SelectTextMatrixIndex.gcintSelectIdx_RoomArea))
@@ -134,7 +134,7 @@ Partial Module basReadRoomDataSen
 		decNeedA = decFanQ_Now
 		decNeedQ = decChoFullPlanQ * decNeedA
 		decNeedQ = fRound_Cap(1, decNeedQ)
-        frmMain.flexSelect.Item(intRow, 14) = decNeedQ
+        frmMain.flexSelect.Item(intRow, SelectTextMatrixIndex.gcintSelectIdx_NeedQ) = decNeedQ
 		
 	End Sub
 End Module
