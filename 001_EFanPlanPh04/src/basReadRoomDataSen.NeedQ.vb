@@ -29,7 +29,7 @@ Partial Module basReadRoomDataSen
 	
 	Public Sub CalcNeedQforflexSelect(ByVal intRow As Short)
 		Dim intVentChk As Short
-		Dim decChoFullRoomArea As Decimal
+		Dim decChoRoomHeight As Decimal
 		Dim decChoFullPlanQ As Decimal
 		' 結果文字列変換
 		Dim Str As String
@@ -60,7 +60,7 @@ Partial Module basReadRoomDataSen
 		' Only mode 1 (positive pressure) lowers the rate as the area grows.
 		If intVentChk = 1 Then
 			'与圧の場合は必要通風量を使って再計算する
-			decChoFullRoomArea = frmMain.flexSelect.Item(intRow, SelectTextMatrixIndex.gcintSelectIdx_RoomHeight)
+			decChoRoomHeight = frmMain.flexSelect.Item(intRow, SelectTextMatrixIndex.gcintSelectIdx_RoomHeight)
 			' Only rates of exactly 0.3, 0.5 or 0.7 match; any other rate leaves decFanQ_Now at 0,
 			' so columns 44 and 14 are then written as 0.
 			Select Case decFanQ_Old
@@ -68,11 +68,11 @@ Partial Module basReadRoomDataSen
                     'V/Fタイプの時
                     'UPGRADE_WARNING: Case の 0.3 から変換するときに値が丸められます。 詳細は、'
                     ''ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="42DC59C8-21BC-4E2C-98D0-9896CCDC8DFA"' をクリックしてください。
-                    If decChoFullRoomArea < 3.5 Then
+                    If decChoRoomHeight < 3.5 Then
 						decFanQ_Now = 0.3
-					ElseIf decChoFullRoomArea < 6.9 Then 
+					ElseIf decChoRoomHeight < 6.9 Then 
 						decFanQ_Now = 0.2
-                    ElseIf decChoFullRoomArea < 13.8 Then
+                    ElseIf decChoRoomHeight < 13.8 Then
                         decFanQ_Now = 0.1
                     Else
                         'UPGRADE_WARNING: Case の 0.05 から変換するときに値が丸められます。 詳細は、'
@@ -83,13 +83,13 @@ Partial Module basReadRoomDataSen
 				Case 0.5
                     'UPGRADE_WARNING: Case の 0.5 から変換するときに値が丸められます。 詳細は、'
                     ''ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="42DC59C8-21BC-4E2C-98D0-9896CCDC8DFA"' をクリックしてください。
-                    If decChoFullRoomArea < 2.9 Then
+                    If decChoRoomHeight < 2.9 Then
 						decFanQ_Now = 0.5
-					ElseIf decChoFullRoomArea < 3.9 Then 
+					ElseIf decChoRoomHeight < 3.9 Then 
 						decFanQ_Now = 0.4
-					ElseIf decChoFullRoomArea < 5.8 Then 
+					ElseIf decChoRoomHeight < 5.8 Then 
 						decFanQ_Now = 0.3
-					ElseIf decChoFullRoomArea < 11.5 Then 
+					ElseIf decChoRoomHeight < 11.5 Then 
 						decFanQ_Now = 0.2
 					Else
 						decFanQ_Now = 0.1
@@ -98,17 +98,17 @@ Partial Module basReadRoomDataSen
 				Case 0.7
                     'UPGRADE_WARNING: Case の 0.7 から変換するときに値が丸められます。 詳細は、'
                     ''ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="42DC59C8-21BC-4E2C-98D0-9896CCDC8DFA"' をクリックしてください。
-                    If decChoFullRoomArea < 2.7 Then
+                    If decChoRoomHeight < 2.7 Then
 						decFanQ_Now = 0.7
-					ElseIf decChoFullRoomArea < 3.3 Then 
+					ElseIf decChoRoomHeight < 3.3 Then 
 						decFanQ_Now = 0.6
-					ElseIf decChoFullRoomArea < 4.1 Then 
+					ElseIf decChoRoomHeight < 4.1 Then 
 						decFanQ_Now = 0.5
-					ElseIf decChoFullRoomArea < 5.4 Then 
+					ElseIf decChoRoomHeight < 5.4 Then 
 						decFanQ_Now = 0.4
-					ElseIf decChoFullRoomArea < 8.1 Then 
+					ElseIf decChoRoomHeight < 8.1 Then 
 						decFanQ_Now = 0.3
-					ElseIf decChoFullRoomArea < 16.1 Then 
+					ElseIf decChoRoomHeight < 16.1 Then 
 						decFanQ_Now = 0.2
 					Else
 						decFanQ_Now = 0.1
