@@ -597,20 +597,6 @@ Public Class DuctTests
         Return strDb
     End Function
 
-    ' Selects the first row of the constant-ventilation grid with the model, for 品番変更.
-    Private Function SelectRow(ByVal main As Form, ByVal strHinban As String) As Integer
-        Dim flex As Object = Grid(main, "flexSelect")
-        Dim i As Integer
-
-        For i = 3 To flex.Rows.Count - 1
-            If Trim(CStr(flex(i, 23))) = strHinban Then
-                flex.Row = i
-                Return i
-            End If
-        Next
-        Throw New Xunit.Sdk.XunitException(strHinban & " is not in the room grid.")
-    End Function
-
     ' Puts another model into the row, as a model change in frmHinban leaves it (part number,
     ' equipment type and flag), so that frmHinban opens on it.
     Private Sub SetModel(ByVal main As Form, ByVal intRow As Integer, ByVal strHinban As String, ByVal intKikiFlg_N As Integer, ByVal intKikiType As Short)
@@ -622,22 +608,5 @@ Public Class DuctTests
         flex(intRow, 40) = intKikiType
         flex(intRow, 55) = intKikiFlg_N
         flex.Row = intRow
-    End Sub
-
-    ' A duct kind by its code: the combo and the hidden code list run in parallel.
-    Private Shared Sub SelectDuct(ByVal f As Object, ByVal strCombo As String, ByVal strCode As String)
-        Dim lst As ListBox = DirectCast(Ctl(f, "lstSyurui"), ListBox)
-        Dim i As Integer = lst.Items.IndexOf(strCode)
-
-        Assert.True(i >= 0, strCode & " is not in the duct kinds.")
-        DirectCast(Ctl(f, strCombo), ComboBox).SelectedIndex = i
-    End Sub
-
-    ' A notch button as the mouse presses it: the button takes the focus, then the click.
-    Private Shared Sub PressNotch(ByVal d As Form, ByVal intNotch As Integer)
-        Dim btn As Button = DirectCast(Ctl(d, "cmdCalc_" & intNotch), Button)
-
-        If Not btn.Focus() Then SetMember(d, "mintNoti_On", 1S)
-        btn.PerformClick()
     End Sub
 End Class

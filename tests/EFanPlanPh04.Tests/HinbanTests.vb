@@ -203,24 +203,14 @@ Public Class HinbanTests
         Execute(NewProject("P5DUCTD"), "UPDATE tblPlan SET PlanNo=23, PlanName='ｾﾝｻｰ24システム', PlanNameEdit='ｾﾝｻｰ24システム'")
         RunUi(driver, Sub()
                           Dim main As Form = StartMain(driver)
-                          Dim flex As Object = Grid(main, "flexSelect")
-                          Dim intRow As Integer = 3
-
-                          Do While Trim(CStr(flex(intRow, 23))) <> "ZD-10A"
-                              intRow += 1
-                          Loop
-                          flex.Row = intRow
+                          SelectRow(main, "ZD-10A")
                           ' A single duct, applied to the row.
                           driver.Add("frmHinban", Sub(f)
                                                       driver.Add("frmHinPQDuct", Sub(d)
-                                                                                     Dim lst As ListBox = DirectCast(Ctl(d, "lstSyurui"), ListBox)
-                                                                                     Dim btn As Button = DirectCast(Ctl(d, "cmdCalc_0"), Button)
-
-                                                                                     DirectCast(Ctl(d, "cboSyu"), ComboBox).SelectedIndex = lst.Items.IndexOf("F0")
+                                                                                     SelectDuct(d, "cboSyu", "F0")
                                                                                      Ctl(d, "txtInput_2").Text = "5"
                                                                                      Ctl(d, "txtInput_3").Text = "2"
-                                                                                     If Not btn.Focus() Then SetMember(d, "mintNoti_On", 1S)
-                                                                                     btn.PerformClick()
+                                                                                     PressNotch(d, 0)
                                                                                      ClickButton(d, "cmdApply")
                                                                                  End Sub)
                                                       ClickButton(f, "cmdDuctCalc")
