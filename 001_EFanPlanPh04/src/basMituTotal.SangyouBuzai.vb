@@ -133,9 +133,10 @@ fanMstHinAutoLstInsert:
                     ' same Syu is overwritten too.
                     gcmd.CommandText = gcmd.CommandText & " WHERE RoomID=" & intRoomID & " AND Syu=" & i
                     gcmd.ExecuteNonQuery()
+                    ' The first accepted row, the lowest IPflg that passes, ends the loop;
+                    ' filtered rows are passed over.
+                    Exit While
                 End If
-                ' Only the first row, the lowest IPflg, is ever examined.
-                Exit While
             End While
         End If
         ' The reader must be closed before the retry runs the command again.
