@@ -7,8 +7,8 @@ Partial Module basMituTotal
     ''' diameter, and one joint is taken off each bucket. A part number is then looked up per bucket
     ''' or per total, and each found part gets a row whose quantity is raised by the count. intMode
     ''' picks the column that is counted: 0 reads Dai, any other value reads Dai3. When optFYVB_2 is
-    ''' checked the counts and the flag are still worked out, but no joint row is written and
-    ''' CalcDuctKin is not called.
+    ''' checked the counts and the flag are still worked out, but no joint row is written; CalcDuctKin
+    ''' still totals the rows left.
     ''' </summary>
     Public Sub SetTugite(ByVal intMode As Short)
         '@@@20140714
@@ -1102,9 +1102,9 @@ PESOnly:
                     frmDuctMitu.flexDuctList(i, 11) = frmDuctMitu.flexDuctList(i, 3) * frmDuctMitu.flexDuctList(i, 10) '20140709 '@@@20140714
                 Next
             End If
-            ' CalcDuctKin runs only after the joint rows and their amounts are in place, and not
-            ' at all when optFYVB_2 is checked.
-            Call CalcDuctKin()
         End If
+        ' CalcDuctKin runs after the joint rows and their amounts are in place, and also when
+        ' optFYVB_2 is checked, so the totals drop the joint rows cut at the start.
+        Call CalcDuctKin()
     End Sub
 End Module
