@@ -447,7 +447,6 @@ Partial Public Class frmMain
         Dim Cancel As Boolean = e.Cancel
         Dim UnloadMode As CloseReason = e.CloseReason
 
-#If DEBUG Then
         ' When mintUploadStart is 1, the copy dialog and settings save are skipped.
         If (mintUploadStart = 1) Then
 
@@ -530,7 +529,6 @@ Partial Public Class frmMain
             gIni.WriteSettings()
             L_W.WriteSettings()
         End If
-#End If
         ' Errors are ignored from here on, so a form or connection that fails to close does not
         ' stop the rest from being released.
         On Error Resume Next '閉じているＵＩを無視する

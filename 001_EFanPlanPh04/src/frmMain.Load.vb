@@ -16,6 +16,8 @@ Partial Public Class frmMain
 		
 		ret = CheckExecute()
 		If ret = False Then
+			' The project belongs to the running instance: closing skips the copy dialog and settings save.
+			mintUploadStart = 1
 			Me.Close()
 			End
 		End If

@@ -567,7 +567,7 @@ Public Class StartTests
                 second = StartApp(strApp)
                 Assert.True(x.WaitMessage(), "no message")
                 x.CloseMessage()
-                ' It ends without asking whether to save the project (frmCopy is in the debug build only).
+                ' It ends without asking whether to save the project (frmCopy): the project is the first instance's.
                 Assert.True(second.WaitForExit(30000), "the second instance did not end")
                 Assert.Equal(0, second.ExitCode)
                 Assert.False(first.HasExited)
