@@ -3,13 +3,13 @@ Option Explicit On
 
 Imports System.Threading
 
-' Jobs P12 (保存 through frmSave) and P13 (次へ / 戻る / the tool strip with the save check, and 処理メニュー
-' through frmCopy back to the launcher) of EFanPlanPh04, run through the program's own main form and
-' dialogs. Each test makes its own HOME with a work copy of the project template (Mdata beside this
-' assembly) holding the sample house of the phase stand-in (stubs/EFanPlanPh00/sample.sql: plan 21 of
-' group 1, rooms on 1F and 2F) and the project list (EKenmeiDB) with its row, shows frmMain and answers the
-' modal dialogs from a timer (Ph04TestSupport). Modules and controls are Friend, so they are reached by
-' reflection.
+' Jobs P12 (保存 through frmSave) and P13 (次へ / 戻る / the tool strip with the save check, 処理メニュー through
+' frmCopy back to the launcher, the close box through frmCopy) of EFanPlanPh04, run through the program's
+' own main form and dialogs. Each test makes its own HOME with a work copy of the project template (Mdata
+' beside this assembly) holding the sample house of the phase stand-in (stubs/EFanPlanPh00/sample.sql:
+' plan 21 of group 1, rooms on 1F and 2F) and the project list (EKenmeiDB) with its row, shows frmMain
+' and answers the modal dialogs from a timer (Ph04TestSupport). Modules and controls are Friend, so they
+' are reached by reflection.
 <Collection("Ph04 program state")>
 Public Class SaveTests
     Implements IDisposable
@@ -420,6 +420,26 @@ Public Class SaveTests
         Assert.Equal("0 1", WaitForArgs())
         Assert.False(Directory.Exists(Path.Combine(mstrHome, "EFanPlan", "Data", "P13DISC")))
         Assert.False(Directory.Exists(Path.GetDirectoryName(strDb)))
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    '  P13: the window's close box asks through frmCopy; 保存 under the current number copies the work
+    '  copy to Data\<KanriNo> and clears the work folder
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub P13_CloseBox_AsksThenSavesToData()
+        Dim strDb As String = NewProject("P13CLOSE")
+        Dim driver As New DialogDriver()
+
+        driver.Add("frmCopy", Sub(f)
+                                  DirectCast(Ctl(f, "optSyori_0"), RadioButton).Checked = True
+                                  ClickButton(f, "OK_Button")
+                              End Sub)
+        RunUi(driver, Sub() StartMain(driver).Close())
+
+        Assert.Equal(New String() {"frmCopy"}, driver.Seen.ToArray())
+        Assert.Equal("P13CLOSE", ReadRows(Path.Combine(mstrHome, "EFanPlan", "Data", "P13CLOSE", "EFanPlan.mdb"), "select KanriNo from tblBukken"))
+        Assert.False(File.Exists(strDb))
     End Sub
 
     '===============================================================================
