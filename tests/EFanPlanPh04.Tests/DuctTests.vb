@@ -442,6 +442,44 @@ Public Class DuctTests
     End Sub
 
     '-------------------------------------------------------------------------------
+    '  Duct estimate (frmDuctMitu): with a joint row written (FY品番), 継手 なし drops it, and the
+    '  totals of row 1 are those of the duct rows left
+    '-------------------------------------------------------------------------------
+    <Fact>
+    Public Sub DuctEstimate_NoJointsTotalsTheRowsLeft()
+        Dim driver As New DialogDriver()
+        Dim strTotals As String = ""
+        Dim intRows As Integer
+
+        RunUi(driver, Sub()
+                          driver.Start()
+                          OpenMasters()
+                          Dim d As Object = DefaultForm("frmDuctMitu")
+                          Dim g As Object = Grid(d, "flexDuctList")
+                          d.InitiailizeControl()
+                          ' A duct row (3 × 1000, the rows up to intLEnd), and a joint row after it
+                          ' (2 × 500) with the totals as SetTugite leaves them.
+                          g(2, 0) = "D0" : g(2, 1) = "ZDS-10" : g(2, 3) = 1000
+                          g(2, 6) = 3 : g(2, 7) = 3000 : g(2, 10) = 3 : g(2, 11) = 3000
+                          SetGlobal("basMituTotal", "intLEnd", 2)
+                          g.Rows.Count = 4
+                          g(3, 0) = "T1" : g(3, 1) = "FY-J10" : g(3, 3) = 500
+                          g(3, 6) = 2 : g(3, 7) = 1000 : g(3, 10) = 2 : g(3, 11) = 1000
+                          mAsm.GetType("EFanPlanPh04.basMituTotal", True).InvokeMember("CalcDuctKin", BindingFlags.InvokeMethod Or mcFlags, Nothing, Nothing, Nothing)
+                          Assert.Equal("4,000", CStr(g(1, 7)))
+                          DirectCast(Ctl(d, "optFYVB_0"), RadioButton).Checked = True
+                          d.Tag = "START"
+                          DirectCast(Ctl(d, "optFYVB_2"), RadioButton).Checked = True
+                          intRows = g.Rows.Count
+                          strTotals = g(1, 7) & "|" & g(1, 11)
+                      End Sub)
+        Assert.Empty(driver.Seen)
+
+        Assert.Equal(3, intRows)
+        Assert.Equal("3,000|3,000", strTotals)
+    End Sub
+
+    '-------------------------------------------------------------------------------
     '  The pressure formula: Pr = [λ·L/D + ζB·n]·Pv·(Q/Qs)² + ζ·Pv·(Q/Qs)², Pv = ½ρ(Qs/3600/(πD²/4))²
     '-------------------------------------------------------------------------------
     <Fact>
