@@ -725,7 +725,7 @@ Module basFigure
 		If gdbRD.HasRows = True Then
 
 			Do While gdbRD.Read
-				strbufKaisou = Trim(gdbRD("FloorName"))
+				strbufKaisou = Trim(gdbRD("FloorName").ToString)
 				intBuzaiID = CIntSafty(gdbRD("BuzaiID").ToString)
 				intHontID = CIntSafty(gdbRD("HontID").ToString)
 				intZumenID = CIntSafty(gdbRD("ZumenID").ToString)
